@@ -1,0 +1,164 @@
+<System.Runtime.InteropServices.ComVisible(False)> _
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmScoreKeeper
+    Inherits System.Windows.Forms.Form
+
+    'フォームがコンポーネントの一覧をクリーンアップするために dispose をオーバーライドします。
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Windows フォーム デザイナーで必要です。
+    Private components As System.ComponentModel.IContainer
+
+    'メモ: 以下のプロシージャは Windows フォーム デザイナーで必要です。
+    'Windows フォーム デザイナーを使用して変更できます。  
+    'コード エディターを使って変更しないでください。
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmScoreKeeper))
+        Me.txtScorer = New System.Windows.Forms.TextBox()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.cmdClose = New System.Windows.Forms.Button()
+        Me.cmdDelete = New System.Windows.Forms.Button()
+        Me.cmdEdit = New System.Windows.Forms.Button()
+        Me.cmdNew = New System.Windows.Forms.Button()
+        Me.cmdCancel = New System.Windows.Forms.Button()
+        Me.cmdSave = New System.Windows.Forms.Button()
+        Me.SuspendLayout()
+        '
+        'txtScorer
+        '
+        Me.txtScorer.Location = New System.Drawing.Point(86, 12)
+        Me.txtScorer.Name = "txtScorer"
+        Me.txtScorer.ReadOnly = True
+        Me.txtScorer.Size = New System.Drawing.Size(258, 20)
+        Me.txtScorer.TabIndex = 21
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!)
+        Me.Label1.ImeMode = System.Windows.Forms.ImeMode.Hiragana
+        Me.Label1.Location = New System.Drawing.Point(7, 13)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(73, 15)
+        Me.Label1.TabIndex = 20
+        Me.Label1.Text = "スコアキーパー"
+        '
+        'cmdClose
+        '
+        Me.cmdClose.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.cmdClose.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmdClose.ForeColor = System.Drawing.Color.Black
+        Me.cmdClose.Image = My.Resources.Resources.DELETE
+        Me.cmdClose.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.cmdClose.Location = New System.Drawing.Point(265, 52)
+        Me.cmdClose.Name = "cmdClose"
+        Me.cmdClose.Size = New System.Drawing.Size(79, 29)
+        Me.cmdClose.TabIndex = 49
+        Me.cmdClose.Text = "    閉じる"
+        Me.cmdClose.UseVisualStyleBackColor = True
+        '
+        'cmdDelete
+        '
+        Me.cmdDelete.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.cmdDelete.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmdDelete.Image = My.Resources.Resources.RECYFULL
+        Me.cmdDelete.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.cmdDelete.Location = New System.Drawing.Point(180, 52)
+        Me.cmdDelete.Name = "cmdDelete"
+        Me.cmdDelete.Size = New System.Drawing.Size(79, 29)
+        Me.cmdDelete.TabIndex = 48
+        Me.cmdDelete.Text = "  削除" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10)
+        Me.cmdDelete.UseVisualStyleBackColor = True
+        '
+        'cmdEdit
+        '
+        Me.cmdEdit.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.cmdEdit.Image = My.Resources.Resources.PROP
+        Me.cmdEdit.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.cmdEdit.Location = New System.Drawing.Point(95, 52)
+        Me.cmdEdit.Name = "cmdEdit"
+        Me.cmdEdit.Size = New System.Drawing.Size(79, 29)
+        Me.cmdEdit.TabIndex = 47
+        Me.cmdEdit.Text = "    変更"
+        Me.cmdEdit.UseVisualStyleBackColor = True
+        '
+        'cmdNew
+        '
+        Me.cmdNew.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.cmdNew.Image = My.Resources.Resources._NEW
+        Me.cmdNew.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.cmdNew.Location = New System.Drawing.Point(10, 52)
+        Me.cmdNew.Name = "cmdNew"
+        Me.cmdNew.Size = New System.Drawing.Size(79, 29)
+        Me.cmdNew.TabIndex = 46
+        Me.cmdNew.Text = "    新規"
+        Me.cmdNew.UseVisualStyleBackColor = True
+        '
+        'cmdCancel
+        '
+        Me.cmdCancel.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.cmdCancel.Image = My.Resources.Resources.Cancel
+        Me.cmdCancel.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.cmdCancel.Location = New System.Drawing.Point(189, 52)
+        Me.cmdCancel.Name = "cmdCancel"
+        Me.cmdCancel.Size = New System.Drawing.Size(92, 29)
+        Me.cmdCancel.TabIndex = 45
+        Me.cmdCancel.Text = "     取り消し"
+        Me.cmdCancel.UseVisualStyleBackColor = True
+        Me.cmdCancel.Visible = False
+        '
+        'cmdSave
+        '
+        Me.cmdSave.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.cmdSave.Image = My.Resources.Resources.SAVE
+        Me.cmdSave.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.cmdSave.Location = New System.Drawing.Point(91, 52)
+        Me.cmdSave.Name = "cmdSave"
+        Me.cmdSave.Size = New System.Drawing.Size(92, 29)
+        Me.cmdSave.TabIndex = 44
+        Me.cmdSave.Text = "保存"
+        Me.cmdSave.UseVisualStyleBackColor = True
+        Me.cmdSave.Visible = False
+        '
+        'frmScoreKeeper
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(356, 102)
+        Me.Controls.Add(Me.cmdClose)
+        Me.Controls.Add(Me.cmdDelete)
+        Me.Controls.Add(Me.cmdEdit)
+        Me.Controls.Add(Me.cmdNew)
+        Me.Controls.Add(Me.cmdCancel)
+        Me.Controls.Add(Me.cmdSave)
+        Me.Controls.Add(Me.txtScorer)
+        Me.Controls.Add(Me.Label1)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.ImeMode = System.Windows.Forms.ImeMode.Hiragana
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "frmScoreKeeper"
+        Me.SizeGripStyle = System.Windows.Forms.SizeGripStyle.Hide
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.Text = "スコアキーパー 情報"
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents txtScorer As System.Windows.Forms.TextBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents cmdClose As System.Windows.Forms.Button
+    Friend WithEvents cmdDelete As System.Windows.Forms.Button
+    Friend WithEvents cmdEdit As System.Windows.Forms.Button
+    Friend WithEvents cmdNew As System.Windows.Forms.Button
+    Friend WithEvents cmdCancel As System.Windows.Forms.Button
+    Friend WithEvents cmdSave As System.Windows.Forms.Button
+End Class

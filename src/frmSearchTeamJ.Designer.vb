@@ -1,0 +1,351 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+<System.Runtime.InteropServices.ComVisible(False)> _
+Partial Class frmSearchTeamJ
+    Inherits System.Windows.Forms.Form
+
+    'Form は dispose をオーバーライドしてコンポーネントの一覧をクリーンアップします。
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Windows フォーム デザイナーで必要です。
+    Private components As System.ComponentModel.IContainer
+
+    'メモ: 以下のプロシージャは Windows フォーム デザイナーで必要です。
+    'Windows フォーム デザイナーを使用して変更できます。  
+    'コード エディターを使って変更しないでください。
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmSearchTeamJ))
+        Me.BindingNavigatorSeparator2 = New System.Windows.Forms.ToolStripSeparator
+        Me.BindingNavigatorSeparator1 = New System.Windows.Forms.ToolStripSeparator
+        Me.BindingNavigatorPositionItem = New System.Windows.Forms.ToolStripTextBox
+        Me.txtCoach = New System.Windows.Forms.TextBox
+        Me.TblTeamBindingSource = New System.Windows.Forms.BindingSource(Me.components)
+        Me.InformationDataSet = New ScoreBook.InformationDataSet
+        Me.txtTeamName = New System.Windows.Forms.TextBox
+        Me.GroupBox1 = New System.Windows.Forms.GroupBox
+        Me.txtACoach = New System.Windows.Forms.TextBox
+        Me.txtTeamID = New System.Windows.Forms.TextBox
+        Me.TblTeamTableAdapter = New ScoreBook.InformationDataSetTableAdapters.tblTeamTableAdapter
+        Me.ToolStripLabel1 = New System.Windows.Forms.ToolStripLabel
+        Me.ToolStripTextBox1 = New System.Windows.Forms.ToolStripTextBox
+        Me.BindingNavigatorSeparator = New System.Windows.Forms.ToolStripSeparator
+        Me.DataGrid = New System.Windows.Forms.DataGridView
+        Me.TeamIDDataGridViewTextBoxColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.TeamNameDataGridViewTextBoxColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.CoachNameDataGridViewTextBoxColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.BindingNavigatorCountItem = New System.Windows.Forms.ToolStripLabel
+        Me.BindingNavigator1 = New System.Windows.Forms.BindingNavigator(Me.components)
+        Me.BindingNavigatorMoveFirstItem = New System.Windows.Forms.ToolStripButton
+        Me.BindingNavigatorMovePreviousItem = New System.Windows.Forms.ToolStripButton
+        Me.BindingNavigatorMoveNextItem = New System.Windows.Forms.ToolStripButton
+        Me.BindingNavigatorMoveLastItem = New System.Windows.Forms.ToolStripButton
+        Me.cmdCancel = New System.Windows.Forms.Button
+        Me.cmdDelete = New System.Windows.Forms.Button
+        Me.cmdOk = New System.Windows.Forms.Button
+        CType(Me.TblTeamBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.InformationDataSet, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupBox1.SuspendLayout()
+        CType(Me.DataGrid, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BindingNavigator1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.BindingNavigator1.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'BindingNavigatorSeparator2
+        '
+        Me.BindingNavigatorSeparator2.Name = "BindingNavigatorSeparator2"
+        Me.BindingNavigatorSeparator2.Size = New System.Drawing.Size(6, 25)
+        '
+        'BindingNavigatorSeparator1
+        '
+        Me.BindingNavigatorSeparator1.Name = "BindingNavigatorSeparator1"
+        Me.BindingNavigatorSeparator1.Size = New System.Drawing.Size(6, 25)
+        '
+        'BindingNavigatorPositionItem
+        '
+        Me.BindingNavigatorPositionItem.AccessibleName = "Position"
+        Me.BindingNavigatorPositionItem.AutoSize = False
+        Me.BindingNavigatorPositionItem.Name = "BindingNavigatorPositionItem"
+        Me.BindingNavigatorPositionItem.Size = New System.Drawing.Size(50, 21)
+        Me.BindingNavigatorPositionItem.Text = "0"
+        Me.BindingNavigatorPositionItem.ToolTipText = "Current position"
+        '
+        'txtCoach
+        '
+        Me.txtCoach.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.TblTeamBindingSource, "Coach_Name", True))
+        Me.txtCoach.Location = New System.Drawing.Point(122, 19)
+        Me.txtCoach.Name = "txtCoach"
+        Me.txtCoach.Size = New System.Drawing.Size(52, 20)
+        Me.txtCoach.TabIndex = 18
+        '
+        'TblTeamBindingSource
+        '
+        Me.TblTeamBindingSource.DataMember = "tblTeam"
+        Me.TblTeamBindingSource.DataSource = Me.InformationDataSet
+        '
+        'InformationDataSet
+        '
+        Me.InformationDataSet.DataSetName = "InformationDataSet"
+        Me.InformationDataSet.SchemaSerializationMode = System.Data.SchemaSerializationMode.IncludeSchema
+        '
+        'txtTeamName
+        '
+        Me.txtTeamName.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.TblTeamBindingSource, "Team_Name", True))
+        Me.txtTeamName.Location = New System.Drawing.Point(64, 19)
+        Me.txtTeamName.Name = "txtTeamName"
+        Me.txtTeamName.Size = New System.Drawing.Size(52, 20)
+        Me.txtTeamName.TabIndex = 16
+        '
+        'GroupBox1
+        '
+        Me.GroupBox1.Controls.Add(Me.txtACoach)
+        Me.GroupBox1.Controls.Add(Me.txtCoach)
+        Me.GroupBox1.Controls.Add(Me.txtTeamName)
+        Me.GroupBox1.Controls.Add(Me.txtTeamID)
+        Me.GroupBox1.Location = New System.Drawing.Point(11, 292)
+        Me.GroupBox1.Name = "GroupBox1"
+        Me.GroupBox1.Size = New System.Drawing.Size(405, 63)
+        Me.GroupBox1.TabIndex = 20
+        Me.GroupBox1.TabStop = False
+        '
+        'txtACoach
+        '
+        Me.txtACoach.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.TblTeamBindingSource, "ACoach_Name", True))
+        Me.txtACoach.Location = New System.Drawing.Point(180, 19)
+        Me.txtACoach.Name = "txtACoach"
+        Me.txtACoach.Size = New System.Drawing.Size(52, 20)
+        Me.txtACoach.TabIndex = 19
+        '
+        'txtTeamID
+        '
+        Me.txtTeamID.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.TblTeamBindingSource, "TeamID", True))
+        Me.txtTeamID.Location = New System.Drawing.Point(6, 19)
+        Me.txtTeamID.Name = "txtTeamID"
+        Me.txtTeamID.Size = New System.Drawing.Size(52, 20)
+        Me.txtTeamID.TabIndex = 15
+        '
+        'TblTeamTableAdapter
+        '
+        Me.TblTeamTableAdapter.ClearBeforeFill = True
+        '
+        'ToolStripLabel1
+        '
+        Me.ToolStripLabel1.Name = "ToolStripLabel1"
+        Me.ToolStripLabel1.Size = New System.Drawing.Size(31, 22)
+        Me.ToolStripLabel1.Text = "検索"
+        '
+        'ToolStripTextBox1
+        '
+        Me.ToolStripTextBox1.Name = "ToolStripTextBox1"
+        Me.ToolStripTextBox1.Size = New System.Drawing.Size(160, 25)
+        '
+        'BindingNavigatorSeparator
+        '
+        Me.BindingNavigatorSeparator.Name = "BindingNavigatorSeparator"
+        Me.BindingNavigatorSeparator.Size = New System.Drawing.Size(6, 25)
+        '
+        'DataGrid
+        '
+        Me.DataGrid.AllowUserToAddRows = False
+        Me.DataGrid.AllowUserToDeleteRows = False
+        Me.DataGrid.AutoGenerateColumns = False
+        Me.DataGrid.BackgroundColor = System.Drawing.Color.White
+        Me.DataGrid.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.DataGrid.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.TeamIDDataGridViewTextBoxColumn, Me.TeamNameDataGridViewTextBoxColumn, Me.CoachNameDataGridViewTextBoxColumn})
+        Me.DataGrid.DataSource = Me.TblTeamBindingSource
+        Me.DataGrid.Dock = System.Windows.Forms.DockStyle.Top
+        Me.DataGrid.Location = New System.Drawing.Point(0, 25)
+        Me.DataGrid.Name = "DataGrid"
+        Me.DataGrid.ReadOnly = True
+        Me.DataGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.DataGrid.Size = New System.Drawing.Size(420, 162)
+        Me.DataGrid.TabIndex = 19
+        '
+        'TeamIDDataGridViewTextBoxColumn
+        '
+        Me.TeamIDDataGridViewTextBoxColumn.DataPropertyName = "TeamID"
+        Me.TeamIDDataGridViewTextBoxColumn.HeaderText = "TeamID"
+        Me.TeamIDDataGridViewTextBoxColumn.Name = "TeamIDDataGridViewTextBoxColumn"
+        Me.TeamIDDataGridViewTextBoxColumn.ReadOnly = True
+        Me.TeamIDDataGridViewTextBoxColumn.Visible = False
+        '
+        'TeamNameDataGridViewTextBoxColumn
+        '
+        Me.TeamNameDataGridViewTextBoxColumn.DataPropertyName = "Team_Name"
+        Me.TeamNameDataGridViewTextBoxColumn.HeaderText = "チーム"
+        Me.TeamNameDataGridViewTextBoxColumn.Name = "TeamNameDataGridViewTextBoxColumn"
+        Me.TeamNameDataGridViewTextBoxColumn.ReadOnly = True
+        Me.TeamNameDataGridViewTextBoxColumn.Width = 150
+        '
+        'CoachNameDataGridViewTextBoxColumn
+        '
+        Me.CoachNameDataGridViewTextBoxColumn.DataPropertyName = "Coach_Name"
+        Me.CoachNameDataGridViewTextBoxColumn.HeaderText = "コーチ"
+        Me.CoachNameDataGridViewTextBoxColumn.Name = "CoachNameDataGridViewTextBoxColumn"
+        Me.CoachNameDataGridViewTextBoxColumn.ReadOnly = True
+        Me.CoachNameDataGridViewTextBoxColumn.Width = 180
+        '
+        'BindingNavigatorCountItem
+        '
+        Me.BindingNavigatorCountItem.Name = "BindingNavigatorCountItem"
+        Me.BindingNavigatorCountItem.Size = New System.Drawing.Size(36, 22)
+        Me.BindingNavigatorCountItem.Text = "of {0}"
+        Me.BindingNavigatorCountItem.ToolTipText = "Total number of items"
+        '
+        'BindingNavigator1
+        '
+        Me.BindingNavigator1.AddNewItem = Nothing
+        Me.BindingNavigator1.BindingSource = Me.TblTeamBindingSource
+        Me.BindingNavigator1.CountItem = Me.BindingNavigatorCountItem
+        Me.BindingNavigator1.DeleteItem = Nothing
+        Me.BindingNavigator1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.BindingNavigatorMoveFirstItem, Me.BindingNavigatorMovePreviousItem, Me.BindingNavigatorSeparator, Me.BindingNavigatorPositionItem, Me.BindingNavigatorCountItem, Me.BindingNavigatorSeparator1, Me.BindingNavigatorMoveNextItem, Me.BindingNavigatorMoveLastItem, Me.BindingNavigatorSeparator2, Me.ToolStripLabel1, Me.ToolStripTextBox1})
+        Me.BindingNavigator1.Location = New System.Drawing.Point(0, 0)
+        Me.BindingNavigator1.MoveFirstItem = Me.BindingNavigatorMoveFirstItem
+        Me.BindingNavigator1.MoveLastItem = Me.BindingNavigatorMoveLastItem
+        Me.BindingNavigator1.MoveNextItem = Me.BindingNavigatorMoveNextItem
+        Me.BindingNavigator1.MovePreviousItem = Me.BindingNavigatorMovePreviousItem
+        Me.BindingNavigator1.Name = "BindingNavigator1"
+        Me.BindingNavigator1.PositionItem = Me.BindingNavigatorPositionItem
+        Me.BindingNavigator1.Size = New System.Drawing.Size(420, 25)
+        Me.BindingNavigator1.TabIndex = 18
+        Me.BindingNavigator1.Text = "BindingNavigator1"
+        '
+        'BindingNavigatorMoveFirstItem
+        '
+        Me.BindingNavigatorMoveFirstItem.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.BindingNavigatorMoveFirstItem.Image = CType(resources.GetObject("BindingNavigatorMoveFirstItem.Image"), System.Drawing.Image)
+        Me.BindingNavigatorMoveFirstItem.Name = "BindingNavigatorMoveFirstItem"
+        Me.BindingNavigatorMoveFirstItem.RightToLeftAutoMirrorImage = True
+        Me.BindingNavigatorMoveFirstItem.Size = New System.Drawing.Size(23, 22)
+        Me.BindingNavigatorMoveFirstItem.Text = "Move first"
+        '
+        'BindingNavigatorMovePreviousItem
+        '
+        Me.BindingNavigatorMovePreviousItem.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.BindingNavigatorMovePreviousItem.Image = CType(resources.GetObject("BindingNavigatorMovePreviousItem.Image"), System.Drawing.Image)
+        Me.BindingNavigatorMovePreviousItem.Name = "BindingNavigatorMovePreviousItem"
+        Me.BindingNavigatorMovePreviousItem.RightToLeftAutoMirrorImage = True
+        Me.BindingNavigatorMovePreviousItem.Size = New System.Drawing.Size(23, 22)
+        Me.BindingNavigatorMovePreviousItem.Text = "Move previous"
+        '
+        'BindingNavigatorMoveNextItem
+        '
+        Me.BindingNavigatorMoveNextItem.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.BindingNavigatorMoveNextItem.Image = CType(resources.GetObject("BindingNavigatorMoveNextItem.Image"), System.Drawing.Image)
+        Me.BindingNavigatorMoveNextItem.Name = "BindingNavigatorMoveNextItem"
+        Me.BindingNavigatorMoveNextItem.RightToLeftAutoMirrorImage = True
+        Me.BindingNavigatorMoveNextItem.Size = New System.Drawing.Size(23, 22)
+        Me.BindingNavigatorMoveNextItem.Text = "Move next"
+        '
+        'BindingNavigatorMoveLastItem
+        '
+        Me.BindingNavigatorMoveLastItem.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.BindingNavigatorMoveLastItem.Image = CType(resources.GetObject("BindingNavigatorMoveLastItem.Image"), System.Drawing.Image)
+        Me.BindingNavigatorMoveLastItem.Name = "BindingNavigatorMoveLastItem"
+        Me.BindingNavigatorMoveLastItem.RightToLeftAutoMirrorImage = True
+        Me.BindingNavigatorMoveLastItem.Size = New System.Drawing.Size(23, 22)
+        Me.BindingNavigatorMoveLastItem.Text = "Move last"
+        '
+        'cmdCancel
+        '
+        Me.cmdCancel.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.cmdCancel.Image = Global.ScoreBook.My.Resources.Resources.Cancel
+        Me.cmdCancel.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.cmdCancel.Location = New System.Drawing.Point(214, 205)
+        Me.cmdCancel.Name = "cmdCancel"
+        Me.cmdCancel.Size = New System.Drawing.Size(103, 29)
+        Me.cmdCancel.TabIndex = 17
+        Me.cmdCancel.Text = "     取り消し"
+        Me.cmdCancel.UseVisualStyleBackColor = True
+        '
+        'cmdDelete
+        '
+        Me.cmdDelete.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.cmdDelete.Image = Global.ScoreBook.My.Resources.Resources.RECYFULL
+        Me.cmdDelete.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.cmdDelete.Location = New System.Drawing.Point(105, 205)
+        Me.cmdDelete.Name = "cmdDelete"
+        Me.cmdDelete.Size = New System.Drawing.Size(103, 29)
+        Me.cmdDelete.TabIndex = 21
+        Me.cmdDelete.Text = "    削除"
+        Me.cmdDelete.UseVisualStyleBackColor = True
+        Me.cmdDelete.Visible = False
+        '
+        'cmdOk
+        '
+        Me.cmdOk.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.cmdOk.Image = Global.ScoreBook.My.Resources.Resources.CHECK
+        Me.cmdOk.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.cmdOk.Location = New System.Drawing.Point(105, 205)
+        Me.cmdOk.Name = "cmdOk"
+        Me.cmdOk.Size = New System.Drawing.Size(103, 29)
+        Me.cmdOk.TabIndex = 16
+        Me.cmdOk.Text = "     確定"
+        Me.cmdOk.UseVisualStyleBackColor = True
+        '
+        'frmSearchTeamJ
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(420, 248)
+        Me.ControlBox = False
+        Me.Controls.Add(Me.GroupBox1)
+        Me.Controls.Add(Me.DataGrid)
+        Me.Controls.Add(Me.cmdCancel)
+        Me.Controls.Add(Me.BindingNavigator1)
+        Me.Controls.Add(Me.cmdDelete)
+        Me.Controls.Add(Me.cmdOk)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.ImeMode = System.Windows.Forms.ImeMode.Hiragana
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "frmSearchTeamJ"
+        Me.ShowIcon = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = " "
+        CType(Me.TblTeamBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.InformationDataSet, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.GroupBox1.ResumeLayout(False)
+        Me.GroupBox1.PerformLayout()
+        CType(Me.DataGrid, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.BindingNavigator1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.BindingNavigator1.ResumeLayout(False)
+        Me.BindingNavigator1.PerformLayout()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents BindingNavigatorMoveNextItem As System.Windows.Forms.ToolStripButton
+    Friend WithEvents BindingNavigatorMoveLastItem As System.Windows.Forms.ToolStripButton
+    Friend WithEvents BindingNavigatorSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents BindingNavigatorSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents BindingNavigatorPositionItem As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents txtCoach As System.Windows.Forms.TextBox
+    Friend WithEvents TblTeamBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents InformationDataSet As ScoreBook.InformationDataSet
+    Friend WithEvents txtTeamName As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents txtTeamID As System.Windows.Forms.TextBox
+    Friend WithEvents TblTeamTableAdapter As ScoreBook.InformationDataSetTableAdapters.tblTeamTableAdapter
+    Friend WithEvents ToolStripLabel1 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripTextBox1 As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents BindingNavigatorSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents DataGrid As System.Windows.Forms.DataGridView
+    Friend WithEvents cmdOk As System.Windows.Forms.Button
+    Friend WithEvents cmdCancel As System.Windows.Forms.Button
+    Friend WithEvents cmdDelete As System.Windows.Forms.Button
+    Friend WithEvents BindingNavigatorCountItem As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents BindingNavigatorMoveFirstItem As System.Windows.Forms.ToolStripButton
+    Friend WithEvents BindingNavigatorMovePreviousItem As System.Windows.Forms.ToolStripButton
+    Friend WithEvents BindingNavigator1 As System.Windows.Forms.BindingNavigator
+    Friend WithEvents TeamIDDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TeamNameDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents CoachNameDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents txtACoach As System.Windows.Forms.TextBox
+End Class
