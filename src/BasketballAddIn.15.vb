@@ -6,7 +6,6 @@ Imports Microsoft.VisualStudio.Tools
 Partial Public NotInheritable Class BasketballAddIn
     Inherits Microsoft.Office.Tools.AddIn
 
-    Private Const ShapeScoreSheet As String = "Score Sheet"
 
     Public Sub ComputeFTATotal()
         Dim i As Integer
@@ -111,7 +110,7 @@ Partial Public NotInheritable Class BasketballAddIn
     End Function
 
 
-    Private Sub Application_DocumentCreated(ByVal doc As Microsoft.Office.Interop.Visio.Document)
+    Private Sub Application_DocumentCreated(ByVal doc As Microsoft.Office.Interop.Visio.Document) Handles Application.DocumentCreated
 
     End Sub
 

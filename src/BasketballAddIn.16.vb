@@ -15,7 +15,7 @@ Partial Public NotInheritable Class BasketballAddIn
     ''' 5 for the J sheet's team shapes.
     ''' </summary>
     Private Sub Application_MarkerEvent(ByVal app As Visio.Application, ByVal SequenceNum As Integer, _
-        ByVal ContextString As String)
+        ByVal ContextString As String) Handles Application.MarkerEvent
         Dim counterJ As Integer
         Dim Cmd As Short
         Dim SelShape As Visio.Shape = Nothing

@@ -10,7 +10,7 @@ Partial Public NotInheritable Class BasketballAddIn
     ''' name, then on the cell name. The writes below change cells too, so they can raise this event
     ''' again; each nested call is routed by its own target's shape, page and cell name.
     ''' </summary>
-    Private Sub Application_CellChanged(ByVal Cell As Microsoft.Office.Interop.Visio.Cell)
+    Private Sub Application_CellChanged(ByVal Cell As Microsoft.Office.Interop.Visio.Cell) Handles Application.CellChanged
         'Update any data that needs updating
         Dim AddnlShp As Visio.Shape
         Dim timeValDbl, timeComparisonDbl As Double

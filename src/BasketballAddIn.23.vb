@@ -191,6 +191,10 @@ ERR_HANDLER:
 
         Return result
     End Function
+
+    Private Const CHAR_DOUBLE_QUOTE As String = """"
+    Private Const DOUBLE_DOUBLE_QUOTE As String = """"""
+
     ''' <summary>
     ''' Turns text into a Visio string literal by doubling embedded quotes and wrapping the result
     ''' in quotes. For example, He said "hi" becomes "He said ""hi""". This keeps the cell from

@@ -292,4 +292,31 @@ Partial Public Class BasketballAddIn
 
     End Sub
 
+    ''' <summary>
+    ''' The mirror marks of the team and official pages: each drops the named master of the J
+    ''' stencil on the page at this index in the active document, not on the active page.
+    ''' </summary>
+    Public Function DropFoulShape(ByVal pinX As Double, ByVal pinY As Double, ByVal MasterName As String, ByVal Page As Integer) As Visio.Shape
+        Return DropJShape(pinX, pinY, MasterName, Page)
+    End Function
+
+    Public Function DropPointShape(ByVal pinX As Double, ByVal pinY As Double, ByVal MasterName As String, ByVal Page As Integer) As Visio.Shape
+        Return DropJShape(pinX, pinY, MasterName, Page)
+    End Function
+
+    Public Function DropTimeoutJShape(ByVal pinX As Double, ByVal pinY As Double, ByVal MasterName As String, ByVal Page As Integer) As Visio.Shape
+        Return DropJShape(pinX, pinY, MasterName, Page)
+    End Function
+
+    Private Function DropJShape(ByVal pinX As Double, ByVal pinY As Double, ByVal MasterName As String, ByVal Page As Integer) As Visio.Shape
+        Dim oDoc As Visio.Document
+        Try
+            'Use the stencil, if it is already open.
+            oDoc = visioApplication.Documents.Item(JStencilNameU)
+        Catch ex As System.Runtime.InteropServices.COMException
+            oDoc = visioApplication.Documents.OpenEx(JStencilNameU, Visio.VisOpenSaveArgs.visOpenDocked)
+        End Try
+        Return visioApplication.ActiveDocument.Pages.Item(Page).Drop(oDoc.Masters.ItemU(MasterName), pinX, pinY)
+    End Function
+
 End Class

@@ -221,6 +221,13 @@ Module Common
         Dim Attempt3 As Boolean
     End Structure
 
+    ''' <summary>
+    ''' The action window's tabs, in TabControl1 order: tab 0 is team A.
+    ''' </summary>
+    Public Enum ActionTabs
+        BasicActions = 0
+    End Enum
+
 #Region "Menu CommandBarButton"
     Public Const MasterNameU As String = "BasketBall" 'Human readable text
     Public Const StencilNameU As String = "BasketBall.vss" 'File name
@@ -1084,7 +1091,7 @@ Err_Description:
     ''' Draws an oval at a fixed place and then resizes it. Callers set PinX and PinY afterwards.
     ''' Page is a page index: 2 for team A, 3 for team B, 4 for the official sheet.
     ''' </summary>
-    Private Function CreateCircle(ByVal FillPattern As Integer, ByVal xrad As String, ByVal yrad As String, ByVal LineColor As String, ByVal Page As Integer) As Visio.Shape
+    Public Function CreateCircle(ByVal FillPattern As Integer, ByVal xrad As String, ByVal yrad As String, ByVal LineColor As String, ByVal Page As Integer) As Visio.Shape
         Dim ovalShape As Visio.Shape = drawCircleShape(visioApplication.ActiveDocument.Pages.Item(Page))
         ovalShape.Cells("FillPattern").Formula = CStr(FillPattern)
         ovalShape.Cells("Width").Formula = StringToFormula(xrad)

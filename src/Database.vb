@@ -1,4 +1,4 @@
-Imports System.Data.OleDb
+Imports JetOleDb
 Imports System.Runtime.InteropServices
 ''' <summary>
 ''' Data access for the score sheet. Every write opens its own Jet connection, runs one SQL

@@ -2,7 +2,7 @@ Option Strict Off
 Option Explicit On
 
 Imports System
-Imports System.Data.OleDb
+Imports JetOleDb
 Imports Microsoft.VisualBasic
 Imports Visio = Microsoft.Office.Interop.Visio
 

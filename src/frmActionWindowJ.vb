@@ -3,7 +3,7 @@ Option Explicit On
 
 Imports System.Drawing.Printing
 Imports Microsoft.Office.Interop
-Imports System.Data.OleDb
+Imports JetOleDb
 Imports VB = Microsoft.VisualBasic
 Imports System.Timers
 Imports System.Media
@@ -20,6 +20,8 @@ Partial Public Class frmActionWindowJ
     Private visioApplication As Visio.Application
     ' the window into which we are planning to insert a component
     Private theAnchorWindow As Visio.Window
+    ' the selected tab, reset when the window loads
+    Private ActionTabSelection As Integer
 
 #End Region
 

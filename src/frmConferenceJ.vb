@@ -1,5 +1,5 @@
 Imports VB = Microsoft.VisualBasic
-Imports System.Data.OleDb
+Imports JetOleDb
 Imports System
 Imports ADODB
 

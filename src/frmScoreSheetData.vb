@@ -211,7 +211,7 @@ Public Class frmScoreSheetData
     End Sub
 
     Private Sub frmScoreSheetData_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
-        SplashScreen.Close()
+        Common.SplashScreen.Close()
     End Sub
 
     ''' <summary>

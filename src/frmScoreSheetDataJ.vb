@@ -12,7 +12,7 @@ Public Class frmScoreSheetDataJ
       ' Closing the splash screen can fail when it is already closed or was never shown, and this
       ' runs on every activation, so errors are ignored.
       On Error Resume Next
-      Call SplashScreen.Close()
+      Call Common.SplashScreen.Close()
 
     End Sub
 

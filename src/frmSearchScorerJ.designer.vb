@@ -1,4 +1,5 @@
 Imports Microsoft.VisualBasic
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 <Global.System.Runtime.InteropServices.ComVisibleAttribute(False)> _
 Partial Class frmSearchScorerJ
     Inherits System.Windows.Forms.Form

@@ -1,0 +1,7 @@
+Public Class frmAbout
+
+    Private Sub cmdOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOk.Click
+        Me.Close()
+    End Sub
+
+End Class

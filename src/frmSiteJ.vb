@@ -1,0 +1,147 @@
+Public Class frmSiteJ
+    Public sw As Integer
+    Public LoadCND As Integer
+    Public SiteID As Integer
+
+
+    Public Sub ClearTextValues()
+        txtSite.Text = ""
+    End Sub
+
+    Public Sub ShowButtons(ByVal cnd As Boolean)
+        cmdNew.Visible = cnd
+        cmdEdit.Visible = cnd
+        cmdDelete.Visible = cnd
+        cmdClose.Visible = cnd
+
+        cmdSave.Visible = Not cnd
+        cmdCancel.Visible = Not cnd
+        txtSite.ReadOnly = cnd
+    End Sub
+
+    Private Sub cmdNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdNew.Click
+        ClickNew()
+
+    End Sub
+
+    Public Sub ClickNew()
+        sw = 1
+        ClearTextValues()
+
+        ShowButtons(False)
+        txtSite.Focus()
+
+    End Sub
+
+    Private Sub cmdSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSave.Click
+
+        If Trim(txtSite.Text) = "" Then
+            MsgBox("入力情報が必要です！", MsgBoxStyle.Critical, "間違い")
+            txtSite.Focus()
+            Return
+        End If
+
+        If sw = 1 Then
+            If (Database.isSiteExist(Trim(txtSite.Text), 0) = False) Then
+                Database.AddSite(Trim(txtSite.Text))
+                MsgBox("情報を保存しました!", MsgBoxStyle.Information, "情報")
+                If LoadCND = 0 Then
+                    ClickCancel()
+                Else
+                    isCanceled = False
+                    GetSite = Trim(txtSite.Text)
+                    Me.Close()
+                End If
+
+            Else
+                MsgBox("入力された情報がすでにあります！", MsgBoxStyle.Exclamation, "警告")
+            End If
+
+        ElseIf sw = 2 Then
+            If (Database.isSiteExist(Trim(txtSite.Text), SiteID) = False) Then
+                Database.EditSite(Trim(txtSite.Text), SiteID)
+                MsgBox("情報を保存しました!", MsgBoxStyle.Information, "情報")
+                ClickCancel()
+            Else
+                MsgBox("入力された情報がすでにあります！", MsgBoxStyle.Exclamation, "警告")
+            End If
+
+        End If
+
+    End Sub
+
+    Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
+        If LoadCND = 1 Then
+            isCanceled = True
+            Me.Close()
+        Else
+            ClickCancel()
+        End If
+
+    End Sub
+
+    Public Sub ClickCancel()
+        sw = 0
+        ShowButtons(True)
+    End Sub
+
+    Private Sub cmdEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdEdit.Click
+        ClickEdit()
+    End Sub
+
+    Public Sub ClickEdit()
+        Dim frmSearch As New frmSearchSiteJ
+        isCanceled = True
+        frmSearch.ShowDialog()
+
+        If isCanceled = False Then
+            SiteID = SiteInfo.SiteID
+            txtSite.Text = SiteInfo.SiteName
+            sw = 2
+            ShowButtons(False)
+            txtSite.Focus()
+        End If
+
+    End Sub
+
+    Private Sub txtSite_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtSite.KeyPress
+        If e.KeyChar = Chr(13) Then
+            If cmdSave.Visible = True Then cmdSave.Focus()
+        End If
+
+    End Sub
+
+    Private Sub cmdDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDelete.Click
+        ClickDelete()
+    End Sub
+
+    Public Sub ClickDelete()
+        Dim frmSearch As New frmSearchSiteJ
+        isCanceled = True
+        frmSearch.cmdDelete.Visible = True
+        frmSearch.cmdOk.Visible = False
+        frmSearch.ShowDialog()
+
+        If isCanceled = False Then
+            SiteID = SiteInfo.SiteID
+            txtSite.Text = SiteInfo.SiteName
+            Dim s As Integer = MsgBox("このレコードを消去しますか？", MsgBoxStyle.Question Or MsgBoxStyle.OkCancel, "確認")
+            If s = MsgBoxResult.Ok Then
+                Database.DeleteSite(SiteID)
+                MsgBox("消去しました！", MsgBoxStyle.Information, " 情報")
+                ClearTextValues()
+            End If
+        End If
+
+    End Sub
+
+    Private Sub cmdClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdClose.Click
+        Me.Close()
+    End Sub
+
+    Private Sub frmSiteJ_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Me.Height = cmdCancel.Location.Y + cmdCancel.Height + 40
+        txtSite.ImeMode = ImeMode.Hiragana
+    End Sub
+
+End Class
