@@ -136,11 +136,13 @@ Namespace Microsoft.Office.Interop.Visio
             Return seq
         End Function
 
-        ' Visio ignores what an add-in's event handler throws; the stand-in reports it.
+        ' Visio ignores what an add-in's event handler throws; the stand-in reports it, and keeps the last for the tests.
+        Friend HandlerError As Exception
         Friend Sub Fire(name As String, raise As Action)
             Try
                 raise()
             Catch ex As Exception
+                HandlerError = ex
                 Console.Error.WriteLine("[stand-in] " & name & " handler threw: " & ex.ToString())
             End Try
         End Sub

@@ -1,0 +1,154 @@
+' Test helpers: a fresh database made from the schema, the add-in started on the Visio stand-in as
+' the host starts it, all on one UI thread, and a driver that answers the dialogs the add-in opens.
+Imports System.Collections.Generic
+Imports System.IO
+Imports System.Reflection
+Imports System.Threading
+Imports Microsoft.VisualStudio.Tools.Applications.Runtime
+Imports Mono.Data.Sqlite
+Imports Visio = Microsoft.Office.Interop.Visio
+
+Public Module Harness
+    Public App As Visio.Application
+    Public AddIn As ScoreBook.BasketballAddIn
+    ''' <summary>The text of every message box the driver answered, in order.</summary>
+    Public ReadOnly Messages As New List(Of String)
+
+    Private UiThread As Thread
+    Private UiControl As Control
+    Private ReadOnly Answers As New Queue(Of Answer)
+    Private Driver As System.Windows.Forms.Timer
+
+    Private Class Answer
+        Public TypeName As String
+        Public Act As Action(Of Form)
+    End Class
+
+    Public Class Runtime
+        Implements IRuntimeServiceProvider, IHostItemProvider
+        Public Function GetService(serviceType As Type) As Object Implements IRuntimeServiceProvider.GetService
+            Return If(serviceType Is GetType(IHostItemProvider), Me, Nothing)
+        End Function
+        Public Sub GetHostObject(primaryType As String, primaryCookie As String, ByRef hostObject As Object) Implements IHostItemProvider.GetHostObject
+            hostObject = App
+        End Sub
+    End Class
+
+    ''' <summary>Makes Information.mdb afresh from Information.sql in the working folder, where the add-in looks for it.</summary>
+    Public Sub FreshDatabase()
+        Directory.SetCurrentDirectory(AppDomain.CurrentDomain.BaseDirectory)
+        SqliteConnection.ClearAllPools()
+        File.Delete("Information.mdb")
+        Using cn As New SqliteConnection("Data Source=Information.mdb")
+            cn.Open()
+            Using cmd = cn.CreateCommand()
+                cmd.CommandText = File.ReadAllText("Information.sql")
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+    End Sub
+
+    ''' <summary>Runs the action on the UI thread, then lets queued markers and events run; rethrows its error.</summary>
+    Public Sub Ui(act As Action)
+        If UiThread Is Nothing Then
+            Dim ready As New ManualResetEvent(False)
+            UiThread = New Thread(Sub()
+                                      UiControl = New Control()
+                                      Dim h = UiControl.Handle
+                                      Driver = New System.Windows.Forms.Timer With {.Interval = 50}
+                                      AddHandler Driver.Tick, AddressOf Drive
+                                      Driver.Start()
+                                      ready.Set()
+                                      Application.Run()
+                                  End Sub)
+            UiThread.SetApartmentState(ApartmentState.STA)
+            UiThread.IsBackground = True
+            UiThread.Start()
+            ready.WaitOne()
+        End If
+        Dim err As Exception = Nothing
+        UiControl.Invoke(New MethodInvoker(Sub()
+                                               Try
+                                                   act()
+                                                   For i = 1 To 20
+                                                       Application.DoEvents()
+                                                   Next
+                                               Catch ex As Exception
+                                                   err = ex
+                                               End Try
+                                           End Sub))
+        If err Is Nothing Then err = DriverError
+        If err Is Nothing AndAlso App IsNot Nothing Then err = App.HandlerError
+        DriverError = Nothing
+        If App IsNot Nothing Then App.HandlerError = Nothing
+        If err IsNot Nothing Then Throw New TargetInvocationException(err.Message, err)
+    End Sub
+
+    ''' <summary>A fresh database and the add-in started as the host starts it, on the UI thread.</summary>
+    Public Sub StartAddIn()
+        FreshDatabase()
+        Ui(Sub()
+               Answers.Clear()
+               Messages.Clear()
+               App = New Visio.Application()
+               AddIn = New ScoreBook.BasketballAddIn(New Runtime())
+               AddIn.Initialize()
+               AddIn.InitializeDataBindings()
+               AddIn.FinishInitialization()
+           End Sub)
+    End Sub
+
+    ''' <summary>Clicks the menu bar button with this caption, as the user does.</summary>
+    Public Sub ClickMenu(caption As String)
+        Ui(Sub() App.CommandBars.Buttons().Find(Function(b) b.Caption = caption).DoClick())
+    End Sub
+
+    ''' <summary>Answers the next dialog of type T, once it is shown, with the action.</summary>
+    Public Sub Expect(Of T As Form)(act As Action(Of T))
+        Answers.Enqueue(New Answer With {.TypeName = GetType(T).Name, .Act = Sub(f) act(DirectCast(f, T))})
+    End Sub
+
+    ''' <summary>Answers the next message box by pressing its button with this text (OK, Cancel, Yes, No); its text goes to Messages.</summary>
+    Public Sub ExpectMessage(Optional button As String = "OK")
+        Answers.Enqueue(New Answer With {.TypeName = "MessageBoxForm", .Act = Sub(f) PressMessageButton(f, button)})
+    End Sub
+
+    ''' <summary>Answers every message box with OK from now on, as long as no other answer waits.</summary>
+    Public AcceptAllMessages As Boolean = True
+
+    Private Sub PressMessageButton(f As Form, button As String)
+        Dim fl = BindingFlags.NonPublic Or BindingFlags.Instance
+        Messages.Add(CStr(f.GetType().GetField("msgbox_text", fl).GetValue(f)))
+        For Each b As Button In DirectCast(f.GetType().GetField("buttons", fl).GetValue(f), Button())
+            If b IsNot Nothing AndAlso b.Text.Replace("&", "") = button Then b.PerformClick() : Return
+        Next
+        Throw New InvalidOperationException("No button " & button & " on message " & Messages(Messages.Count - 1))
+    End Sub
+
+    Private DriverError As Exception
+    Private ReadOnly Waiting As New Dictionary(Of Form, Date)
+
+    Private Sub Drive(sender As Object, e As EventArgs)
+        For Each f As Form In Application.OpenForms
+            If Not f.Visible OrElse Not f.Modal Then Continue For
+            Try
+                If Answers.Count > 0 AndAlso Answers.Peek().TypeName = f.GetType().Name Then
+                    Answers.Dequeue().Act(f)
+                ElseIf f.GetType().Name = "MessageBoxForm" AndAlso AcceptAllMessages Then
+                    PressMessageButton(f, "OK")
+                ElseIf Not Waiting.ContainsKey(f) Then
+                    Waiting(f) = Now
+                    Continue For
+                ElseIf (Now - Waiting(f)).TotalSeconds > 5 Then
+                    Throw New InvalidOperationException("Unanswered dialog " & f.GetType().Name & " " & f.Text)
+                Else
+                    Continue For
+                End If
+            Catch ex As Exception
+                If DriverError Is Nothing Then DriverError = ex
+                f.Close()
+            End Try
+            Return
+        Next
+    End Sub
+End Module
