@@ -100,6 +100,10 @@ Partial Public NotInheritable Class BasketballAddIn
         PassedData.GameTime = Date.FromOADate(ScoreSheet.Cells("Prop.GameDate").ResultIU)
         PassedData.ColorA = FormulaToString(TeamAPage.Cells("User.JerseyColor").Formula)
         PassedData.ColorB = FormulaToString(TeamBPage.Cells("User.JerseyColor").Formula)
+        PassedData.CoachA = FormulaToString(TeamAPage.Cells("User.CoachName").Formula)
+        PassedData.ACoachA = FormulaToString(TeamAPage.Cells("User.ACoachName").Formula)
+        PassedData.CoachB = FormulaToString(TeamBPage.Cells("User.CoachName").Formula)
+        PassedData.ACoachB = FormulaToString(TeamBPage.Cells("User.ACoachName").Formula)
 
     End Sub
 

@@ -19,6 +19,8 @@ Public Class DockForm
         form.TopLevel = False
         form.FormBorderStyle = FormBorderStyle.None
         form.Dock = DockStyle.Fill
+        ' The bar gives the size; an auto-sizing form filling it lays itself out for ever under Mono.
+        form.AutoSize = False
         Control.FromHandle(New IntPtr(window.WindowHandle32)).Controls.Add(form)
         form.Show()
     End Sub

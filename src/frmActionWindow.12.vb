@@ -299,8 +299,8 @@ Partial Public Class frmActionWindow
 
             ' After the lineup dialog closes, the player list and the on-floor marks are rebuilt
             ' from the stored data.
-            Call LoadPlayersAJ(ScoreData.TeamAID, ShapeScore)
-            Call PlayersInFloor(ScoreData.TeamAID, Me.LViewPlayersA)
+            Call LoadPlayersAE(TeamAID, ShapeScore)
+            Call PlayersInFloor(TeamAID, Me.LViewPlayersA)
             Call MarkPlayersInFloorA(1)
 
         Else
@@ -324,7 +324,7 @@ Partial Public Class frmActionWindow
             TabControl1.SelectedIndex = 1
             newfrmStartingLineupE.ShowDialog()
 
-            Call LoadPlayersBJ(TeamBID, ShapeScore)
+            Call LoadPlayersBE(TeamBID, ShapeScore)
             Call PlayersInFloor(TeamBID, Me.LViewPlayersB)
             Call MarkPlayersInFloorB(1)
             ' Team B's tab is shown only while its lineup dialog is open. The first tab is

@@ -44,7 +44,6 @@ Partial Public Class frmActionWindow
             If isCanceled = False Then
                 DropFreeThrowA(num, FreeThrowInfo.TotalAttempts)
             End If
-            CndFreeThrowDrop = False
             LViewPlayersA.Focus()
         Else
             For i = 0 To LViewPlayersB.Items.Count
@@ -62,7 +61,6 @@ Partial Public Class frmActionWindow
             If isCanceled = False Then
                 DropFreeThrowB(num, FreeThrowInfo.TotalAttempts)
             End If
-            CndFreeThrowDrop = False
             LViewPlayersB.Focus()
         End If
         ' Passing True keeps the changes made inside the scope.

@@ -571,7 +571,6 @@ Partial Class frmScoreSheetData
         '
         'cboUmpire2
         '
-        Me.cboUmpire2.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.TblTertiaryBindingSource, "TertiaryID", True))
         Me.cboUmpire2.DataSource = Me.TblTertiaryBindingSource
         Me.cboUmpire2.DisplayMember = "Tertiary_Name"
         Me.cboUmpire2.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList

@@ -102,6 +102,7 @@ Partial Class frmSearchAScorer
         '
         Me.ToolStripTextBox1.Name = "ToolStripTextBox1"
         Me.ToolStripTextBox1.Size = New System.Drawing.Size(160, 25)
+        Me.ToolStripTextBox1.TextBox.MinimumSize = New System.Drawing.Size(160, 0)
         '
         'BindingNavigator1
         '

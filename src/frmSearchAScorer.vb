@@ -34,8 +34,8 @@ Public Class frmSearchAScorer
         If strWhere Is String.Empty Then
             Exit Sub
         End If
-        ' Keeps only rows whose AScorerID starts with the typed text.
-        Me.TblAScorerBindingSource.Filter = "AScorerID like '" & strWhere & "%'"
+        ' Keeps only rows whose name starts with the typed text.
+        Me.TblAScorerBindingSource.Filter = "AScorer_Name like '" & strWhere & "%'"
     End Sub
 #End Region
 

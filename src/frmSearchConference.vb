@@ -26,7 +26,7 @@ Public Class frmSearchConference
         filter = Replace(filter, "'", "''")
         If filter Is String.Empty Then Exit Sub
 
-        TblConferenceBindingSource.Filter = "ConferenceID like '" + filter + "%'"
+        TblConferenceBindingSource.Filter = "Conference_Name like '" + filter + "%'"
     End Sub
 
     Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click

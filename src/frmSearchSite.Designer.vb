@@ -75,6 +75,7 @@ Partial Class frmSearchSite
         '
         Me.ToolStripTextBox1.Name = "ToolStripTextBox1"
         Me.ToolStripTextBox1.Size = New System.Drawing.Size(160, 25)
+        Me.ToolStripTextBox1.TextBox.MinimumSize = New System.Drawing.Size(160, 0)
         '
         'DataGrid
         '

@@ -58,6 +58,7 @@ Partial Class frmSearchTimerJ
         '
         Me.ToolStripTextBox1.Name = "ToolStripTextBox1"
         Me.ToolStripTextBox1.Size = New System.Drawing.Size(160, 25)
+        Me.ToolStripTextBox1.TextBox.MinimumSize = New System.Drawing.Size(160, 0)
         '
         'GroupBox1
         '
@@ -254,7 +255,7 @@ Partial Class frmSearchTimerJ
         '
         'TimerNameDataGridViewTextBoxColumn
         '
-        Me.TimerNameDataGridViewTextBoxColumn.DataPropertyName = "タイムキーパー"
+        Me.TimerNameDataGridViewTextBoxColumn.DataPropertyName = "Timer_Name"
         Me.TimerNameDataGridViewTextBoxColumn.HeaderText = "タイムキーパー"
         Me.TimerNameDataGridViewTextBoxColumn.Name = "TimerNameDataGridViewTextBoxColumn"
         Me.TimerNameDataGridViewTextBoxColumn.ReadOnly = True

@@ -105,7 +105,7 @@ Public Class frmSecondUmpire
     End Sub
 
     Sub ClickEdit()
-        Dim frmSearchSecondary As New frmSearchSecondary
+        Dim frmSearchSecondary As New frmSearchTertiary
 
         ' Starts as cancelled, so closing the search window without a pick skips the block below.
         isCanceled = True
@@ -139,7 +139,7 @@ Public Class frmSecondUmpire
 
         Dim result As Integer
 
-        Dim frmSearchSecondary As New frmSearchSecondary
+        Dim frmSearchSecondary As New frmSearchTertiary
 
         ' Starts as cancelled, so closing the search window without a pick deletes nothing.
         isCanceled = True
