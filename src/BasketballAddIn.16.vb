@@ -664,6 +664,8 @@ Partial Public NotInheritable Class BasketballAddIn
                                 End If
                                 visioApplication.EndUndoScope(undoScopeID, True)
                             End If
+                        ElseIf TimeoutDropped And FormulaToString(ObjShape.Cells("User.TimeTaken").Formula) <> "" Then
+                            ' A timeout mark CreateTimeoutA/B dropped on a team or the official page stays as it is.
                         ElseIf ObjShape.ContainingPage.Name = "Team A" Then
                             isCanceled = True
                             timeOutJ.ShowDialog()

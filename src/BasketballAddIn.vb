@@ -187,7 +187,8 @@ Partial Public NotInheritable Class BasketballAddIn
 
         ' Explicitly close the form when the document being closed.
         If Choice = 1 Then
-            ActionWindowJ.Close()
+            ' No J window exists when the book's first data entry was cancelled.
+            If ActionWindowJ IsNot Nothing Then ActionWindowJ.Close()
         Else
 
             ActionWindow.Close()

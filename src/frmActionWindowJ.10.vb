@@ -341,11 +341,11 @@ Partial Public Class frmActionWindowJ
                     frmSelectPlayerInLine.TeamName = TeamB
                     frmSelectPlayerInLine.ShowDialog()
                     ' FT values other than 1, 2 or 3 leave ftAttempt at 0.
-                    If CInt(Common.FoulInfo.FT) = 1 Then
+                    If Val(Common.FoulInfo.FT) = 1 Then
                         ftAttempt = 1
-                    ElseIf CInt(Common.FoulInfo.FT) = 2 Then
+                    ElseIf Val(Common.FoulInfo.FT) = 2 Then
                         ftAttempt = 2
-                    ElseIf CInt(Common.FoulInfo.FT) = 3 Then
+                    ElseIf Val(Common.FoulInfo.FT) = 3 Then
                         ftAttempt = 3
                     End If
 
@@ -376,11 +376,11 @@ Partial Public Class frmActionWindowJ
                     frmSelectPlayerInLine.TeamID = TeamAID
                     frmSelectPlayerInLine.TeamName = TeamA
                     frmSelectPlayerInLine.ShowDialog()
-                    If CInt(Common.FoulInfo.FT) = 1 Then
+                    If Val(Common.FoulInfo.FT) = 1 Then
                         ftAttempt = 1
-                    ElseIf CInt(Common.FoulInfo.FT) = 2 Then
+                    ElseIf Val(Common.FoulInfo.FT) = 2 Then
                         ftAttempt = 2
-                    ElseIf CInt(Common.FoulInfo.FT) = 3 Then
+                    ElseIf Val(Common.FoulInfo.FT) = 3 Then
                         ftAttempt = 3
                     End If
 

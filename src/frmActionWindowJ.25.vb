@@ -204,8 +204,8 @@ Partial Public Class frmActionWindowJ
         frmStrLineup.ShowDialog()
 
         ' These reloads run whenever ShowDialog returns, whether or not the lineup was saved.
-        Call LoadPlayersAJ(ScoreDataJ.TeamAID, MyShape)
-        Call PlayersInFloor(ScoreDataJ.TeamAID, LViewPlayersA)
+        Call LoadPlayersAJ(TeamAID, MyShape)
+        Call PlayersInFloor(TeamAID, LViewPlayersA)
         Call MarkPlayersInFloorA(1)
     End Sub
 

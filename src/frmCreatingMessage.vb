@@ -505,9 +505,9 @@ L0:
         Dim shp As Visio.Shape
         ' This goes through the clipboard, so whatever the user had copied before is replaced.
         Shape.Copy(Visio.VisCutCopyPasteCodes.visCopyPasteNormal)
-        Document.Pages(3).Paste(Visio.VisCutCopyPasteCodes.visCopyPasteNormal)
+        visioApplication.ActivePage.Paste(Visio.VisCutCopyPasteCodes.visCopyPasteNormal)
         ' Page.Paste leaves the pasted shapes selected, and this loop reads them back from the
-        ' active window's selection, so the active window must be showing page 3 when this runs.
+        ' active window's selection, so the paste goes to the page the window shows: the page just added.
         ' If the selection is empty, the loop never runs and the source Shape is returned unmoved.
         ' If it holds several shapes, all of them get the same pin and the last one is returned.
         For Each shp In visioApplication.ActiveWindow.Selection

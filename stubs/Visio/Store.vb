@@ -3,6 +3,7 @@
 '   page <name>          a page; "cell" lines straight after it are its page sheet's cells
 '   shape <ID> <name>    a shape on the last page (name may hold spaces)
 '   master <name>        a master of a stencil (its cells follow)
+'   nameu <name>         the last master's universal name, where it differs from its local name
 '   cell <Name> <formula>  a cell of the last page/shape/master; the formula is the rest of the line, "\n" a line break
 Imports System.Globalization
 Imports System.IO
@@ -50,6 +51,8 @@ Namespace VisioStandIn
                         Dim m As New Master(rest)
                         d.Masters.List.Add(m)
                         target = m.Sheet
+                    Case "nameu"
+                        d.Masters.List(d.Masters.List.Count - 1).NameU = rest
                     Case "cell"
                         Dim p = rest.Split(New Char() {" "c}, 2)
                         target.Cells(p(0)).Text = If(p.Length > 1, p(1), "").Replace("\r", vbCr).Replace("\n", vbLf)
@@ -71,6 +74,7 @@ Namespace VisioStandIn
             Next
             For Each m In d.Masters.List
                 w.AppendLine("master " & m.Sheet.Name)
+                If m.NameU IsNot Nothing Then w.AppendLine("nameu " & m.NameU)
                 Cells(w, m.Sheet)
             Next
             File.WriteAllText(path, w.ToString())

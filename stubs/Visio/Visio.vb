@@ -561,7 +561,7 @@ Namespace Microsoft.Office.Interop.Visio
         Friend ReadOnly List As New List(Of Master)
 
         Public Function ItemU(nameU As String) As Master
-            Dim m = List.Find(Function(x) String.Equals(x.Sheet.Name, nameU, StringComparison.OrdinalIgnoreCase))
+            Dim m = List.Find(Function(x) String.Equals(If(x.NameU, x.Sheet.Name), nameU, StringComparison.OrdinalIgnoreCase))
             If m Is Nothing Then Throw New COMException("Invalid master name: " & nameU)
             Return m
         End Function
@@ -569,6 +569,8 @@ Namespace Microsoft.Office.Interop.Visio
 
     Public Class Master
         Friend ReadOnly Sheet As Shape
+        ' The universal name ItemU finds; dropped shapes take the local name (Sheet.Name). Nothing: the same.
+        Friend NameU As String
 
         Friend Sub New(name As String)
             Sheet = New Shape(Nothing, 0, name)
