@@ -9,7 +9,7 @@ Public Class DockForm
     ''' Adds an anchor bar of the given states and type to the active drawing window.
     ''' </summary>
     Public Shared Function AddAnchorWindow(ByVal app As Visio.Application, ByVal caption As String, ByVal windowStates As Object, ByVal winType As Visio.VisWinTypes) As Visio.Window
-        Return app.ActiveWindow.Windows.Add(caption, windowStates, winType, 0, 0, 300, 700)
+        Return app.ActiveWindow.Windows.Add(caption, windowStates, winType, 0, 0, 380, 700)
     End Function
 
     ''' <summary>

@@ -10,6 +10,10 @@ Public Class frmSelectPlayerInLine
         ' Fill loads every team's players, then the filter narrows the list, so TeamID 7 gives
         ' "TeamID = 7".
         QryPlayersInFloorBindingSource.Filter = "TeamID = " & TeamID
+        ' Both lists start on the current player, so OK at once takes the first one (Mono's lists
+        ' start unselected after the filter).
+        ListBox1.SelectedIndex = QryPlayersInFloorBindingSource.Position
+        ListBox2.SelectedIndex = QryPlayersInFloorBindingSource.Position
         Me.Text = "選手名 (" & TeamName & ")"
         ListBox1.Refresh()
     End Sub

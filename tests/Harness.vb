@@ -133,7 +133,17 @@ Public Module Harness
             If Not f.Visible OrElse Not f.Modal Then Continue For
             Try
                 If Answers.Count > 0 AndAlso Answers.Peek().TypeName = f.GetType().Name Then
-                    Answers.Dequeue().Act(f)
+                    ' Run after this tick, so the driver goes on answering what the answer itself opens.
+                    Dim a = Answers.Dequeue()
+                    Dim form = f
+                    f.BeginInvoke(New MethodInvoker(Sub()
+                                                        Try
+                                                            a.Act(form)
+                                                        Catch ex As Exception
+                                                            If DriverError Is Nothing Then DriverError = ex
+                                                            form.Close()
+                                                        End Try
+                                                    End Sub))
                 ElseIf f.GetType().Name = "MessageBoxForm" AndAlso AcceptAllMessages Then
                     PressMessageButton(f, "OK")
                 ElseIf Not Waiting.ContainsKey(f) Then

@@ -98,10 +98,9 @@ Public Class JBookTests
                                  End Sub)
     End Sub
 
-    ''' <summary>Picks the second on-floor player of the other team as the shooter (Mono leaves the bound list unselected).</summary>
+    ''' <summary>Takes the first on-floor player of the other team, as listed, as the shooter.</summary>
     Private Shared Sub AnswerShooter()
         Expect(Of frmSelectPlayerInLine)(Sub(f)
-                                             f.ListBox1.SelectedIndex = 1
                                              f.cmdOk.PerformClick()
                                          End Sub)
     End Sub
@@ -230,7 +229,7 @@ Public Class JBookTests
         Assert.Equal("""P1""", C(1, "Sheet.742", "User.Foul1"))
         Assert.Equal("1", C(1, "Score Sheet", "User.1FoulA"))
         Assert.Equal("3", C(1, "Score Sheet", "User.TeamBScore"))
-        Assert.Equal("3", C(1, "Sheet.935", "User.TotalPoints"))
+        Assert.Equal("3", C(1, "Sheet.934", "User.TotalPoints"))
         ' The FoulJ master dropped on team A's third row.
         Expect(Of frmFoulJ)(Sub(f) f.cmdOk.PerformClick())
         Drop("FoulJ", 1, RowA0 - 0.3)

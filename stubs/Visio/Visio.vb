@@ -653,7 +653,7 @@ Namespace Microsoft.Office.Interop.Visio
                             Optional nLeft As Object = Nothing, Optional nTop As Object = Nothing,
                             Optional nWidth As Object = Nothing, Optional nHeight As Object = Nothing) As Window
             Dim w As New Window(Owner.App, Nothing)
-            w.Form = New System.Windows.Forms.Form() With {.Text = bstrCaption, .Width = 300, .Height = 700}
+            w.Form = New System.Windows.Forms.Form() With {.Text = bstrCaption, .Width = If(nWidth, 300), .Height = If(nHeight, 700)}
             w.Form.Show()
             List.Add(w)
             Return w
