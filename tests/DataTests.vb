@@ -231,10 +231,7 @@ Public Class DataTests
         "cmdTimeKeeper frmTimeKeeper txtTimer cboTimeKeeper", "cmd24SecOptr frm24SecOperator txtShotClock cbo24SecOptr",
         "cmdTeamA frmTeamJ txtTeam cboTeamA")>
     Public Sub PlusButtonsAddToTheGameDataLists(choice As Integer, dialog As String, ParamArray plus As String())
-        Dim key = Registry.CurrentUser.CreateSubKey("Software\IxteVik")
-        key.SetValue("VisBas", "0")
-        key.SetValue("Created", Now.ToOADate())
-        key.Close()
+        ForgetTrial()
         StartAddIn()
         Expect(Of frmSerial)(Sub(f) f.Button1.PerformClick())
         Expect(Of frmChoice)(Sub(f)

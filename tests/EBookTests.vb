@@ -10,10 +10,7 @@ Public Class EBookTests
     ' Team A "Hawks" (#4-#9, page 1) and team B "Eagles" (#10-#15, page 2), then the new book (B1)
     ' with the first five of each team on the floor, and the stencil open.
     Private Sub NewGame()
-        Dim key = Registry.CurrentUser.CreateSubKey("Software\IxteVik")
-        key.SetValue("VisBas", "0")
-        key.SetValue("Created", Now.ToOADate())
-        key.Close()
+        ForgetTrial()
         StartAddIn()
         Database.AddSite("Gym") : Database.AddSite("Arena") : Database.AddTimer("Tim") : Database.AddScorer("Sam")
         Database.AddShotClock("Sid") : Database.AddUmpire("Ray") : Database.AddSecondary("Uma") : Database.AddSecondUmpire("Ule")

@@ -98,6 +98,24 @@ Public Module Harness
            End Sub)
     End Sub
 
+    ''' <summary>
+    ''' Forgets the trial, so the next click is a first run: the add-in's registry key (the
+    ''' subkey of Software holding VisBas) is deleted.
+    ''' </summary>
+    Public Sub ForgetTrial()
+        Dim name = TrialKeyName()
+        If name IsNot Nothing Then Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree("Software\" & name)
+    End Sub
+
+    ''' <summary>The add-in's registry key under Software, or Nothing before its first run.</summary>
+    Public Function TrialKeyName() As String
+        Dim software = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software")
+        For Each name In software.GetSubKeyNames()
+            If software.OpenSubKey(name).GetValue("VisBas") IsNot Nothing Then Return name
+        Next
+        Return Nothing
+    End Function
+
     ''' <summary>Clicks the menu bar button with this caption, as the user does.</summary>
     Public Sub ClickMenu(caption As String)
         Ui(Sub() App.CommandBars.Buttons().Find(Function(b) b.Caption = caption).DoClick())

@@ -20,7 +20,7 @@ Public Class JBookTests
                 Database.AddTeamPlayer(t, Database.GetPlayerID("P" & t & "_" & p))
             Next
         Next
-        Registry.CurrentUser.DeleteSubKeyTree("Software\IxteVik", False)
+        ForgetTrial()
         Expect(Of frmSerial)(Sub(f) f.Button1.PerformClick())
         Expect(Of frmChoice)(Sub(f) f.cmdOk.PerformClick())
         Expect(Of frmScoreSheetDataJ)(Sub(f)
@@ -401,7 +401,7 @@ Public Class JBookTests
     <Fact>
     Public Sub E5_ClosingABookWhoseSetUpWasCancelled()
         StartAddIn()
-        Registry.CurrentUser.DeleteSubKeyTree("Software\IxteVik", False)
+        ForgetTrial()
         Expect(Of frmSerial)(Sub(f) f.Button1.PerformClick())
         Expect(Of frmChoice)(Sub(f) f.cmdOk.PerformClick())
         Expect(Of frmScoreSheetDataJ)(Sub(f) f.cmdCancel.PerformClick())

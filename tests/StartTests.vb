@@ -4,12 +4,21 @@ Imports ScoreBook
 Public Class StartTests
     Private Const Book As String = "Basketball score book"
 
+    ''' <summary>A first run makes the trial's key (its dialog closed); the trial is then set to this state.</summary>
     Private Shared Sub SetTrial(visBas As String, created As Date)
-        Dim key = Registry.CurrentUser.CreateSubKey("Software\IxteVik")
+        ForgetTrial()
+        StartAddIn()
+        Expect(Of frmSerial)(Sub(f) f.Close())
+        ClickMenu(Book)
+        Dim key = Registry.CurrentUser.OpenSubKey("Software\" & TrialKeyName(), True)
         key.SetValue("VisBas", visBas)
         key.SetValue("Created", created.ToOADate())
         key.Close()
     End Sub
+
+    Private Shared Function TrialState() As String
+        Return Registry.CurrentUser.OpenSubKey("Software\" & TrialKeyName()).GetValue("VisBas")
+    End Function
 
     <Fact>
     Public Sub StartupPutsOneButtonOnTheMenuBar()
@@ -26,7 +35,7 @@ Public Class StartTests
 
     <Fact>
     Public Sub FirstRunStartsTheTrialAndOpensTheChosenBook()
-        Registry.CurrentUser.DeleteSubKeyTree("Software\IxteVik", False)
+        ForgetTrial()
         StartAddIn()
         Expect(Of frmSerial)(Sub(f) f.Button1.PerformClick())
         Expect(Of frmChoice)(Sub(f)
@@ -40,13 +49,13 @@ Public Class StartTests
                                      End Sub)
         ClickMenu(Book)
         Assert.True(opened)
-        Assert.Equal("0", Registry.CurrentUser.OpenSubKey("Software\IxteVik").GetValue("VisBas"))
+        Assert.Equal("0", TrialState())
         Assert.Equal("Team B", App.ActiveDocument.Pages(2).Name)
     End Sub
 
     <Fact>
     Public Sub ClosingTheTrialDialogCreatesNothing()
-        SetTrial("0", Now)
+        ForgetTrial()
         StartAddIn()
         Expect(Of frmSerial)(Sub(f) f.Close())
         ClickMenu(Book)
@@ -67,7 +76,7 @@ Public Class StartTests
         Dim ex = Record.Exception(Sub() ClickMenu(Book))
         If ex IsNot Nothing Then Assert.IsType(Of System.ComponentModel.Win32Exception)(ex.InnerException) Else Assert.False(enabled)
         Assert.Equal("This product has expired. Please purchase this software!", Messages(0))
-        Assert.Equal("1", Registry.CurrentUser.OpenSubKey("Software\IxteVik").GetValue("VisBas"))
+        Assert.Equal("1", TrialState())
         Assert.Equal(0, App.Documents.List.Count)
     End Sub
 End Class
