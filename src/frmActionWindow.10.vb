@@ -127,6 +127,7 @@ Partial Public Class frmActionWindow
                 opt3rdOT.Enabled = True
                 opt3rdOT.Checked = True
         End Select
+        If QTR >= 4 And QTR <= 7 Then btnEndGame.Enabled = True
 
         Change1 = 0
         Change2 = 0

@@ -114,6 +114,7 @@ Partial Public Class frmActionWindowJ
                 opt1stOT.Checked = True
 
         End Select
+        If QTR = 4 Or QTR = 5 Then btnEndGame.Enabled = True
 
         ' The flags are cleared even when QTR matched no case.
         Change1 = 0

@@ -267,6 +267,8 @@ Public Class frmScoreSheetData
             TextBox14.Text = .ACoachB
             cboColorA.Text = .ColorA
             cboColorB.Text = .ColorB
+            dtDate.Value = .GameDate
+            dtTime.Value = .GameTime
 
         End With
     End Sub

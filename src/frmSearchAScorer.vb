@@ -59,7 +59,7 @@ Public Class frmSearchAScorer
     Public Sub OkClick()
         ' Both boxes follow the binding source's current row; with no current row the text is
         ' empty and the result counts as cancel.
-        If txtAScorerID.Text <> "" Then
+        If txtAScorerID.Text <> "" And TblAScorerBindingSource.Count > 0 Then
             ' Public Infomarion setting
             isCanceled = False
             AScorerInfo.AScorerID = CInt(txtAScorerID.Text)
@@ -77,7 +77,7 @@ Public Class frmSearchAScorer
     End Sub
 
     Public Sub DeleteClick()
-        If txtAScorerID.Text <> "" Then
+        If txtAScorerID.Text <> "" And TblAScorerBindingSource.Count > 0 Then
             ' Public Infomarion setting
             isCanceled = False
             AScorerInfo.AScorerID = CInt(txtAScorerID.Text)

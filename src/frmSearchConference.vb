@@ -40,7 +40,7 @@ Public Class frmSearchConference
 
     Sub OkClick()
         ' The ID box follows the current row, so it is empty when no row is current.
-        If txtConferenceID.Text <> "" Then
+        If txtConferenceID.Text <> "" And TblConferenceBindingSource.Count > 0 Then
             isCanceled = False
             ConferenceInfo.ConferenceID = CInt(txtConferenceID.Text)
             ConferenceInfo.ConferenceName = txtConferenceName.Text
@@ -56,7 +56,7 @@ Public Class frmSearchConference
     End Sub
 
     Sub DeleteClick()
-        If txtConferenceID.Text <> "" Then
+        If txtConferenceID.Text <> "" And TblConferenceBindingSource.Count > 0 Then
             isCanceled = False
             ConferenceInfo.ConferenceID = CInt(txtConferenceID.Text)
             ConferenceInfo.ConferenceName = txtConferenceName.Text

@@ -38,7 +38,7 @@ Public Class frmSearchPlayer
 
     Public Sub OkClick()
         ' An empty player ID means no row is selected, which counts as a cancel.
-        If txtPlayerID.Text <> "" Then
+        If txtPlayerID.Text <> "" And QryTeamPlayersBindingSource.Count > 0 Then
             isCanceled = False
             PlayerInfo.PlayerID = CInt(txtPlayerID.Text)
             PlayerInfo.PlayerName = txtPlayerName.Text

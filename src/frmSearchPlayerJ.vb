@@ -47,7 +47,7 @@ Public Class frmSearchPlayerJ
     Public Sub OkClick()
         ' An empty ID means no current row, for example when the filter matches nothing; the
         ' dialog then closes as cancelled.
-        If Me.txtPlayerID.Text <> "" Then
+        If Me.txtPlayerID.Text <> "" And Me.QryTeamPlayersBindingSource.Count > 0 Then
             isCanceled = False
             PlayerInfo.PlayerID = CInt(Me.txtPlayerID.Text)
             PlayerInfo.PlayerName = Me.txtPlayerName.Text

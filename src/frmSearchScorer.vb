@@ -13,7 +13,7 @@ Public Class frmSearchScorer
     Overloads Sub OkCLick()
         ' The ID box follows the binding source's current row, so it is empty when no row is
         ' current, and that is reported as a cancel.
-        If (Me.txtScorerID.Text <> "") Then
+        If (Me.txtScorerID.Text <> "") And Me.TblScorerBindingSource.Count > 0 Then
             isCanceled = False
             ScorerInfo.ScorerID = CInt(Me.txtScorerID.Text)
             ScorerInfo.ScorerName = Me.txtScorerName.Text

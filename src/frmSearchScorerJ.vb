@@ -14,7 +14,7 @@ Public Class frmSearchScorerJ
 
     Public Sub OkCLick()
         ' The ID box follows the current row, so it is empty when the filter leaves no rows.
-        If Me.txtScorerID.Text <> "" Then
+        If Me.txtScorerID.Text <> "" And Me.TblScorerBindingSource.Count > 0 Then
             isCanceled = False
             ScorerInfo.ScorerID = CInt(Me.txtScorerID.Text)
             ScorerInfo.ScorerName = Me.txtScorerName.Text

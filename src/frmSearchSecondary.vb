@@ -51,7 +51,7 @@ Public Class frmSearchSecondary
 
     Public Sub OkClick()
         ' This box follows the current grid row, so it is empty when the filter leaves no rows.
-        If txtSecondaryID.Text <> "" Then
+        If txtSecondaryID.Text <> "" And TblSecondaryBindingSource.Count > 0 Then
             isCanceled = False
             SecondaryInfo.SecondaryID = txtSecondaryID.Text
             SecondaryInfo.SecondaryName = txtSecondaryName.Text
@@ -68,7 +68,7 @@ Public Class frmSearchSecondary
     End Sub
 
     Public Sub DeleteClick()
-        If txtSecondaryID.Text <> "" Then
+        If txtSecondaryID.Text <> "" And TblSecondaryBindingSource.Count > 0 Then
             isCanceled = False
             SecondaryInfo.SecondaryID = txtSecondaryID.Text
             SecondaryInfo.SecondaryName = txtSecondaryName.Text

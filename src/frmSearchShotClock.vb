@@ -46,7 +46,7 @@ Public Class frmSearchShotClock
     Public Sub OkCLick()
 
         ' An empty id means no row is selected, so this counts as a cancel.
-        If txtShotClockID.Text <> "" Then
+        If txtShotClockID.Text <> "" And TblShotClockBindingSource.Count > 0 Then
             Common.isCanceled = False
 
             Common.ShotClockInfo.ShotClockID = CInt(txtShotClockID.Text)

@@ -33,7 +33,7 @@ Public Class frmSearchShotClockJ
     Public Sub OkCLick()
         ' The bound boxes follow the current row. With no row they are empty, and the choice
         ' counts as cancelled.
-        If txtShotClockID.Text <> "" Then
+        If txtShotClockID.Text <> "" And TblShotClockBindingSource.Count > 0 Then
             isCanceled = False
             ShotClockInfo.ShotClockID = CInt(txtShotClockID.Text)
             ShotClockInfo.ShotClockName = txtShotClockName.Text

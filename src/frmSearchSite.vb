@@ -35,7 +35,7 @@ Public Class frmSearchSite
     Public Sub OkCLick()
         ' The text boxes follow the current row, so an empty ID means no row matched and is
         ' reported as a cancel.
-        If txtSiteID.Text <> "" Then
+        If txtSiteID.Text <> "" And TblSiteBindingSource.Count > 0 Then
             isCanceled = False
 
             SiteInfo.SiteID = CInt(txtSiteID.Text)

@@ -46,7 +46,7 @@ Public Class frmSearchSiteJ
 
     Public Sub OkCLick()
         ' An empty ID, as when the filter leaves no rows, closes the dialog as cancelled.
-        If txtSiteID.Text <> "" Then
+        If txtSiteID.Text <> "" And TblSiteBindingSource.Count > 0 Then
             isCanceled = False
             SiteInfo.SiteID = CInt(txtSiteID.Text)
             SiteInfo.SiteName = txtSiteName.Text

@@ -47,7 +47,7 @@ Public Class frmSearchTeam
     Sub OkClick()
         ' An empty bound ID means no current row, for example when the filter matches nothing, so
         ' the form closes as canceled.
-        If txtTeamID.Text <> "" Then
+        If txtTeamID.Text <> "" And TblTeamBindingSource.Count > 0 Then
             isCanceled = False
             TeamInfo.TeamID = CInt(txtTeamID.Text)
             TeamInfo.TeamName = txtTeamName.Text
@@ -68,7 +68,7 @@ Public Class frmSearchTeam
     ''' Unlike OkClick, this leaves TeamInfo.ACoachName unchanged.
     ''' </summary>
     Sub DeleteClick()
-        If txtTeamID.Text <> "" Then
+        If txtTeamID.Text <> "" And TblTeamBindingSource.Count > 0 Then
             isCanceled = False
             TeamInfo.TeamID = CInt(txtTeamID.Text)
             TeamInfo.TeamName = txtTeamName.Text

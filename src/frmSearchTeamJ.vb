@@ -39,7 +39,7 @@ Public Class frmSearchTeamJ
     End Sub
     Public Sub OkClick()
         ' A blank ID means no current row, so it counts as a cancel.
-        If txtTeamID.Text <> "" Then
+        If txtTeamID.Text <> "" And TblTeamBindingSource.Count > 0 Then
             isCanceled = False
             TeamInfo.TeamID = CType(txtTeamID.Text, Integer)
             TeamInfo.TeamName = txtTeamName.Text
@@ -59,7 +59,7 @@ Public Class frmSearchTeamJ
     ''' Unlike OkClick, this leaves TeamInfo.ACoachName as it was.
     ''' </summary>
     Public Sub DeleteClick()
-        If txtTeamID.Text <> "" Then
+        If txtTeamID.Text <> "" And TblTeamBindingSource.Count > 0 Then
             isCanceled = False
             TeamInfo.TeamID = CType(txtTeamID.Text, Integer)
             TeamInfo.TeamName = txtTeamName.Text

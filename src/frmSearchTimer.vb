@@ -47,7 +47,7 @@ Public Class frmSearchTimer
    Public Sub OkCLick() 
         ' The ID box follows the current row, so an empty ID (nothing selected or matched) counts
         ' as a cancel.
-        If txtTimerID.Text <> "" Then
+        If txtTimerID.Text <> "" And TblTimerBindingSource.Count > 0 Then
             isCanceled = False
             TimerInfo.TimerID = CInt(Me.txtTimerID.Text)
             TimerInfo.TimerName = Me.txtTimerName.Text

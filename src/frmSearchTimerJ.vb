@@ -48,7 +48,7 @@ Public Class frmSearchTimerJ
 
         ' The ID box is bound to the current row, so it is empty when no row is selected and the
         ' choice counts as cancelled.
-        If Me.txtTimerID.Text <> "" Then
+        If Me.txtTimerID.Text <> "" And Me.TblTimerBindingSource.Count > 0 Then
             isCanceled = False
             TimerInfo.TimerID = CInt(Me.txtTimerID.Text)
             TimerInfo.TimerName = Me.txtTimerName.Text

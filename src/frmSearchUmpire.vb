@@ -58,7 +58,7 @@ Public Class frmSearchUmpire
     ''' as cancelled.
     ''' </summary>
     Public Sub OkClick()
-        If Not txtUmpireID.Text = "" Then
+        If Not txtUmpireID.Text = "" And TblUmpireBindingSource.Count > 0 Then
             isCanceled = False
             UmpireInfo.UmpireID = CInt(txtUmpireID.Text)
             UmpireInfo.UmpireName = txtUmpireName.Text
@@ -74,7 +74,7 @@ Public Class frmSearchUmpire
     End Sub
 
     Public Sub DeleteClick()
-        If Not txtUmpireID.Text = "" Then
+        If Not txtUmpireID.Text = "" And TblUmpireBindingSource.Count > 0 Then
             isCanceled = False
             UmpireInfo.UmpireID = CInt(txtUmpireID.Text)
             UmpireInfo.UmpireName = txtUmpireName.Text

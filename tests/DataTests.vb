@@ -132,6 +132,27 @@ Public Class DataTests
         Assert.NotEqual(said(1), said(2))
     End Sub
 
+    ' F12: a search that lists no row takes none: Delete then counts as cancel and deletes nothing.
+    <Fact>
+    Public Sub SearchThatListsNothingDeletesNothing()
+        StartAddIn()
+        Database.AddTimer("Ann Lee")
+        Database.AddTimer("Bob Day")
+        Dim listed = -1
+        Answer("frmTimer", Sub(f)
+                               C(f, "cmdDelete").PerformClick()
+                               C(f, "cmdClose").PerformClick()
+                           End Sub)
+        Answer("frmSearchTimer", Sub(s)
+                                     C(s, "ToolStripTextBox1").Text = "zzz"
+                                     listed = C(s, "DataGrid").Rows.Count
+                                     C(s, "cmdDelete").PerformClick()
+                                 End Sub)
+        Menu("E", "TimerOfficialToolStripMenuItem")
+        Assert.Equal(0, listed)
+        Assert.Equal("1 Ann Lee, 2 Bob Day", Rows("SELECT * FROM tblTimer"))
+    End Sub
+
     ' F1: a team is refused without name, without coach and as a duplicate in other case, then added,
     ' with the offer of a roster (one player added there); then edited and deleted through the search.
     <Theory>

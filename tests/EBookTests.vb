@@ -143,6 +143,25 @@ Public Class EBookTests
     End Sub
 
     <Fact>
+    Public Sub B2_ReconfigureKeepsTheGameDate()
+        NewGame()
+        Dim day = Today.AddDays(3), shown As Date
+        Expect(Of frmScoreSheetData)(Sub(f)
+                                         f.dtDate.Value = day
+                                         f.cmdOk.PerformClick()
+                                     End Sub)
+        Marker("Score Sheet", "EventDblClick")
+        Expect(Of frmScoreSheetData)(Sub(f)
+                                         shown = f.dtDate.Value
+                                         f.cboReferee.SelectedIndex = 0
+                                         f.cmdOk.PerformClick()
+                                     End Sub)
+        Marker("Score Sheet", "EventDblClick")
+        Assert.Equal(day, shown.Date)
+        Assert.Equal(day, Date.FromOADate(Val(Cell(2, "Score Sheet", "Prop.GameDate"))).Date)
+    End Sub
+
+    <Fact>
     Public Sub B3_RefreshRebuildsTheWindowOfAReopenedGame()
         NewGame()
         Reopen()
@@ -266,17 +285,30 @@ Public Class EBookTests
         Assert.True(W.opt1stOT.Checked)
     End Sub
 
-    <Fact>
-    Public Sub C9_EndOfGameLocksTheBook()
+    ' A new game with team A two points up, in the 4th quarter.
+    Private Sub FourthQuarterTwoUp()
         NewGame()
         GameTime()
         Press(W.btn2Points, 0)
         Ui(Sub() W.opt4thQtr.Checked = True)
+    End Sub
+
+    <Fact>
+    Public Sub C9_EndOfGameLocksTheBook()
+        FourthQuarterTwoUp()
         Press(W.btnEndGame)
         Assert.Equal("1", Cell(2, "Score Sheet", "User.GameEnded"))
         Assert.Equal("2", Cell(1, "Sheet.575", "User.Total"))
         Press(W.btn2Points, 0)
         Assert.Equal("2", Cell(1, "Score Sheet", "User.TotalScore"))
+    End Sub
+
+    <Fact>
+    Public Sub C9_EndOfGameAfterARefreshInTheFourthQuarter()
+        FourthQuarterTwoUp()
+        Reopen()
+        Press(W.btnEndGame)
+        Assert.Equal("1", Cell(2, "Score Sheet", "User.GameEnded"))
     End Sub
 
     <Fact>

@@ -9,13 +9,13 @@ Public Class JBookTests
     Private Const RowA0 As Double = 7.625, RowB0 As Double = 4.325
 
     ''' <summary>A new J book through the menu button: two teams of seven, officials, both line-ups (first five).</summary>
-    Private Shared Sub NewGame()
+    Private Shared Sub NewGame(Optional players As Integer = 7)
         StartAddIn()
         Database.AddConference("Cup") : Database.AddSite("Gym") : Database.AddUmpire("Ump") : Database.AddSecondary("Sec")
         Database.AddScorer("Keeper") : Database.AddAScorer("AScorer") : Database.AddTimer("Timer") : Database.AddShotClock("Shot")
         For t = 1 To 2
             Database.AddTeam("Team" & t, "Coach" & t, "ACoach" & t)
-            For p = 4 To 10
+            For p = 4 To 3 + players
                 Database.AddPlayer(p, "P" & t & "_" & p, "C")
                 Database.AddTeamPlayer(t, Database.GetPlayerID("P" & t & "_" & p))
             Next
@@ -149,15 +149,20 @@ Public Class JBookTests
         Assert.Equal("0", C(3, "Sheet.11", "Geometry1.NoLine"))
     End Sub
 
+    ''' <summary>Saves, closes and reopens the book, then refreshes it (B6).</summary>
+    Private Shared Sub Reopen()
+        Ui(Sub() App.Save(App.ActiveDocument, "jgame.vsd"))
+        Ui(Sub() App.Close(App.ActiveDocument))
+        Ui(Sub() App.Documents.OpenEx("jgame.vsd", 0))
+        Ui(Sub() App.RunEventCell(App.ActiveDocument.Pages(1).Shapes("Score Sheet"), "Actions.Row_1.Action"))
+    End Sub
+
     <Fact>
     Public Sub B6_RefreshRebuildsTheWindowOfAReopenedGame()
         NewGame()
         Points(W().btn2Points, 1, 0)
         Ui(Sub() W().opt2ndQtr.Checked = True)
-        Ui(Sub() App.Save(App.ActiveDocument, "jgame.vsd"))
-        Ui(Sub() App.Close(App.ActiveDocument))
-        Ui(Sub() App.Documents.OpenEx("jgame.vsd", 0))
-        Ui(Sub() App.RunEventCell(App.ActiveDocument.Pages(1).Shapes("Score Sheet"), "Actions.Row_1.Action"))
+        Reopen()
         Assert.Equal({"Team1", "Team2"}, {W().TabControl1.TabPages(0).Text, W().TabControl1.TabPages(1).Text})
         Assert.Equal({5, 5}, {W().LViewPlayersA.Items.Count, W().LViewPlayersB.Items.Count})
         Assert.True(W().opt2ndQtr.Checked)
@@ -182,6 +187,14 @@ Public Class JBookTests
         Assert.Equal("1", b.Cells("User.TotalFoul").Formula)
         Assert.Equal("""P""", C(3, "Sheet.385", "User.Foul1"))
         Assert.Equal("""P2_10""", C(3, "Sheet.340", "User.PlayerName"))
+    End Sub
+
+    <Fact>
+    Public Sub B7_TeamSheetsTakeARosterOfNine()
+        NewGame(9)
+        Ui(Sub() App.RunEventCell(App.ActiveDocument.Pages(1).Shapes("Score Sheet"), "Actions.Row_2.Action"))
+        Assert.Empty(Messages)
+        Assert.Equal("""P2_12""", C(3, "Sheet.342", "User.PlayerName"))
     End Sub
 
     <Fact>
@@ -330,6 +343,16 @@ Public Class JBookTests
         Assert.Equal("試合を終了しますか?", Messages(0))
         Points(W().btn2Points, 0, 0)
         Assert.Equal("3", C(1, "Score Sheet", "User.TeamAScore"))
+    End Sub
+
+    <Fact>
+    Public Sub D8_EndOfGameAfterARefreshInTheFourthQuarter()
+        NewGame()
+        Points(W().btn3Points, 0, 0)
+        ToFourthQuarter()
+        Reopen()
+        Press(W().btnEndGame)
+        Assert.Equal("1", C(1, "Score Sheet", "User.EndGame"))
     End Sub
 
     <Fact>

@@ -55,6 +55,14 @@ Module Host
         Dim reader As New Thread(AddressOf ReadCommands) With {.IsBackground = True}
         reader.Start()
         Application.Run()
+        ' Visio's process ends without running .NET finalizers; so does the host's. Under Mono a
+        ' form's finalizer lays out the form's closed owner, which fails once GDI+ has shut down.
+        Console.Out.Flush()
+        _exit(0)
+    End Sub
+
+    <System.Runtime.InteropServices.DllImport("libc")>
+    Private Sub _exit(status As Integer)
     End Sub
 
     ' Each command runs on the UI thread; like Visio, none runs while a modal dialog is open.
@@ -101,9 +109,9 @@ Module Host
                 Case "open"
                     Say("opened " & App.Documents.OpenEx(arg(1), 0).Name)
                 Case "drop"
-                    Dim d = App.Documents.List.Find(Function(x) x.Masters.List.Exists(Function(m) String.Equals(m.Sheet.Name, arg(1), StringComparison.OrdinalIgnoreCase)))
-                    If d Is Nothing Then Throw New ArgumentException("no open stencil has master " & arg(1))
-                    Dim s = App.ActivePage.Drop(d.Masters.ItemU(arg(1)), num(2), num(3))
+                    Dim m = App.Documents.List.SelectMany(Function(x) x.Masters.List).FirstOrDefault(Function(x) String.Equals(x.Sheet.Name, arg(1), StringComparison.OrdinalIgnoreCase))
+                    If m Is Nothing Then Throw New ArgumentException("no open stencil has master " & arg(1))
+                    Dim s = App.ActivePage.Drop(m, num(2), num(3))
                     Say("dropped " & s.Name & " (" & s.NameID & ")")
                 Case "dblclick"
                     App.RunEventCell(FindShape(arg(1)), "EventDblClick")
