@@ -8,7 +8,7 @@ Imports Visio = Microsoft.Office.Interop.Visio
 Public Class JBookTests
     Private Const RowA0 As Double = 7.625, RowB0 As Double = 4.325
 
-    ''' <summary>A new J book through the menu button: two teams of seven, officials, both line-ups (first five).</summary>
+    ''' <summary>A new J book through the menu button: two teams of seven players (or as many as given), officials, both line-ups (first five).</summary>
     Private Shared Sub NewGame(Optional players As Integer = 7)
         StartAddIn()
         Database.AddConference("Cup") : Database.AddSite("Gym") : Database.AddUmpire("Ump") : Database.AddSecondary("Sec")
