@@ -2,7 +2,9 @@
 ' the host starts it, all on one UI thread, and a driver that answers the dialogs the add-in opens.
 Imports System.Collections.Generic
 Imports System.IO
+Imports System.Linq
 Imports System.Reflection
+Imports System.Runtime.InteropServices
 Imports System.Threading
 Imports Microsoft.VisualStudio.Tools.Applications.Runtime
 Imports Mono.Data.Sqlite
@@ -36,7 +38,7 @@ Public Module Harness
 
     ''' <summary>Makes Information.mdb afresh from Information.sql in the working folder, where the add-in looks for it.</summary>
     Public Sub FreshDatabase()
-        Directory.SetCurrentDirectory(AppDomain.CurrentDomain.BaseDirectory)
+        Directory.SetCurrentDirectory(Path.GetDirectoryName(GetType(Harness).Assembly.Location))
         SqliteConnection.ClearAllPools()
         File.Delete("Information.mdb")
         Using cn As New SqliteConnection("Data Source=Information.mdb")
@@ -51,6 +53,13 @@ Public Module Harness
     ''' <summary>Runs the action on the UI thread, then lets queued markers and events run; rethrows its error.</summary>
     Public Sub Ui(act As Action)
         If UiThread Is Nothing Then
+            ' Registered before GDI+ starts, so it runs first: the run ends as the host does, without
+            ' running finalizers (tests/run keeps the tests in the runner's own AppDomain, never unloaded).
+            AddHandler AppDomain.CurrentDomain.ProcessExit, Sub()
+                                                               Console.Out.Flush()
+                                                               Console.Error.Flush()
+                                                               _exit(Environment.ExitCode)
+                                                           End Sub
             Dim ready As New ManualResetEvent(False)
             UiThread = New Thread(Sub()
                                       UiControl = New Control()
@@ -88,6 +97,13 @@ Public Module Harness
     Public Sub StartAddIn()
         FreshDatabase()
         Ui(Sub()
+               ' The last test's forms are disposed here, on this thread: under Mono a form that is left to
+               ' its finalizer lays out its owner from the finalizer thread while this thread paints.
+               For Each f In Seen.Concat(Application.OpenForms.Cast(Of Form)()).ToList()
+                   f.Dispose()
+               Next
+               Seen.Clear()
+               Waiting.Clear()
                Answers.Clear()
                Messages.Clear()
                App = New Visio.Application()
@@ -145,8 +161,17 @@ Public Module Harness
 
     Private DriverError As Exception
     Private ReadOnly Waiting As New Dictionary(Of Form, Date)
+    ''' <summary>Every form the driver has seen open since the add-in was last started.</summary>
+    Private ReadOnly Seen As New HashSet(Of Form)
+
+    <DllImport("libc")>
+    Private Sub _exit(status As Integer)
+    End Sub
 
     Private Sub Drive(sender As Object, e As EventArgs)
+        For Each f As Form In Application.OpenForms
+            Seen.Add(f)
+        Next
         For Each f As Form In Application.OpenForms
             If Not f.Visible OrElse Not f.Modal Then Continue For
             Try
