@@ -9,7 +9,6 @@ Imports ScoreBook
 ' reached as the user reaches it: the action windows' menus and the game-data dialogs' "+" buttons.
 Public Class DataTests
     Private Shared Failed As Exception
-    Private Shared ReadOnly Answered As New List(Of Form)
 
     ''' <summary>A control or menu item of a form, by its designer name.</summary>
     Private Shared Function C(f As Object, name As String) As Object
@@ -20,7 +19,6 @@ Public Class DataTests
     ''' dialogs and message boxes they open are answered too.</summary>
     Private Shared Sub Answer(form As String, steps As Action(Of Object))
         Dim act As Action(Of Form) = Sub(f)
-                                         Answered.Add(f)
                                          f.BeginInvoke(New MethodInvoker(Sub()
                                                                              Try
                                                                                  steps(f)
@@ -47,12 +45,10 @@ Public Class DataTests
                      End Sub)
     End Sub
 
-    ''' <summary>Runs the user's action, then lets the dialogs go (Mono fails finalizing them) and reports a failed answer.</summary>
+    ''' <summary>Runs the user's action and reports a failed answer.</summary>
     Private Shared Sub Run(act As Action)
         Failed = Nothing
         act()
-        Ui(Sub() Answered.ForEach(Sub(f) f.Dispose()))
-        Answered.Clear()
         If Failed IsNot Nothing Then Throw Failed
     End Sub
 

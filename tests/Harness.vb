@@ -169,9 +169,7 @@ Public Module Harness
     End Sub
 
     Private Sub Drive(sender As Object, e As EventArgs)
-        For Each f As Form In Application.OpenForms
-            Seen.Add(f)
-        Next
+        Seen.UnionWith(Application.OpenForms.Cast(Of Form)())
         For Each f As Form In Application.OpenForms
             If Not f.Visible OrElse Not f.Modal Then Continue For
             Try
