@@ -39,6 +39,7 @@ Partial Public NotInheritable Class BasketballAddIn
         Dim visShp14 As Visio.Shape
         Dim visShp15 As Visio.Shape
         Dim visShp21 As Visio.Shape
+        Dim bMatch As Boolean
 
         visShp1 = Nothing
         visShp11 = Nothing
@@ -61,7 +62,9 @@ Partial Public NotInheritable Class BasketballAddIn
         ' skipped and the next one runs.
         On Error Resume Next
 
+        ShapeT = Nothing
         ShapeT = visioApplication.ActiveDocument.Pages(2).Shapes("Team Sheet")
+        If ShapeT Is Nothing Then Exit Sub
         ' Every team-sheet shape ID is an offset from the main shape ID. With a main ID of 1000,
         ' the player rows are Sheet.1385 to Sheet.1401.
         nTeamId = GetMainShapeID(ShapeT) + 385
@@ -81,6 +84,18 @@ Partial Public NotInheritable Class BasketballAddIn
         ' Scans 17 player rows and stops at the first row whose player number matches Pno. If no
         ' row matches, nothing is written.
         For nCnt = 0 To 16 Step 1
+
+            visShp1 = Nothing
+            visShp2 = Nothing
+            visShp3 = Nothing
+            visShp4 = Nothing
+            visShp5 = Nothing
+            visShp11 = Nothing
+            visShp12 = Nothing
+            visShp13 = Nothing
+            visShp14 = Nothing
+            visShp15 = Nothing
+            visShp21 = Nothing
 
             visShp11 = visioApplication.ActiveDocument.Pages(2).Shapes("Sheet." & nTeamId + nCnt)                        'Player row
             If Half = 1 Then
@@ -123,7 +138,9 @@ Partial Public NotInheritable Class BasketballAddIn
             visShp3 = visioApplication.ActiveDocument.Pages(4).Shapes("Sheet." & 392 + nCnt)                             'Free Toss Indy Sheet
             visShp4 = visioApplication.ActiveDocument.Pages(4).Shapes("Sheet." & 410 + nCnt)                             'Total Points Indy Sheet
 
-            If CInt(visShp11.Cells("User.PlayerNo").ResultIU) = Pno Then
+            bMatch = False
+            bMatch = (CInt(visShp11.Cells("User.PlayerNo").ResultIU) = Pno)
+            If bMatch Then
 
                 ' If Half is neither 1 nor 2, no half total is written, but the game total below
                 ' still is.
