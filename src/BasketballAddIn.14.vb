@@ -106,7 +106,9 @@ Partial Public NotInheritable Class BasketballAddIn
             P3 = visioApplication.ActiveDocument.Pages(4).Shapes("Sheet." & 959 + PlayerNo)
 
             ' Only the first matching row is updated, because Exit For ends the scan.
-            If CInt(S1.Cells("User.PlayerNo").ResultIU) = Pno Then
+            Dim IsMatch As Boolean = False
+            IsMatch = (CInt(S1.Cells("User.PlayerNo").ResultIU) = Pno)
+            If IsMatch Then
                 Select Case Half
                     Case 1
                         ' cndShot 1, 2 and 3 refresh the two-point, three-point and free-throw
