@@ -83,7 +83,9 @@ Partial Public NotInheritable Class BasketballAddIn
         ElseIf Score >= 122 And Score <= 140 Then
             s = Common.VisioApplication.ActivePage.Shapes("Sheet." & CStr(Score + 697))
         End If
-        s.Cells("User.PlayerNo").Formula = CStr(PlayerNo)
+        If s IsNot Nothing Then
+            s.Cells("User.PlayerNo").Formula = CStr(PlayerNo)
+        End If
     End Sub
 
     Public Function ComputeTotalScore(ByVal PNo As Integer) As Integer
