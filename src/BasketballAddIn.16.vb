@@ -28,10 +28,7 @@ Partial Public NotInheritable Class BasketballAddIn
 
         ' Read before any command is dispatched. The J free-throw and foul cases take the current
         ' quarter from this page 1 sheet.
-        Dim MainScoreSheet As Visio.Shape = _
-                visioApplication.ActiveDocument. _
-                Pages(1). _
-                Shapes(ShapeScoreSheet)
+        Dim MainScoreSheet As Visio.Shape = Nothing
 
 
         Params = parseMarkerEventContext(ContextString)
@@ -42,6 +39,10 @@ Partial Public NotInheritable Class BasketballAddIn
         ' Marker events arrive for any marker in Visio, so only events whose solution parameter
         ' matches are handled.
         If CStr(Params.Item(ParameterSolution)) = ParameterValueSolution Then
+            MainScoreSheet = _
+                visioApplication.ActiveDocument. _
+                Pages(1). _
+                Shapes(ShapeScoreSheet)
             Cmd = Params.Item(ParameterCommand)
             CmdName = Params.Item(ShapeName)
             ObjShapeName = Params.Item(ParameterName)
@@ -209,6 +210,7 @@ Partial Public NotInheritable Class BasketballAddIn
                             Dim jumpBall As New frmJumpBall
                             isCanceled = True
                             jumpBall.ShowDialog()
+                            jumpBall.Dispose()
                             If isCanceled = False Then
                                 Dim undoScopeID As Integer
                                 undoScopeID = visioApplication.BeginUndoScope("JumpBall")
@@ -245,6 +247,7 @@ Partial Public NotInheritable Class BasketballAddIn
                         End If
 
                         ft.ShowDialog()
+                        ft.Dispose()
                         If isCanceled = False Then
                             Dim undoScopeID As Integer
                             undoScopeID = visioApplication.BeginUndoScope("FullTimeout")
@@ -296,6 +299,7 @@ Partial Public NotInheritable Class BasketballAddIn
                         ' earlier text.
                         frmTechnicals.txtTechnicals.Text = FormulaToString(ObjShape.Cells("Prop.Note").Formula)
                         frmTechnicals.ShowDialog()
+                        frmTechnicals.Dispose()
                         If isCanceled = False Then
                             ' The text is converted to a formula string before it is stored in the
                             ' cell.
@@ -669,6 +673,7 @@ Partial Public NotInheritable Class BasketballAddIn
                         ElseIf ObjShape.ContainingPage.Name = "Team A" Then
                             isCanceled = True
                             timeOutJ.ShowDialog()
+                            timeOutJ.Dispose()
                             If isCanceled = False Then
                                 ' Remove the old add a time out to the team 
                                 ObjShape.Cells("LockDelete").Formula = 0
@@ -678,6 +683,7 @@ Partial Public NotInheritable Class BasketballAddIn
                         ElseIf ObjShape.ContainingPage.Name = "Team B" Then
                             isCanceled = True
                             timeOutJ.ShowDialog()
+                            timeOutJ.Dispose()
                             If isCanceled = False Then
                                 ' Remove the old add a time out to the team 
                                 ObjShape.Cells("LockDelete").Formula = 0
@@ -698,6 +704,7 @@ Partial Public NotInheritable Class BasketballAddIn
                     If PointsDropped = True Then
                         isCanceled = True
                         points.ShowDialog()
+                        points.Dispose()
                         If isCanceled = False Then
                             ' Adds one point as a constant. For example, a result of 3 becomes the
                             ' formula 4, replacing any earlier formula in the cell.
@@ -710,5 +717,9 @@ Partial Public NotInheritable Class BasketballAddIn
 
             End Select
         End If
+        frmScoreSheetData.Dispose()
+        frmScoreSheetDataJ.Dispose()
+        frmStartingLineupE.Dispose()
+        frmStartingLineupJ.Dispose()
     End Sub
 End Class
