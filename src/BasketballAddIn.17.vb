@@ -226,6 +226,7 @@ Partial Public NotInheritable Class BasketballAddIn
                 End If
             Next
         End If
+        FreeThrowDialogBox1.Dispose()
     End Function
 
 End Class
