@@ -115,6 +115,7 @@ Partial Public NotInheritable Class BasketballAddIn
                 PositionY = BallY
             Next i
         End If
+        frmFreeThrowS.Dispose()
         IsFreeThrowInCoordinatesJB = ShapeFound
         Exit Function
     End Function
@@ -183,6 +184,7 @@ Partial Public NotInheritable Class BasketballAddIn
                 PositionY = BallY
             Next i
         End If
+        frmFoulS.Dispose()
         IsFoulInCoordinatesJA = ShapeFound
         Exit Function
     End Function
@@ -254,6 +256,7 @@ Partial Public NotInheritable Class BasketballAddIn
                 PositionY = BallY
             Next i
         End If
+        frmFoulS.Dispose()
         IsFoulInCoordinatesJB = ShapeFound
         Exit Function
     End Function
@@ -308,6 +311,7 @@ Partial Public NotInheritable Class BasketballAddIn
                 a = True
             End If
         End If
+        frmTimeoutJS.Dispose()
         IsTimeoutInCoordinatesJA = a
     End Function
      
