@@ -48,6 +48,7 @@ Partial Public Class BasketballAddIn
                 ' Starts as cancelled, so closing the dialog any other way records no timeout.
                 Common.isCanceled = True
                 TimeoutWindow.ShowDialog()
+                TimeoutWindow.Dispose()
                 If Common.isCanceled = False Then
                     ActionWindowJ.CreateTimeOutB(Common.TimeoutTime.Min, Common.TimeoutTime.Sec)
                 End If
