@@ -75,7 +75,7 @@ Partial Public NotInheritable Class BasketballAddIn
                         shpTemp = visioApplication.ActiveDocument.Pages.Item(1).Shapes.Item("Sheet." & 1068 + GetMainShapeID(MainShape))
                         shpTemp.Cells("User.TimeVal").Formula = Cell.Formula
 
-                        shpTemp = visioApplication.ActivePage.Shapes.Item("Sheet." & 1069 + GetMainShapeID(MainShape))
+                        shpTemp = visioApplication.ActiveDocument.Pages.Item(1).Shapes.Item("Sheet." & 1069 + GetMainShapeID(MainShape))
                         shpTemp.Cells("User.Date").Formula = Cell.Formula
 
                         shpTemp = visioApplication.ActiveDocument.Pages.Item(2).Shapes.Item("Sheet." & 7)
