@@ -104,7 +104,7 @@ Partial Public NotInheritable Class BasketballAddIn
                 End If
 
                 count = 0
-                If Not Period = 3 Then
+                If Period < 3 Then
                     count = 16 ' This is the number of freethrows taken during a quarter
                 Else
                     count = 6 ' This is the number of freethrows taken during a overtime
