@@ -73,6 +73,7 @@ Partial Public NotInheritable Class BasketballAddIn
                     'hints table
                     Shape.Cells("LockDelete").Formula = 0
                     Shape.Delete()
+                    WindowDialog.Dispose()
                     Exit Sub
                 End If
                 ' The tab open in the action window picks the team: BasicActions records for team
@@ -161,6 +162,7 @@ Partial Public NotInheritable Class BasketballAddIn
 
             ShapeId = ShapeId + 1
         End While
+        WindowDialog.Dispose()
     End Sub
 
 
@@ -222,6 +224,7 @@ Partial Public NotInheritable Class BasketballAddIn
                     'hints table
                     Shape.Cells("LockDelete").Formula = 0
                     Shape.Delete()
+                    WindowDialog.Dispose()
                     Exit Sub
                 End If
                 If ActionWindow.TabSelected() = Common.ActionTabs.BasicActions Then
@@ -263,6 +266,7 @@ Partial Public NotInheritable Class BasketballAddIn
 
             ShapeId = ShapeId + 1
         End While
+        WindowDialog.Dispose()
 
 
 
