@@ -208,7 +208,7 @@ Partial Public NotInheritable Class BasketballAddIn
 
             ' Visio collections are 1-based, so Item(1) is the first page; the shape is looked up
             ' by its name.
-            VisioShapeScoreSheet = visioApplication.ActiveDocument.Pages.Item(1).Shapes.Item(ShapeScoreSheet)
+            VisioShapeScoreSheet = doc.Pages.Item(1).Shapes.Item(ShapeScoreSheet)
 
             ' The formula becomes the constant 0, replacing any expression that was in the cell.
             VisioShapeScoreSheet.Cells("User." & "Disabled").Formula = 0
@@ -219,8 +219,8 @@ Partial Public NotInheritable Class BasketballAddIn
             ' User.Enabled cell is reset.
             Dim VisioShapeScoreSheetEn, VisioShapeScoreSheetDis As Visio.Shape
 
-            VisioShapeScoreSheetEn = visioApplication.ActiveDocument.Pages.Item(1).Shapes.Item(ShapeScoreSheet)
-            VisioShapeScoreSheetDis = visioApplication.ActiveDocument.Pages.Item(2).Shapes.Item(ShapeScoreSheet)
+            VisioShapeScoreSheetEn = doc.Pages.Item(1).Shapes.Item(ShapeScoreSheet)
+            VisioShapeScoreSheetDis = doc.Pages.Item(2).Shapes.Item(ShapeScoreSheet)
             VisioShapeScoreSheetEn.Cells("User." & "Enabled").Formula = 0
             VisioShapeScoreSheetDis.Cells("User." & "Enabled").Formula = 0
 
@@ -239,7 +239,7 @@ Partial Public NotInheritable Class BasketballAddIn
         If Choice = 1 Then
             Dim VisioShapeScoreSheet As Visio.Shape 'Shapework
 
-            VisioShapeScoreSheet = visioApplication.ActiveDocument.Pages.Item(1).Shapes.Item(ShapeScoreSheet)
+            VisioShapeScoreSheet = doc.Pages.Item(1).Shapes.Item(ShapeScoreSheet)
 
             VisioShapeScoreSheet.Cells("User." & "Disabled").Formula = 0
 
@@ -247,8 +247,8 @@ Partial Public NotInheritable Class BasketballAddIn
         Else
             Dim VisioShapeScoreSheetEn, VisioShapeScoreSheetDis As Visio.Shape
 
-            VisioShapeScoreSheetEn = visioApplication.ActiveDocument.Pages.Item(1).Shapes.Item(ShapeScoreSheet)
-            VisioShapeScoreSheetDis = visioApplication.ActiveDocument.Pages.Item(2).Shapes.Item(ShapeScoreSheet)
+            VisioShapeScoreSheetEn = doc.Pages.Item(1).Shapes.Item(ShapeScoreSheet)
+            VisioShapeScoreSheetDis = doc.Pages.Item(2).Shapes.Item(ShapeScoreSheet)
             VisioShapeScoreSheetEn.Cells("User." & "Enabled").Formula = 0
             VisioShapeScoreSheetDis.Cells("User." & "Enabled").Formula = 0
 
