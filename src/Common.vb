@@ -963,6 +963,9 @@ Err_Description:
                 If CInt(MainShapeB2.Cells("User.IsStarting2").ResultIU) = 1 Then
                     Dim CircleShape As Visio.Shape = CreateCircle(0, "3.5 mm", "3.5 mm", "=THEMEGUARD(RGB(0,0,0))", 3)
                     PositionStartingShapeCircleB(TeamBShape, CircleShape, i, 2)
+
+                    CircleShape = CreateCircle(0, "2.5 mm", "2.5 mm", "=THEMEGUARD(RGB(0,0,0))", 4)
+                    PositionStartingOfficialCircleB(ReferenceShape, CircleShape, i, 2)
                 End If
 
             End If
@@ -1095,7 +1098,7 @@ Err_Description:
         Dim ovalShape As Visio.Shape = drawCircleShape(visioApplication.ActiveDocument.Pages.Item(Page))
         ovalShape.Cells("FillPattern").Formula = CStr(FillPattern)
         ovalShape.Cells("Width").Formula = StringToFormula(xrad)
-        ovalShape.Cells("Height").Formula = StringToFormula(xrad)
+        ovalShape.Cells("Height").Formula = StringToFormula(yrad)
         ovalShape.Cells("LineColor").Formula = StringToFormula(LineColor)
 
         ' These locks stop the mark from being moved, resized, selected, text-edited or deleted
