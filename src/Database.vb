@@ -52,6 +52,7 @@ Module Database
         End With
         rs.Close()
 ErrEvent:
+        If rs.State = ADODB.ObjectStateEnum.adStateOpen Then rs.Close()
     End Sub
 
     ''' <summary>
@@ -94,6 +95,7 @@ ErrEvent:
         End With
         rs.Close()
 ErrEvent:
+        If rs.State = ADODB.ObjectStateEnum.adStateOpen Then rs.Close()
     End Sub
 
     Public Sub LoadPlayersBJ(ByVal TeamID As Integer, ByVal Shape As Microsoft.Office.Interop.Visio.Shape)
@@ -123,6 +125,7 @@ ErrEvent:
         End With
         rs.Close()
 ErrEvent:
+        If rs.State = ADODB.ObjectStateEnum.adStateOpen Then rs.Close()
     End Sub
 
     ''' <summary>
@@ -161,6 +164,7 @@ ErrEvent:
         End With
         rs.Close()
 ErrEvent:
+        If rs.State = ADODB.ObjectStateEnum.adStateOpen Then rs.Close()
     End Sub
 
     Public Sub LoadPlayersBE(ByVal TeamID As Integer, ByVal Shape As Microsoft.Office.Interop.Visio.Shape)
@@ -194,6 +198,7 @@ ErrEvent:
         End With
         rs.Close()
 ErrEvent:
+        If rs.State = ADODB.ObjectStateEnum.adStateOpen Then rs.Close()
     End Sub
 
     Public Sub SavePlayersInFloor(ByVal TeamID As Integer, ByVal PlayerID As Integer)
@@ -210,6 +215,7 @@ ErrEvent:
         cncom.ExecuteNonQuery()
         cn.Close()
 ErrEvent:
+        If cn IsNot Nothing Then cn.Close()
     End Sub
     Public Sub SaveStartingPlayers(ByVal TeamID As Integer, ByVal PlayerID As Integer)
         On Error GoTo ErrEvent
@@ -220,6 +226,7 @@ ErrEvent:
         cncom.ExecuteNonQuery()
         cn.Close()
 ErrEvent:
+        If cn IsNot Nothing Then cn.Close()
     End Sub
 
     Public Sub DeletePlayersInFloor(ByVal TeamID As Integer)
@@ -232,6 +239,7 @@ ErrEvent:
         cncom.ExecuteNonQuery()
         cn.Close()
 ErrEvent:
+        If cn IsNot Nothing Then cn.Close()
     End Sub
     Public Sub DeleteStartingPlayers(ByVal TeamID As Integer)
         On Error GoTo ErrEvent
@@ -243,6 +251,7 @@ ErrEvent:
         cncom.ExecuteNonQuery()
         cn.Close()
 ErrEvent:
+        If cn IsNot Nothing Then cn.Close()
     End Sub
 
     Public Sub AddTeamPlayer(ByVal TeamID As Integer, ByVal PlayerID As Integer)
@@ -254,6 +263,7 @@ ErrEvent:
         cncom.ExecuteNonQuery()
         cn.Close()
 ErrEvent:
+        If cn IsNot Nothing Then cn.Close()
     End Sub
 
     Public Sub EditTeamPlayer(ByVal Team_ID As Integer, ByVal Player_ID As Integer)
@@ -267,6 +277,7 @@ ErrEvent:
         cncom.ExecuteNonQuery()
         cn.Close()
 ErrEvent:
+        If cn IsNot Nothing Then cn.Close()
     End Sub
 
     'This function saves new team to database
@@ -285,6 +296,7 @@ ErrEvent:
         cncom.ExecuteNonQuery()
         cn.Close()
 ErrEvent:
+        If cn IsNot Nothing Then cn.Close()
     End Sub
 
     'This function save edited team to database
@@ -300,6 +312,7 @@ ErrEvent:
         cncom.ExecuteNonQuery()
         cn.Close()
 ErrEvent:
+        If cn IsNot Nothing Then cn.Close()
     End Sub
 
     'This function deletes team from database
@@ -313,6 +326,7 @@ ErrEvent:
         cncom.ExecuteNonQuery()
         cn.Close()
 ErrEvent:
+        If cn IsNot Nothing Then cn.Close()
     End Sub
 
     'This function saves new player to database
@@ -329,6 +343,7 @@ ErrEvent:
         cncom.ExecuteNonQuery()
         cn.Close()
 ErrEvent:
+        If cn IsNot Nothing Then cn.Close()
     End Sub
 
     'This function save edited player to database
@@ -343,6 +358,7 @@ ErrEvent:
         cncom.ExecuteNonQuery()
         cn.Close()
 ErrEvent:
+        If cn IsNot Nothing Then cn.Close()
     End Sub
 
     'This function deletes player from database
@@ -355,6 +371,7 @@ ErrEvent:
         cncom.ExecuteNonQuery()
         cn.Close()
 ErrEvent:
+        If cn IsNot Nothing Then cn.Close()
     End Sub
 
     'This function saves new Timer to database
@@ -368,6 +385,7 @@ ErrEvent:
         cncom.ExecuteNonQuery()
         cn.Close()
 ErrEvent:
+        If cn IsNot Nothing Then cn.Close()
     End Sub
 
     'This function saves edited Timer to database
@@ -381,6 +399,7 @@ ErrEvent:
         cncom.ExecuteNonQuery()
         cn.Close()
 ErrEvent:
+        If cn IsNot Nothing Then cn.Close()
     End Sub
 
     'This function deletes Timer from database
@@ -393,6 +412,7 @@ ErrEvent:
         cncom.ExecuteNonQuery()
         cn.Close()
 ErrEvent:
+        If cn IsNot Nothing Then cn.Close()
     End Sub
 
     'This function saves new Scorer to database
@@ -406,6 +426,7 @@ ErrEvent:
         cncom.ExecuteNonQuery()
         cn.Close()
 ErrEvent:
+        If cn IsNot Nothing Then cn.Close()
     End Sub
 
     'This function saves edited Scorer to database
@@ -419,6 +440,7 @@ ErrEvent:
         cncom.ExecuteNonQuery()
         cn.Close()
 ErrEvent:
+        If cn IsNot Nothing Then cn.Close()
     End Sub
 
     'This function deletes Scorer from database
@@ -431,6 +453,7 @@ ErrEvent:
         cncom.ExecuteNonQuery()
         cn.Close()
 ErrEvent:
+        If cn IsNot Nothing Then cn.Close()
     End Sub
     'This function saves new ShotClock to database
     Public Sub AddShotClock(ByVal ShotClock_Name As String)
@@ -443,6 +466,7 @@ ErrEvent:
         cncom.ExecuteNonQuery()
         cn.Close()
 ErrEvent:
+        If cn IsNot Nothing Then cn.Close()
     End Sub
 
     'This function saves edited ShotClock to database
@@ -456,6 +480,7 @@ ErrEvent:
         cncom.ExecuteNonQuery()
         cn.Close()
 ErrEvent:
+        If cn IsNot Nothing Then cn.Close()
     End Sub
 
     'This function deletes ShotClock from database
@@ -468,6 +493,7 @@ ErrEvent:
         cncom.ExecuteNonQuery()
         cn.Close()
 ErrEvent:
+        If cn IsNot Nothing Then cn.Close()
     End Sub
 
     'This function saves new Site to database
@@ -481,6 +507,7 @@ ErrEvent:
         cncom.ExecuteNonQuery()
         cn.Close()
 ErrEvent:
+        If cn IsNot Nothing Then cn.Close()
     End Sub
 
     'This function saves edited Site to database
@@ -494,6 +521,7 @@ ErrEvent:
         cncom.ExecuteNonQuery()
         cn.Close()
 ErrEvent:
+        If cn IsNot Nothing Then cn.Close()
     End Sub
 
     'This function deletes Site from database
@@ -506,6 +534,7 @@ ErrEvent:
         cncom.ExecuteNonQuery()
         cn.Close()
 ErrEvent:
+        If cn IsNot Nothing Then cn.Close()
     End Sub
 
     'This function checks if Team exists
@@ -710,6 +739,7 @@ ErrEvent:
         cncom.ExecuteNonQuery()
         cn.Close()
 ErrEvent:
+        If cn IsNot Nothing Then cn.Close()
     End Sub
 
     'This function saves edited Conference to database
@@ -723,6 +753,7 @@ ErrEvent:
         cncom.ExecuteNonQuery()
         cn.Close()
 ErrEvent:
+        If cn IsNot Nothing Then cn.Close()
     End Sub
 
     'This function deletes Conference from database
@@ -735,6 +766,7 @@ ErrEvent:
         cncom.ExecuteNonQuery()
         cn.Close()
 ErrEvent:
+        If cn IsNot Nothing Then cn.Close()
     End Sub
 #End Region
 
@@ -749,6 +781,7 @@ ErrEvent:
         cncom.ExecuteNonQuery()
         cn.Close()
 ErrEvent:
+        If cn IsNot Nothing Then cn.Close()
     End Sub
 
     'This function saves edited Umpire to database
@@ -762,6 +795,7 @@ ErrEvent:
         cncom.ExecuteNonQuery()
         cn.Close()
 ErrEvent:
+        If cn IsNot Nothing Then cn.Close()
     End Sub
 
     'This function deletes Umpire from database
@@ -774,6 +808,7 @@ ErrEvent:
         cncom.ExecuteNonQuery()
         cn.Close()
 ErrEvent:
+        If cn IsNot Nothing Then cn.Close()
     End Sub
 
 #Region "2nd Umpire Option"
@@ -788,6 +823,7 @@ ErrEvent:
         cncom.ExecuteNonQuery()
         cn.Close()
 ErrEvent:
+        If cn IsNot Nothing Then cn.Close()
     End Sub
 
     'This function saves edited Secondary to database
@@ -801,6 +837,7 @@ ErrEvent:
         cncom.ExecuteNonQuery()
         cn.Close()
 ErrEvent:
+        If cn IsNot Nothing Then cn.Close()
     End Sub
 
     'This function deletes Secondary from database
@@ -813,6 +850,7 @@ ErrEvent:
         cncom.ExecuteNonQuery()
         cn.Close()
 ErrEvent:
+        If cn IsNot Nothing Then cn.Close()
     End Sub
 
     'This section contain subs and functions, which are very
@@ -838,6 +876,7 @@ ErrEvent:
         cncom.ExecuteNonQuery()
         cn.Close()
 ErrEvent:
+        If cn IsNot Nothing Then cn.Close()
     End Sub
 
     'This function saves edited Secondary Umpire to database
@@ -851,6 +890,7 @@ ErrEvent:
         cncom.ExecuteNonQuery()
         cn.Close()
 ErrEvent:
+        If cn IsNot Nothing Then cn.Close()
     End Sub
 
     'This function deletes Secondary Umpire from database
@@ -863,6 +903,7 @@ ErrEvent:
         cncom.ExecuteNonQuery()
         cn.Close()
 ErrEvent:
+        If cn IsNot Nothing Then cn.Close()
     End Sub
 
     'This function saves new AScorer to database
@@ -876,6 +917,7 @@ ErrEvent:
         cncom.ExecuteNonQuery()
         cn.Close()
 ErrEvent:
+        If cn IsNot Nothing Then cn.Close()
     End Sub
 
     'This function saves edited AScorer to database
@@ -889,6 +931,7 @@ ErrEvent:
         cncom.ExecuteNonQuery()
         cn.Close()
 ErrEvent:
+        If cn IsNot Nothing Then cn.Close()
     End Sub
 
     'This function deletes AScorer from database
@@ -901,6 +944,7 @@ ErrEvent:
         cncom.ExecuteNonQuery()
         cn.Close()
 ErrEvent:
+        If cn IsNot Nothing Then cn.Close()
     End Sub
 #End Region
 

@@ -12,6 +12,11 @@ Namespace ADODB
         adLockOptimistic = 3
     End Enum
 
+    Public Enum ObjectStateEnum
+        adStateClosed = 0
+        adStateOpen = 1
+    End Enum
+
     Public Class Recordset
         Private rows As DataTable
         Private position As Integer
@@ -49,6 +54,13 @@ Namespace ADODB
         Public Sub Close()
             rows = Nothing
         End Sub
+
+        ''' <summary>Open from Open until Close.</summary>
+        Public ReadOnly Property State As ObjectStateEnum
+            Get
+                Return If(rows Is Nothing, ObjectStateEnum.adStateClosed, ObjectStateEnum.adStateOpen)
+            End Get
+        End Property
 
         ''' <summary>The named column of the current row; there is none at EOF.</summary>
         Public ReadOnly Property Fields(Name As String) As Field
