@@ -150,23 +150,33 @@ Partial Public Class frmActionWindow
             ' False.
             isCanceled = True
             objfrmJumpBall.ShowDialog()
+            objfrmJumpBall.Dispose()
             If isCanceled = True Then
                 Exit Sub
             End If
         Else
+            objfrmJumpBall.Dispose()
             Exit Sub
         End If
 
         'Get Jump Ball
         Dim undoStart As Integer
+        Dim undoOpen As Boolean = False
         ' Both team pages are changed in one scope, so a single undo removes the jump ball from
         ' both pages.
         undoStart = visioApplication.BeginUndoScope("JumpBall")
+        undoOpen = True
         CreateJumpBallA(JumpTime.Min, JumpTime.Sec, JumpTime.TipString, JumpTime.Direction)
         CreateJumpBallB(JumpTime.Min, JumpTime.Sec, JumpTime.TipString, JumpTime.Direction)
+        undoOpen = False
         visioApplication.EndUndoScope(undoStart, True)
         Exit Sub
 errHandle:
+        objfrmJumpBall.Dispose()
+        If undoOpen Then
+            visioApplication.EndUndoScope(undoStart, False)
+        End If
+        MsgBox(Err.Description, MsgBoxStyle.Critical, "間違い")
     End Sub
 
     ''' <summary>
