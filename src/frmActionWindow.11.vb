@@ -47,6 +47,7 @@ Partial Public Class frmActionWindow
             Timeout.TeamID = TeamBID
         End If
         Timeout.ShowDialog()
+        Timeout.Dispose()
         If isCanceled Then Exit Sub
         ' Groups the cell and shape edits below into one undo step on the drawing.
         Undo = visioApplication.BeginUndoScope("FullTimeout")
