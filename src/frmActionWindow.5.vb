@@ -242,6 +242,7 @@ Partial Public Class frmActionWindow
         Exit Sub
 
 Err_Handler:
+        If undoScopeID2 <> 0 Then visioApplication.EndUndoScope(undoScopeID2, False)
         MsgBox("Please select player in the list first before clicking this button!", MsgBoxStyle.Critical, "Alert")
 
     End Sub
@@ -329,6 +330,7 @@ Err_Handler:
         Exit Sub
 
 Err_Handler:
+        If undoScopeID2 <> 0 Then visioApplication.EndUndoScope(undoScopeID2, False)
         MsgBox("Please select player in the list first before clicking this button!", MsgBoxStyle.Critical, "Alert")
 
     End Sub
