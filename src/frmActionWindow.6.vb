@@ -68,7 +68,12 @@ Partial Public Class frmActionWindow
         Exit Sub
 
 Error_Handler:
-        MsgBox("Please select player in the list first before clicking this button!", MsgBoxStyle.Critical, "Alert")
+        If vCurUndoScope <> 0 Then visioApplication.EndUndoScope(vCurUndoScope, False)
+        If isSelected = False Then
+            MsgBox("Please select player in the list first before clicking this button!", MsgBoxStyle.Critical, "Alert")
+        Else
+            MsgBox(Err.Description, MsgBoxStyle.Critical, "Alert")
+        End If
     End Sub
 
     Public Function DropShape(ByVal pinX As Double, ByVal pinY As Double, ByVal MasterName As String) As Visio.Shape
