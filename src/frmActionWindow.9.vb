@@ -100,12 +100,15 @@ Partial Public Class frmActionWindow
         End With
 
 
+        FoulForm.Dispose()
         ' True commits the scope, so all the changes stay as one undo step.
         visioApplication.EndUndoScope(undoScopeID, True)
         Exit Sub
 
 
 NoPlayerSelected:
+        If undoScopeID <> 0 Then visioApplication.EndUndoScope(undoScopeID, False)
+        FoulForm.Dispose()
         MsgBox("Please select player in the list first before clicking this button!", MsgBoxStyle.Critical, "Alert")
 
     End Sub
