@@ -391,7 +391,12 @@ Partial Public Class frmActionWindowJ
         Exit Sub
 
 ERRH:
-        MsgBox("最初にリスト内の選手を選択して、このボタンをクリックしてください！", MsgBoxStyle.Critical, "間違い")
+        If m <> 0 Then visioApplication.EndUndoScope(m, False)
+        If found Then
+            MsgBox(Err.Description, MsgBoxStyle.Critical, "間違い")
+        Else
+            MsgBox("最初にリスト内の選手を選択して、このボタンをクリックしてください！", MsgBoxStyle.Critical, "間違い")
+        End If
 
     End Sub
 
