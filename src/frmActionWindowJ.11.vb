@@ -83,6 +83,9 @@ Partial Public Class frmActionWindowJ
 
         CndFreeThrowDrop = False
 
+        frmfreethrow.Dispose()
+        dlgPoints.Dispose()
+
     End Sub
 
     ''' <summary>
