@@ -102,11 +102,13 @@ Partial Public Class frmActionWindowJ
 
     Public Sub AddPlayer()
         ' ShowDialog is modal, so AddPlayer does not return until the player form is closed.
-        With New frmPlayersJ
-            .LoadCnd = 0
-            .ClickNew()
-            .ShowDialog()
-        End With
+        Using dlg As New frmPlayersJ
+            With dlg
+                .LoadCnd = 0
+                .ClickNew()
+                .ShowDialog()
+            End With
+        End Using
     End Sub
     Public Function TabSelected() As Integer
         ' This returns -1 when no tab is selected.
