@@ -155,5 +155,6 @@ Partial Public Class frmActionWindowJ
 
             visioApplication.EndUndoScope(oUndoScope, True)
         End If
+        ToForm.Dispose()
     End Sub
 End Class
