@@ -175,6 +175,8 @@ ErrTrap:
         Dim Amount As Integer = 0
         Dim PlayerFound As Boolean = False
         Dim pointLine As Visio.Shape
+        Dim undoScopeID As Integer
+        Dim undoScopeOpen As Boolean = False
 
         pointLine = visioApplication.ActiveDocument.Pages.Item(1).Shapes.Item("Score Sheet")
         ' A failed "Score Sheet" lookup just above is not caught by this trap.
@@ -185,10 +187,9 @@ ErrTrap:
             isCanceled = True
             PointTime.ShowDialog()
             If isCanceled <> True Then
-                Dim undoScopeID As Integer
-
                 ' Everything up to EndUndoScope is recorded as one undo entry named "2Points".
                 undoScopeID = visioApplication.BeginUndoScope("2Points")
+                undoScopeOpen = True
 
                 'do undoable actions
                 Select Case TabSelected()
@@ -220,11 +221,13 @@ ErrTrap:
                         LViewPlayersB.Focus()
                 End Select
 
+                undoScopeOpen = False
                 visioApplication.EndUndoScope(undoScopeID, True)
             End If
         End If
         Exit Sub
 Errtrap:
+        If undoScopeOpen Then visioApplication.EndUndoScope(undoScopeID, False)
         MsgBox("最初にリスト内の選手を選択して、このボタンをクリックしてください！", MsgBoxStyle.Critical, "間違い")
     End Sub
 
