@@ -323,6 +323,9 @@ Err_Handler:
 
         Exit Sub
 Err_Handler:
+        If UndoItem <> 0 Then
+            visioApplication.EndUndoScope(UndoItem, False)
+        End If
         MsgBox("最初にリスト内の選手を選択して、このボタンをクリックしてください！", MsgBoxStyle.Critical, "間違い")
     End Sub
 
