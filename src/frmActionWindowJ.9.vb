@@ -78,9 +78,12 @@ Partial Public Class frmActionWindowJ
             LViewPlayersB.Focus()
         End If
         visioApplication.EndUndoScope(visUndoScope, True)
+        frmFreeThrowJ1.Dispose()
         Exit Sub
 
 ErrorHandler:
+        If visUndoScope <> 0 Then visioApplication.EndUndoScope(visUndoScope, False)
+        frmFreeThrowJ1.Dispose()
         MsgBox("最初にリスト内の選手を選択して、このボタンをクリックしてください！", MsgBoxStyle.Critical, "間違い")
     End Sub
 
