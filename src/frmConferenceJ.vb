@@ -122,6 +122,7 @@ Public Class frmConferenceJ
         ' treating it as cancelled.
         isCanceled = True
         x.ShowDialog()
+        x.Dispose()
         If Not isCanceled Then
             ConferenceID = ConferenceInfo.ConferenceID
             txtConference.Text = ConferenceInfo.ConferenceName
@@ -142,6 +143,7 @@ Public Class frmConferenceJ
         x.cmdDelete.Visible = True
         x.cmdOk.Visible = False
         x.ShowDialog()
+        x.Dispose()
         If Not isCanceled Then
             ConferenceID = ConferenceInfo.ConferenceID
             txtConference.Text = ConferenceInfo.ConferenceName
