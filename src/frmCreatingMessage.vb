@@ -17,7 +17,8 @@ Public Class frmCreatingMessage
         Dim ShapeHeader As Visio.Shape = Nothing
 
         ' Any failure below jumps to L0 and shows Err.Description, including a shape name missing
-        ' from Shapes(...). EndUndoScope and Close run only on the success path.
+        ' from Shapes(...). On failure the undo scope is ended without committing, so its changes
+        ' are rolled back, and the form is closed.
         On Error GoTo L0
 
         lblMessage.Text = Str
@@ -88,6 +89,8 @@ Public Class frmCreatingMessage
 L0:
 
         MsgBox(Err.Description)
+        visioApplication.EndUndoScope(ScopeID, False)
+        Me.Close()
     End Sub
     ''' <summary>
     ''' Copies the game header from the main sheet to Team A's sheet. GetMainInfoB differs only in
@@ -236,7 +239,7 @@ L0:
                 If Not FormulaToString(NoShape.Cells("User.Foul3").Formula) = "" Then PlayerNo.Cells("User.Foul3").Formula = NoShape.Cells("User.Foul3").Formula
                 If Not FormulaToString(NoShape.Cells("User.Foul4").Formula) = "" Then PlayerNo.Cells("User.Foul4").Formula = NoShape.Cells("User.Foul4").Formula
                 If Not FormulaToString(NoShape.Cells("User.Foul5").Formula) = "" Then PlayerNo.Cells("User.Foul5").Formula = NoShape.Cells("User.Foul5").Formula
-                If NoShape.Cells("User.Fouls").Formula > 0 Then PlayerNo.Cells("User.TotalFoul").Formula = NoShape.Cells("User.Fouls").Formula
+                If NoShape.Cells("User.Fouls").ResultIU > 0 Then PlayerNo.Cells("User.TotalFoul").Formula = NoShape.Cells("User.Fouls").Formula
                 If NoShape.Cells("User.2Points").ResultIU > 0 Then PlayerNo.Cells("User.1stTotal2P").Formula = NoShape.Cells("User.2Points").Formula
                 If NoShape.Cells("User.3Points").ResultIU > 0 Then PlayerNo.Cells("User.1stTotal3P").Formula = NoShape.Cells("User.3Points").Formula
                 If NoShape.Cells("User.FT").ResultIU > 0 Then PlayerNo.Cells("User.1stTotalFT").Formula = NoShape.Cells("User.FT").Formula
@@ -364,7 +367,7 @@ L0:
                 If Not FormulaToString(NoShape.Cells("User.Foul3").Formula) = "" Then PlayerNo.Cells("User.Foul3").Formula = NoShape.Cells("User.Foul3").Formula
                 If Not FormulaToString(NoShape.Cells("User.Foul4").Formula) = "" Then PlayerNo.Cells("User.Foul4").Formula = NoShape.Cells("User.Foul4").Formula
                 If Not FormulaToString(NoShape.Cells("User.Foul5").Formula) = "" Then PlayerNo.Cells("User.Foul5").Formula = NoShape.Cells("User.Foul5").Formula
-                If NoShape.Cells("User.Fouls").Formula > 0 Then PlayerNo.Cells("User.TotalFoul").Formula = NoShape.Cells("User.Fouls").Formula
+                If NoShape.Cells("User.Fouls").ResultIU > 0 Then PlayerNo.Cells("User.TotalFoul").Formula = NoShape.Cells("User.Fouls").Formula
                 If NoShape.Cells("User.2Points").ResultIU > 0 Then PlayerNo.Cells("User.1stTotal2P").Formula = NoShape.Cells("User.2Points").Formula
                 If NoShape.Cells("User.3Points").ResultIU > 0 Then PlayerNo.Cells("User.1stTotal3P").Formula = NoShape.Cells("User.3Points").Formula
                 If NoShape.Cells("User.FT").ResultIU > 0 Then PlayerNo.Cells("User.1stTotalFT").Formula = NoShape.Cells("User.FT").Formula
