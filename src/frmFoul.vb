@@ -33,6 +33,8 @@ Public Class frmFoul
             If UDsec.Value > SecondVal Then
                 UDsec.Value = SecondVal
             End If
+        Else
+            UDsec.Maximum = 59
         End If
     End Sub
     Private Sub UDsec_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UDsec.LostFocus
