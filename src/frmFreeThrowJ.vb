@@ -140,6 +140,8 @@ Public Class frmFreeThrowJ
             If UDsec.Value > SecondVal Then
                 UDsec.Value = SecondVal
             End If
+        Else
+            UDsec.Maximum = 59
         End If
     End Sub
 End Class
