@@ -16,6 +16,8 @@ Public Class frmJumpBall
             If UDsec.Value > SecondVal Then
                 UDsec.Value = SecondVal
             End If
+        Else
+            UDsec.Maximum = 59
         End If
     End Sub
 
