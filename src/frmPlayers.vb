@@ -100,6 +100,9 @@ Public Class frmPlayers
             ElseIf isJerseyExist = True Then
                 MsgBox("Jersey no. of the entered player is already used by another player present in the team. " & vbCr & "Please change or edit the no. of player first to continue.", MsgBoxStyle.Exclamation, "Alert")
                 txtJersey.Focus()
+            ElseIf isPlayerExist = True Then
+                MsgBox("Cannot add this player because player name entered is already present in the record!", MsgBoxStyle.Exclamation, "Alert")
+                txtPlayer.Focus()
             End If
         ElseIf sw = 2 Then
             ' Excludes the player being edited, so keeping their own name is not treated as a
