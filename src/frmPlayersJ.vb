@@ -232,7 +232,7 @@ Public Class frmPlayersJ
         ClickDelete()
     End Sub
     Sub ClickDelete()
-        Dim sform As New frmSearchPlayer
+        Dim sform As New frmSearchPlayerJ
         Dim answer As Integer
         isCanceled = True
         sform.ShowDialog()
