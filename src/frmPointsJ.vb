@@ -61,6 +61,8 @@ Public Class frmPointsJ
             If UDsec.Value > SecondVal Then
                 UDsec.Value = SecondVal
             End If
+        Else
+            UDsec.Maximum = 59
         End If
     End Sub
 End Class
