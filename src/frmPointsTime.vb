@@ -52,6 +52,8 @@ Public Class frmPointsTime
         If UDmin.Value >= Common.MinuteVal Then
             UDmin.Maximum = Common.MinuteVal
             If UDsec.Value > Common.SecondVal Then UDsec.Value = Common.SecondVal
+        Else
+            UDsec.Maximum = 59
         End If
     End Sub
 
