@@ -46,6 +46,8 @@ Public Class frmPointsTimeE
         If UDmin.Value >= MinuteVal Then
             UDmin.Maximum = MinuteVal
             If UDsec.Value > SecondVal Then UDsec.Value = SecondVal
+        Else
+            UDsec.Maximum = 59
         End If
     End Sub
 
