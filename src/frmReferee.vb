@@ -97,6 +97,7 @@
         ' Preset so a search dialog closed without a pick counts as canceled.
         isCanceled = True
         ftm.ShowDialog()
+        ftm.Dispose()
         If Not isCanceled Then
             UmpireID = UmpireInfo.UmpireID
             txtUmpire.Text = UmpireInfo.UmpireName
@@ -122,6 +123,7 @@
         ftm.cmdDelete.Visible = True
         ftm.cmdOk.Visible = False
         ftm.ShowDialog()
+        ftm.Dispose()
         If Not isCanceled Then
             UmpireID = UmpireInfo.UmpireID
             txtUmpire.Text = UmpireInfo.UmpireName
