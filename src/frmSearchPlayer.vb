@@ -18,11 +18,18 @@ Public Class frmSearchPlayer
     Private Sub ToolStripTextBox1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripTextBox1.TextChanged
         Dim sStr As String
         sStr = CType(sender, ToolStripTextBox).Text.TrimStart
+        ' Wildcard and bracket characters are wrapped in brackets so the filter matches them literally.
+        sStr = System.Text.RegularExpressions.Regex.Replace(sStr, "[\[\]*%]", "[$0]")
         sStr = Replace(sStr, "'", "''")
         If sStr IsNot String.Empty Then
             ' Non-numeric text makes Val return 0, so players numbered 0 also match. An emptied
-            ' box keeps the previous filter.
-            QryTeamPlayersBindingSource.Filter = "Player_Name like '" & sStr & "%' OR Player_No = " & CInt(Val(sStr)) & " OR Team_Name Like '" & sStr & "%'"
+            ' box lists every player. A number too large for a jersey leaves the number out.
+            Dim sNoClause As String = ""
+            Try
+                sNoClause = " OR Player_No = " & CInt(Val(sStr))
+            Catch ex As OverflowException
+            End Try
+            QryTeamPlayersBindingSource.Filter = "Player_Name like '" & sStr & "%'" & sNoClause & " OR Team_Name Like '" & sStr & "%'"
         End If
 
     End Sub
