@@ -25,13 +25,20 @@ Public Class frmSearchPlayerJ
 
     Private Sub ToolStripTextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripTextBox1.TextChanged
         Dim WherePhrase As String = CType(sender, ToolStripTextBox).Text.TrimStart
+        ' Wildcard and bracket characters are wrapped in brackets so the filter matches them literally.
+        WherePhrase = System.Text.RegularExpressions.Regex.Replace(WherePhrase, "[\[\]*%]", "[$0]")
         ' Doubling quotes keeps a name such as O'Neil inside the filter's string literal.
         WherePhrase = Replace(WherePhrase, "'", "''")
         If WherePhrase IsNot String.Empty Then
             ' Val turns non-numeric text into 0, so "Sato" also matches jersey number 0; "12a"
-            ' gives 12.
+            ' gives 12. A number too large for a jersey leaves the number out.
+            Dim NoPhrase As String = ""
+            Try
+                NoPhrase = " OR Player_No = " & CInt(Val(WherePhrase))
+            Catch ex As OverflowException
+            End Try
             Me.QryTeamPlayersBindingSource.Filter = _
-                "Player_Name like '" & WherePhrase & "%' OR Player_No = " & CInt(Val(WherePhrase)) & " OR Team_Name Like '" & WherePhrase & "%'"
+                "Player_Name like '" & WherePhrase & "%'" & NoPhrase & " OR Team_Name Like '" & WherePhrase & "%'"
         End If
     End Sub
 
