@@ -20,7 +20,7 @@ Public Class frmSelectPlayerInLine
 
     Private Sub cmdOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOk.Click
         ' ListBox2 shares ListBox1's binding source, so its text is the selected player's number.
-        PlayerInfo.PlayerNo = CInt(ListBox2.Text)
+        If ListBox2.Text <> "" Then PlayerInfo.PlayerNo = CInt(ListBox2.Text) Else PlayerInfo.PlayerNo = -1
         PlayerInfo.PlayerName = ListBox1.Text
 
         Me.Close()
