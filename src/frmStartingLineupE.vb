@@ -228,6 +228,7 @@ Public Class frmStartingLineupE
         Exit Function
 Bula:
         MsgBox(Err.Description)
+        If rs.State = ObjectStateEnum.adStateOpen Then rs.Close()
 
     End Function
     Public Sub LoadStartingPlayers()
@@ -272,6 +273,7 @@ Bula:
         Exit Sub
 Bula:
         MsgBox(Err.Description)
+        If rs.State = ObjectStateEnum.adStateOpen Then rs.Close()
 
     End Sub
     Public Sub New()
