@@ -228,6 +228,7 @@ Public Class frmStartingLineupJ
         Exit Function
 Err_Table:
         MsgBox(Err.Description)
+        rs.Close()
     End Function
 
     Public Sub LoadStartingPlayers()
@@ -266,6 +267,7 @@ Err_Table:
         Exit Sub
 Err_Table:
         MsgBox(Err.Description)
+        rs.Close()
     End Sub
     Public Sub New()
 
