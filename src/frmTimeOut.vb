@@ -10,6 +10,8 @@ Public Class frmTimeOut
         If UDmin.Value >= MinuteVal Then
             UDmin.Maximum = MinuteVal
             If UDsec.Value > SecondVal Then UDsec.Value = SecondVal
+        Else
+            UDsec.Maximum = 59
         End If
     End Sub
 
