@@ -91,6 +91,7 @@ Public Class frmUmpire
         ' Preset to True so nothing loads unless the search window clears it.
         isCanceled = True
         frmSrcUmp.ShowDialog()
+        frmSrcUmp.Dispose()
 
         If Not isCanceled Then
             UmpireID = UmpireInfo.UmpireID
@@ -123,6 +124,7 @@ Public Class frmUmpire
         frmSrcUmp.cmdOk.Visible = False
 
         frmSrcUmp.ShowDialog()
+        frmSrcUmp.Dispose()
 
         If Not isCanceled Then
             UmpireID = UmpireInfo.UmpireID
