@@ -124,7 +124,9 @@ Partial Public Class frmActionWindowJ
             PlayerSheet = VisioApplication.ActiveDocument.Pages(1).Shapes.Item("Sheet." + CStr(PageIDShapeSheet + i))
             TeamSheet = VisioApplication.ActiveDocument.Pages(2).Shapes.Item("Sheet." + CStr(PageIDTeamSheet + i))
 
-            If PlayerSheet.Cells("User.PlayerNo").ResultIU = Pno Then
+            Dim IsMatch As Boolean = False
+            IsMatch = (PlayerSheet.Cells("User.PlayerNo").ResultIU = Pno)
+            If IsMatch Then
 
                 'Get the total score for each player
                 PlayerSheet.Cells("User.TotalPoints").Formula = PlayerSheet.Cells("User.TotalPoints").ResultIU + Points
@@ -207,7 +209,9 @@ Partial Public Class frmActionWindowJ
             PlayerSheet = VisioApplication.ActiveDocument.Pages(1).Shapes.Item("Sheet." + CStr(PageIDShapeSheet + i))
             TeamSheet = VisioApplication.ActiveDocument.Pages(3).Shapes.Item("Sheet." + CStr(PageIDTeamSheet + i))
 
-            If PlayerSheet.Cells("User.PlayerNo").ResultIU = Pno Then
+            Dim IsMatch As Boolean = False
+            IsMatch = (PlayerSheet.Cells("User.PlayerNo").ResultIU = Pno)
+            If IsMatch Then
 
                 'Get the total score for each player
                 PlayerSheet.Cells("User.TotalPoints").Formula = PlayerSheet.Cells("User.TotalPoints").ResultIU + Points
@@ -311,7 +315,9 @@ Partial Public Class frmActionWindowJ
             ' and its fouls go in Sheet.788 to Sheet.792.
             SheetAPlayerFoul = PageIDSheetA + 36 + i4
 
-            If SheetA.Cells("User.PlayerNo").ResultIU = Pno Then
+            Dim IsMatch As Boolean = False
+            IsMatch = (SheetA.Cells("User.PlayerNo").ResultIU = Pno)
+            If IsMatch Then
                 FoulCount = SheetA.Cells("User.Fouls").ResultIU
                 If FoulCount < 5 Then
                     ' FoulCount is the number of fouls already recorded, so the next foul goes in

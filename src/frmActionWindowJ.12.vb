@@ -38,7 +38,9 @@ Partial Public Class frmActionWindowJ
             shapeNumber = FoulShapeNumber + 36 + C
             ' Only the first row holding this player number is used. If no row matches, nothing is
             ' written.
-            If (CInt(pShape.Cells("User.PlayerNo").ResultIU) = Pno) Then
+            Dim IsMatch As Boolean = False
+            IsMatch = (CInt(pShape.Cells("User.PlayerNo").ResultIU) = Pno)
+            If IsMatch Then
                 Fouls = pShape.Cells("User.Fouls").ResultIU
                 ' A player already at five fouls gets no box written, but the search still stops
                 ' at this row.
