@@ -63,6 +63,8 @@ Public Class frmTimeoutJ
             If UDsec.Value > SecondVal Then
                 UDsec.Value = SecondVal
             End If
+        Else
+            UDsec.Maximum = 59
         End If
 
     End Sub
