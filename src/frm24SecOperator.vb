@@ -47,6 +47,7 @@ Public Class frm24SecOperator
         ' selection and ShotClockInfo is read.
         isCanceled = True
         f.ShowDialog()
+        f.Dispose()
         If isCanceled = False Then
             Me.ShotClockID = ShotClockInfo.ShotClockID
             txtShotClock.Text = ShotClockInfo.ShotClockName
@@ -133,6 +134,7 @@ Public Class frm24SecOperator
         f.cmdDelete.Visible = True
         f.cmdOk.Visible = False
         f.ShowDialog()
+        f.Dispose()
         If isCanceled = False Then
             Me.ShotClockID = ShotClockInfo.ShotClockID
             Me.txtShotClock.Text = ShotClockInfo.ShotClockName

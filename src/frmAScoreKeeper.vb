@@ -98,6 +98,7 @@ Imports Microsoft.VisualBasic
         ' Set before the search dialog, so nothing is loaded unless that dialog clears it.
         isCanceled = True
         frmSearch.ShowDialog()
+        frmSearch.Dispose()
         If isCanceled = False Then
             AScorerID = AScorerInfo.AScorerID
             txtScorer.Text = AScorerInfo.AScorerName
@@ -127,6 +128,7 @@ Imports Microsoft.VisualBasic
         frmSearch.cmdOk.Visible = False
 
         frmSearch.ShowDialog()
+        frmSearch.Dispose()
         If isCanceled = False Then
 
             AScorerID = AScorerInfo.AScorerID

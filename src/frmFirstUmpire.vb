@@ -83,6 +83,7 @@ Public Class frmFirstUmpire
         Dim fUmpire As New frmSearchSecondary
         isCanceled = True
         fUmpire.ShowDialog()
+        fUmpire.Dispose()
         If Not isCanceled Then
             SecondaryID = SecondaryInfo.SecondaryID
             txtUmpire.Text = SecondaryInfo.SecondaryName
@@ -115,6 +116,7 @@ Public Class frmFirstUmpire
         fUmpire.cmdDelete.Visible = True
         fUmpire.cmdOk.Visible = False
         fUmpire.ShowDialog()
+        fUmpire.Dispose()
         If Not isCanceled Then
             SecondaryID = SecondaryInfo.SecondaryID
             txtUmpire.Text = SecondaryInfo.SecondaryName

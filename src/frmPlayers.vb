@@ -209,6 +209,7 @@ Public Class frmPlayers
         ' frmSearchPlayer has to clear this and fill PlayerInfo when a player is picked.
         isCanceled = True
         clsFrmSearchPlayer.ShowDialog()
+        clsFrmSearchPlayer.Dispose()
 
         If isCanceled = False Then
             PlayerId = PlayerInfo.PlayerID
@@ -234,6 +235,7 @@ Public Class frmPlayers
 
         isCanceled = True
         clsFrmSearchPlayer.ShowDialog()
+        clsFrmSearchPlayer.Dispose()
 
         If isCanceled = False Then
             PlayerId = PlayerInfo.PlayerID

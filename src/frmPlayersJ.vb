@@ -214,6 +214,7 @@ Public Class frmPlayersJ
         Dim sform As New frmSearchPlayerJ
         isCanceled = True
         sform.ShowDialog()
+        sform.Dispose()
         If Not isCanceled Then
             PlayerId = PlayerInfo.PlayerID
             TeamId = PlayerInfo.TeamID
@@ -236,6 +237,7 @@ Public Class frmPlayersJ
         Dim answer As Integer
         isCanceled = True
         sform.ShowDialog()
+        sform.Dispose()
         If Not isCanceled Then
             PlayerId = PlayerInfo.PlayerID
             TeamId = PlayerInfo.TeamID

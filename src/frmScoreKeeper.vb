@@ -83,6 +83,7 @@ Public Class frmScoreKeeper
         Dim frmSearchScorerJ As New frmSearchScorerJ
         isCanceled = True
         frmSearchScorerJ.ShowDialog()
+        frmSearchScorerJ.Dispose()
         If isCanceled = False Then
             ScorerID = ScorerInfo.ScorerID
             txtScorer.Text = ScorerInfo.ScorerName
@@ -113,6 +114,7 @@ Public Class frmScoreKeeper
         frmSearchScorer.cmdDelete.Visible = True
         frmSearchScorer.cmdOk.Visible = False
         frmSearchScorer.ShowDialog()
+        frmSearchScorer.Dispose()
         If isCanceled = False Then
             ScorerID = ScorerInfo.ScorerID
             txtScorer.Text = ScorerInfo.ScorerName

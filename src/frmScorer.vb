@@ -92,6 +92,7 @@ Public Class frmScorer
         ' untouched; only a selection there sets it False.
         isCanceled = True
         frmSearchScorer.ShowDialog()
+        frmSearchScorer.Dispose()
         If isCanceled = False Then
             Me.ScorerID = ScorerInfo.ScorerID
             Me.txtScorer.Text = ScorerInfo.ScorerName
@@ -124,6 +125,7 @@ Public Class frmScorer
         frmSearchScorer.cmdDelete.Visible = True
         frmSearchScorer.cmdOk.Visible = False
         frmSearchScorer.ShowDialog()
+        frmSearchScorer.Dispose()
         If isCanceled = False Then
             Me.ScorerID = ScorerInfo.ScorerID
             Me.txtScorer.Text = ScorerInfo.ScorerName

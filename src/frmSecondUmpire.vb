@@ -111,6 +111,7 @@ Public Class frmSecondUmpire
         isCanceled = True
 
         frmSearchSecondary.ShowDialog()
+        frmSearchSecondary.Dispose()
 
         If Not isCanceled Then
             SecondaryID = SecondaryInfo.SecondaryID
@@ -148,6 +149,7 @@ Public Class frmSecondUmpire
         frmSearchSecondary.cmdOk.Visible = False
 
         frmSearchSecondary.ShowDialog()
+        frmSearchSecondary.Dispose()
 
         If Not isCanceled Then
             SecondaryID = SecondaryInfo.SecondaryID

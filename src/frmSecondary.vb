@@ -108,6 +108,7 @@ Public Class frmSecondary
         ' nothing changes.
         isCanceled = True
         frmSearch.ShowDialog()
+        frmSearch.Dispose()
 
         If isCanceled = False Then
             SecondaryID = SecondaryInfo.SecondaryID
@@ -137,6 +138,7 @@ Public Class frmSecondary
         frmSearch.cmdDelete.Visible = True
         frmSearch.cmdOk.Visible = False
         frmSearch.ShowDialog()
+        frmSearch.Dispose()
 
         If isCanceled = False Then
             SecondaryID = SecondaryInfo.SecondaryID

@@ -56,6 +56,7 @@ Public Class frmShotClock
         ' ShotClockInfo is ignored.
         isCanceled = True
         frmSearchShotClock.ShowDialog()
+        frmSearchShotClock.Dispose()
 
         If Not isCanceled Then
             ShotClockID = ShotClockInfo.ShotClockID
@@ -143,6 +144,7 @@ Public Class frmShotClock
         frmSearchShotClock.cmdDelete.Visible = True
         frmSearchShotClock.cmdOk.Visible = False
         frmSearchShotClock.ShowDialog()
+        frmSearchShotClock.Dispose()
         If Not isCanceled Then
             ShotClockID = ShotClockInfo.ShotClockID
             txtShotClock.Text = ShotClockInfo.ShotClockName

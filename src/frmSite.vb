@@ -83,6 +83,7 @@ Public Class frmSite
         Dim fSite As New frmSearchSite
         isCanceled = True
         fSite.ShowDialog()
+        fSite.Dispose()
         If Not isCanceled Then
             SiteID = SiteInfo.SiteID
             txtSite.Text = SiteInfo.SiteName
@@ -115,6 +116,7 @@ Public Class frmSite
         fSite.cmdDelete.Visible = True
         fSite.cmdOk.Visible = False
         fSite.ShowDialog()
+        fSite.Dispose()
         If Not isCanceled Then
             SiteID = SiteInfo.SiteID
             txtSite.Text = SiteInfo.SiteName

@@ -93,6 +93,7 @@ Public Class frmSiteJ
         Dim frmSearch As New frmSearchSiteJ
         isCanceled = True
         frmSearch.ShowDialog()
+        frmSearch.Dispose()
 
         If isCanceled = False Then
             SiteID = SiteInfo.SiteID
@@ -121,6 +122,7 @@ Public Class frmSiteJ
         frmSearch.cmdDelete.Visible = True
         frmSearch.cmdOk.Visible = False
         frmSearch.ShowDialog()
+        frmSearch.Dispose()
 
         If isCanceled = False Then
             SiteID = SiteInfo.SiteID

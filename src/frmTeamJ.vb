@@ -165,6 +165,7 @@ errhandle:
         ' loaded.
         isCanceled = True
         objSearch.ShowDialog()
+        objSearch.Dispose()
 
         If isCanceled = False Then
 
@@ -194,6 +195,7 @@ errhandle:
 
         isCanceled = True
         objSearch.ShowDialog()
+        objSearch.Dispose()
 
         If isCanceled = False Then
 

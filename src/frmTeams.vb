@@ -106,6 +106,7 @@ Err_Handler:
 
         isCanceled = True
         frm.ShowDialog()
+        frm.Dispose()
         If isCanceled = False Then
             TeamID = TeamInfo.TeamID
             txtTeam.Text = TeamInfo.TeamName
@@ -126,6 +127,7 @@ Err_Handler:
 
         isCanceled = True
         frm.ShowDialog()
+        frm.Dispose()
         If isCanceled = False Then
             TeamID = TeamInfo.TeamID
             txtTeam.Text = TeamInfo.TeamName

@@ -93,6 +93,7 @@ Public Class frmTimeKeeper
         Dim frmSearch As New frmSearchTimerJ
         isCanceled = True
         frmSearch.ShowDialog()
+        frmSearch.Dispose()
 
         If isCanceled = False Then
             TimerID = TimerInfo.TimerID
@@ -121,6 +122,7 @@ Public Class frmTimeKeeper
         frmSearch.cmdDelete.Visible = True
         frmSearch.cmdOk.Visible = False
         frmSearch.ShowDialog()
+        frmSearch.Dispose()
 
         If isCanceled = False Then
             TimerID = TimerInfo.TimerID

@@ -95,6 +95,7 @@ Public Class frmTimer
         ' Set before the search form opens, so closing it without a pick loads nothing.
         isCanceled = True
         fTimer.ShowDialog()
+        fTimer.Dispose()
         If Not isCanceled Then
             TimerID = TimerInfo.TimerID
             txtTimer.Text = TimerInfo.TimerName
@@ -128,6 +129,7 @@ Public Class frmTimer
         fTimer.cmdDelete.Visible = True
         fTimer.cmdOk.Visible = False
         fTimer.ShowDialog()
+        fTimer.Dispose()
         If Not isCanceled Then
             TimerID = TimerInfo.TimerID
             txtTimer.Text = TimerInfo.TimerName
