@@ -28,6 +28,7 @@ Partial Public Class frmActionWindow
         frmP.LoadCnd = 0
         frmP.ClickNew()
         frmP.ShowDialog()
+        frmP.Dispose()
         ' The drawing does not read database changes on its own; the score sheet shape has to be
         ' refreshed by the user.
         MsgBox("Please refresh the shape sheet for the changes to take effect!" & Chr(13) & "To do this, right click the score sheet shape then click refresh data...", MsgBoxStyle.Information, "Information")
@@ -59,6 +60,7 @@ Partial Public Class frmActionWindow
         frmP.ShowButtons(False)
         frmP.txtPlayer.Focus()
         frmP.ShowDialog()
+        frmP.Dispose()
         MsgBox("Please refresh the shape sheet for the changes to take effect!" & Chr(13) & "To do this, right click the score sheet shape then click refresh data...", MsgBoxStyle.Information, "Information")
     End Sub
 
@@ -103,6 +105,7 @@ Partial Public Class frmActionWindow
                 frmP.LoadCnd = 1
                 frmP.ClickNew()
                 frmP.ShowDialog()
+                frmP.Dispose()
             End If
         End If
     End Sub

@@ -197,6 +197,7 @@ Partial Public Class frmActionWindow
             ' it any other way leaves True and aborts.
             isCanceled = True
             FakeTimer.ShowDialog()
+            FakeTimer.Dispose()
             If isCanceled = True Then Exit Sub
         Else
             Exit Sub
@@ -289,6 +290,7 @@ Err_Handler:
         If GameEnded = False Then
             isCanceled = True
             FakeTimer.ShowDialog()
+            FakeTimer.Dispose()
             If isCanceled = True Then Exit Sub
         Else
             Exit Sub

@@ -41,6 +41,7 @@ Partial Public Class frmActionWindow
             frmFT.lblNo.Text = CStr(num)
             frmFT.lblName.Text = strPlayerName
             frmFT.ShowDialog()
+            frmFT.Dispose()
             If isCanceled = False Then
                 DropFreeThrowA(num, FreeThrowInfo.TotalAttempts)
             End If
@@ -58,6 +59,7 @@ Partial Public Class frmActionWindow
             frmFT.lblNo.Text = CStr(num)
             frmFT.lblName.Text = strPlayerName
             frmFT.ShowDialog()
+            frmFT.Dispose()
             If isCanceled = False Then
                 DropFreeThrowB(num, FreeThrowInfo.TotalAttempts)
             End If

@@ -387,11 +387,15 @@ Partial Public Class frmActionWindowJ
                     SearchPlayerFreeThrowA(Common.PlayerInfo.PlayerNo, Common.PlayerInfo.PlayerName, ftAttempt)
                 End If
         End Select
+        frmFoulJ.Dispose()
+        frmSelectPlayerInLine.Dispose()
         visioApplication.EndUndoScope(m, True)
         Exit Sub
 
 ERRH:
         If m <> 0 Then visioApplication.EndUndoScope(m, False)
+        frmFoulJ.Dispose()
+        frmSelectPlayerInLine.Dispose()
         If found Then
             MsgBox(Err.Description, MsgBoxStyle.Critical, "間違い")
         Else
@@ -459,6 +463,9 @@ ERRH:
         ' CndFreeThrowDrop is True only while CreateFreeThrowB runs, and it is cleared even when
         ' the dialog was canceled.
         Common.CndFreeThrowDrop = False
+
+        frmFreeThrowJ.Dispose()
+        frmPointsJ.Dispose()
     End Sub
 
 End Class

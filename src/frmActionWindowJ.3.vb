@@ -186,6 +186,7 @@ ErrTrap:
             ' once it closes.
             isCanceled = True
             PointTime.ShowDialog()
+            PointTime.Dispose()
             If isCanceled <> True Then
                 ' Everything up to EndUndoScope is recorded as one undo entry named "2Points".
                 undoScopeID = visioApplication.BeginUndoScope("2Points")

@@ -277,6 +277,7 @@ Err_Handler:
         If Common.GameEnded = False Then
             Common.isCanceled = True
             PointsForm.ShowDialog()
+            PointsForm.Dispose()
             If Common.isCanceled = True Then
                 Exit Sub
             End If
