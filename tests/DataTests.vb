@@ -129,23 +129,26 @@ Public Class DataTests
     End Sub
 
     ' F12: a search that lists no row takes none: Delete then counts as cancel and deletes nothing.
+    ' A typed wildcard is taken as it stands.
     <Fact>
     Public Sub SearchThatListsNothingDeletesNothing()
         StartAddIn()
         Database.AddTimer("Ann Lee")
         Database.AddTimer("Bob Day")
-        Dim listed = -1
+        Dim listed = -1, starred = -1
         Answer("frmTimer", Sub(f)
                                C(f, "cmdDelete").PerformClick()
                                C(f, "cmdClose").PerformClick()
                            End Sub)
         Answer("frmSearchTimer", Sub(s)
+                                     C(s, "ToolStripTextBox1").Text = "A*"
+                                     starred = C(s, "DataGrid").Rows.Count
                                      C(s, "ToolStripTextBox1").Text = "zzz"
                                      listed = C(s, "DataGrid").Rows.Count
                                      C(s, "cmdDelete").PerformClick()
                                  End Sub)
         Menu("E", "TimerOfficialToolStripMenuItem")
-        Assert.Equal(0, listed)
+        Assert.Equal({0, 0}, {starred, listed})
         Assert.Equal("1 Ann Lee, 2 Bob Day", Rows("SELECT * FROM tblTimer"))
     End Sub
 
@@ -191,8 +194,8 @@ Public Class DataTests
         Assert.Equal({1, 1}, found)
     End Sub
 
-    ' F2: a jersey number once per team (the same number in another team), a name once, name and
-    ' number required; the edit and the delete reach the player picked in the search.
+    ' F2: a jersey number once per team (the same number in another team), a name once (a message
+    ' says so), name and number required; the edit and the delete reach the player picked in the search.
     <Theory>
     <InlineData("E", "frmPlayers", "frmSearchPlayer")>
     <InlineData("J", "frmPlayersJ", "frmSearchPlayerJ")>
@@ -200,7 +203,7 @@ Public Class DataTests
         StartAddIn()
         Database.AddTeam("Hawks", "Hal", "")
         Database.AddTeam("Eagles", "Ed", "")
-        Dim found As New List(Of Integer), trace As New List(Of String)
+        Dim found As New List(Of Integer), trace As New List(Of String), heard As New List(Of Integer)
         Const Roster = "SELECT Player_Name || ' ' || Player_No, Team_Name FROM qryTeamPlayers ORDER BY PlayerID"
         Dim Save = Sub(f As Object, p As String)
                        Dim v = p.Split(" "c)
@@ -211,6 +214,7 @@ Public Class DataTests
                        C(f, "cboPosition").SelectedIndex = 1
                        C(f, "cmdSave").PerformClick()
                        trace.Add(Rows(Roster))
+                       heard.Add(Messages.Count)
                    End Sub
         Answer(form, Sub(f)
                          For Each p In {"Ann 4 Hawks", "Bob 4 Hawks", "Bob 4 Eagles", "ANN 5 Hawks", " 5 Hawks", "Cy x Hawks"}
@@ -234,6 +238,7 @@ Public Class DataTests
         Assert.Equal({"Ann 4 Hawks", "Ann 4 Hawks", two, two, two, two, two, two, "Ann 4 Hawks, Bob 7 Hawks"}, trace)
         Assert.Equal("Bob 7 Hawks", Rows(Roster))
         Assert.Equal({1, 1}, found)
+        Assert.True(heard(3) > heard(2), "a second ANN is refused without a message")
     End Sub
 
     ' B1/B4 dialogs: each "+" opens its form ready for a new name; Save adds it and the list shows it.

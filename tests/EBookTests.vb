@@ -214,6 +214,25 @@ Public Class EBookTests
         Assert.Equal("2", Cell(1, "Score Sheet", "User.TeamFoul1"))
     End Sub
 
+    ' Below the clock's minute every second can be entered again.
+    <Fact>
+    Public Sub C3_FoulTimeSecondsFollowTheMinutes()
+        NewGame()
+        Expect(Of frmFoul)(Sub(f)
+                               f.UDsec.Value = 30
+                               f.cmdOk.PerformClick()
+                           End Sub)
+        Press(W.btnFoul, 0)
+        Expect(Of frmFoul)(Sub(f)
+                               f.UDsec.UpButton()
+                               f.UDmin.DownButton()
+                               f.UDsec.UpButton()
+                               f.cmdOk.PerformClick()
+                           End Sub)
+        Press(W.btnFoul, 0)
+        Assert.Equal({8, 31}, {FoulTime.Min, FoulTime.Sec})
+    End Sub
+
     <Fact>
     Public Sub C4_JumpBallByButtonAndByDrop()
         NewGame()
@@ -361,7 +380,15 @@ Public Class EBookTests
         Ui(Sub() App.Save(App.ActiveDocument, "EGame.vsd"))
         Assert.Equal("0", Cell(1, "Score Sheet", "User.Enabled"))
         Assert.Equal("0", Cell(2, "Score Sheet", "User.Enabled"))
+        ' Saved again while another drawing is the active one.
+        SetCell(1, "Score Sheet", "User.Enabled", "1")
+        SetCell(2, "Score Sheet", "User.Enabled", "1")
+        Dim game = App.ActiveDocument
+        Ui(Sub() App.Documents.OpenEx("", 0))
+        Ui(Sub() App.Save(game))
+        Assert.Equal({"0", "0"}, {game.Pages(1).Shapes("Score Sheet").Cells("User.Enabled").Formula, game.Pages(2).Shapes("Score Sheet").Cells("User.Enabled").Formula})
         Ui(Sub() App.Close(App.ActiveDocument))
+        Ui(Sub() App.Close(game))
         Assert.True(W.IsDisposed)
     End Sub
 
