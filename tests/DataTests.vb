@@ -78,7 +78,7 @@ Public Class DataTests
         Return String.Join(", ", l)
     End Function
 
-    ' F3-F11 with F12: add, a duplicate in other case, an empty name, a second name; then edit (picked
+    ' Each official, site and conference: add, a duplicate in other case, an empty name, a second name; then edit (picked
     ' in the search dialog by the start of the name) first into the other's name, then a new one;
     ' then delete the other.
     <Theory>
@@ -128,7 +128,7 @@ Public Class DataTests
         Assert.NotEqual(said(1), said(2))
     End Sub
 
-    ' F12: a search that lists no row takes none: Delete then counts as cancel and deletes nothing.
+    ' A search that lists no row takes none: Delete then counts as cancel and deletes nothing.
     ' A typed wildcard is taken as it stands.
     <Fact>
     Public Sub SearchThatListsNothingDeletesNothing()
@@ -152,7 +152,7 @@ Public Class DataTests
         Assert.Equal("1 Ann Lee, 2 Bob Day", Rows("SELECT * FROM tblTimer"))
     End Sub
 
-    ' F1: a team is refused without name, without coach and as a duplicate in other case, then added,
+    ' A team is refused without name, without coach and as a duplicate in other case, then added,
     ' with the offer of a roster (one player added there); then edited and deleted through the search.
     <Theory>
     <InlineData("E", "frmTeams", "frmPlayers", "frmSearchTeam")>
@@ -194,7 +194,7 @@ Public Class DataTests
         Assert.Equal({1, 1}, found)
     End Sub
 
-    ' F2: a jersey number once per team (the same number in another team), a name once (a message
+    ' A jersey number once per team (the same number in another team), a name once (a message
     ' says so), name and number required; the edit and the delete reach the player picked in the search.
     <Theory>
     <InlineData("E", "frmPlayers", "frmSearchPlayer")>
@@ -241,7 +241,7 @@ Public Class DataTests
         Assert.True(heard(3) > heard(2), "a second ANN is refused without a message")
     End Sub
 
-    ' B1/B4 dialogs: each "+" opens its form ready for a new name; Save adds it and the list shows it.
+    ' The game-data dialogs: each "+" opens its form ready for a new name; Save adds it and the list shows it.
     <Theory>
     <InlineData(2, "frmScoreSheetData", "Button1 frmSite txtSite cboSite", "cmdAddTimer frmTimer txtTimer cboTimer",
         "cmdAddScorer frmScorer txtScorer cboScorer", "cmdAddShotClocker frmShotClock txtShotClock cboShotClock",

@@ -7,7 +7,7 @@ Imports ScoreBook
 Public Class EBookTests
     Private W As frmActionWindow
 
-    ' Team A "Hawks" (#4-#9, page 1) and team B "Eagles" (#10-#15, page 2), then the new book (B1)
+    ' Team A "Hawks" (#4-#9, page 1) and team B "Eagles" (#10-#15, page 2), then the new book
     ' with the first five of each team on the floor, and the stencil open.
     Private Sub NewGame()
         ForgetTrial()
@@ -96,7 +96,7 @@ Public Class EBookTests
     End Sub
 
     ' Saves and closes the game, then reopens it as a later session would (nothing of it in ScoreData,
-    ' the floor in the database since changed) and refreshes it (B3).
+    ' the floor in the database since changed) and refreshes it.
     Private Sub Reopen()
         Ui(Sub()
                App.Save(App.ActiveDocument, "EGame.vsd")
@@ -114,7 +114,7 @@ Public Class EBookTests
     End Sub
 
     <Fact>
-    Public Sub B1_SetUpWritesHeaderRostersAndTheFive()
+    Public Sub SetUpWritesHeaderRostersAndTheFive()
         NewGame()
         Assert.Equal("""Eagles""", Cell(2, "Score Sheet", "Prop.Team"))
         Assert.Equal("""Hawks""", Cell(1, "Sheet.610", "User.VisText"))
@@ -126,7 +126,7 @@ Public Class EBookTests
     End Sub
 
     <Fact>
-    Public Sub B2_ReconfigureUntilTheGameStarts()
+    Public Sub ReconfigureUntilTheGameStarts()
         NewGame()
         Expect(Of frmScoreSheetData)(Sub(f)
                                          f.cboSite.SelectedIndex = 1
@@ -143,7 +143,7 @@ Public Class EBookTests
     End Sub
 
     <Fact>
-    Public Sub B2_ReconfigureKeepsTheGameDate()
+    Public Sub ReconfigureKeepsTheGameDate()
         NewGame()
         Dim day = Today.AddDays(3), shown As Date
         Expect(Of frmScoreSheetData)(Sub(f)
@@ -162,7 +162,7 @@ Public Class EBookTests
     End Sub
 
     <Fact>
-    Public Sub B3_RefreshRebuildsTheWindowOfAReopenedGame()
+    Public Sub RefreshRebuildsTheWindowOfAReopenedGame()
         NewGame()
         Reopen()
         Assert.Equal("Hawks", W.TeamA)
@@ -171,7 +171,7 @@ Public Class EBookTests
     End Sub
 
     <Fact>
-    Public Sub C1_FieldGoalsGoToPlayerTeamAndRunningScore()
+    Public Sub FieldGoalsGoToPlayerTeamAndRunningScore()
         NewGame()
         GameTime()
         Press(W.btn3Points, 0)
@@ -184,7 +184,7 @@ Public Class EBookTests
     End Sub
 
     <Fact>
-    Public Sub C2_FreeThrowsByButtonAndByDroppedMark()
+    Public Sub FreeThrowsByButtonAndByDroppedMark()
         NewGame()
         Expect(Of frmFreeThrow)(Sub(f)
                                     f.CheckBox2.Checked = False
@@ -201,7 +201,7 @@ Public Class EBookTests
     End Sub
 
     <Fact>
-    Public Sub C3_FoulsByButtonAndByDroppedFoul()
+    Public Sub FoulsByButtonAndByDroppedFoul()
         NewGame()
         Expect(Of frmFoul)(Sub(f) f.cmdOk.PerformClick())
         Press(W.btnFoul, 0)
@@ -216,7 +216,7 @@ Public Class EBookTests
 
     ' Below the clock's minute every second can be entered again.
     <Fact>
-    Public Sub C3_FoulTimeSecondsFollowTheMinutes()
+    Public Sub FoulTimeSecondsFollowTheMinutes()
         NewGame()
         Expect(Of frmFoul)(Sub(f)
                                f.UDsec.Value = 30
@@ -234,7 +234,7 @@ Public Class EBookTests
     End Sub
 
     <Fact>
-    Public Sub C4_JumpBallByButtonAndByDrop()
+    Public Sub JumpBallByButtonAndByDrop()
         NewGame()
         Expect(Of frmJumpBall)(Sub(f) f.cmdOk.PerformClick())
         Press(W.btnJumpBall)
@@ -246,7 +246,7 @@ Public Class EBookTests
     End Sub
 
     <Fact>
-    Public Sub C5_TimeoutsByButtonAndByDrop()
+    Public Sub TimeoutsByButtonAndByDrop()
         NewGame()
         Expect(Of frmTimeOut)(Sub(f) f.cmdOk.PerformClick())
         Press(W.cmdFullTimeout)
@@ -258,7 +258,7 @@ Public Class EBookTests
     End Sub
 
     <Fact>
-    Public Sub C6_TechnicalNoteOnTheDroppedShape()
+    Public Sub TechnicalNoteOnTheDroppedShape()
         NewGame()
         Expect(Of frmTechnicals)(Sub(f)
                                      f.txtTechnicals.Text = "Bench warning"
@@ -269,7 +269,7 @@ Public Class EBookTests
     End Sub
 
     <Fact>
-    Public Sub C7_SubstitutionMarksTheNewFive()
+    Public Sub SubstitutionMarksTheNewFive()
         NewGame()
         Expect(Of frmStartingLineupE)(Sub(f)
                                           f.listFloor.SelectedIndex = 0
@@ -284,7 +284,7 @@ Public Class EBookTests
     End Sub
 
     <Fact>
-    Public Sub C8_QuartersThenOvertimeOnlyOnATie()
+    Public Sub QuartersThenOvertimeOnlyOnATie()
         NewGame()
         Ui(Sub() W.opt2ndQtr.Checked = True)
         Lineup(0)
@@ -313,7 +313,7 @@ Public Class EBookTests
     End Sub
 
     <Fact>
-    Public Sub C9_EndOfGameLocksTheBook()
+    Public Sub EndOfGameLocksTheBook()
         FourthQuarterTwoUp()
         Press(W.btnEndGame)
         Assert.Equal("1", Cell(2, "Score Sheet", "User.GameEnded"))
@@ -323,7 +323,7 @@ Public Class EBookTests
     End Sub
 
     <Fact>
-    Public Sub C9_EndOfGameAfterARefreshInTheFourthQuarter()
+    Public Sub EndOfGameAfterARefreshInTheFourthQuarter()
         FourthQuarterTwoUp()
         Reopen()
         Press(W.btnEndGame)
@@ -331,7 +331,7 @@ Public Class EBookTests
     End Sub
 
     <Fact>
-    Public Sub C10_StartingLineupBeforeTipOffOnly()
+    Public Sub StartingLineupBeforeTipOffOnly()
         NewGame()
         Reopen()
         AddPlayer(1, 16)
@@ -352,7 +352,7 @@ Public Class EBookTests
     End Sub
 
     <Fact>
-    Public Sub C11_TeamTabShowsThatTeamsPage()
+    Public Sub TeamTabShowsThatTeamsPage()
         NewGame()
         Ui(Sub() W.TabControl1.SelectedIndex = 1)
         Assert.Equal("Team B", App.ActivePage.Name)
@@ -361,7 +361,7 @@ Public Class EBookTests
     End Sub
 
     <Fact>
-    Public Sub E3_HeaderAndTotalsFollowTheSheet()
+    Public Sub HeaderAndTotalsFollowTheSheet()
         NewGame()
         SetCell(2, "Score Sheet", "Prop.Referee", """Rex""")
         SetCell(2, "Score Sheet", "User.FTA2", "4")
@@ -374,7 +374,7 @@ Public Class EBookTests
     End Sub
 
     <Fact>
-    Public Sub E4E5_SaveClearsTheFlagsAndClosingClosesTheWindow()
+    Public Sub SaveClearsTheFlagsAndClosingClosesTheWindow()
         NewGame()
         Assert.Equal("1", Cell(2, "Score Sheet", "User.Enabled"))
         Ui(Sub() App.Save(App.ActiveDocument, "EGame.vsd"))

@@ -112,7 +112,7 @@ Public Class JBookTests
     End Sub
 
     <Fact>
-    Public Sub B4_NewBookTakesGameDataAndLineUps()
+    Public Sub NewBookTakesGameDataAndLineUps()
         NewGame()
         Assert.Equal("""Team1""", C(1, "Score Sheet", "Prop.TeamA"))
         Assert.Equal("2", C(1, "Score Sheet", "User.TeamBID"))
@@ -135,7 +135,7 @@ Public Class JBookTests
     End Sub
 
     <Fact>
-    Public Sub B5_ReconfigureRewritesTheHeader()
+    Public Sub ReconfigureRewritesTheHeader()
         NewGame()
         Dim shown = ""
         Expect(Of frmScoreSheetDataJ)(Sub(f)
@@ -149,7 +149,7 @@ Public Class JBookTests
         Assert.Equal("0", C(3, "Sheet.11", "Geometry1.NoLine"))
     End Sub
 
-    ''' <summary>Saves, closes and reopens the book, then refreshes it (B6).</summary>
+    ''' <summary>Saves, closes and reopens the book, then refreshes it.</summary>
     Private Shared Sub Reopen()
         Ui(Sub() App.Save(App.ActiveDocument, "jgame.vsd"))
         Ui(Sub() App.Close(App.ActiveDocument))
@@ -158,7 +158,7 @@ Public Class JBookTests
     End Sub
 
     <Fact>
-    Public Sub B6_RefreshRebuildsTheWindowOfAReopenedGame()
+    Public Sub RefreshRebuildsTheWindowOfAReopenedGame()
         NewGame()
         Points(W().btn2Points, 1, 0)
         Ui(Sub() W().opt2ndQtr.Checked = True)
@@ -177,7 +177,7 @@ Public Class JBookTests
     End Sub
 
     <Fact>
-    Public Sub B7_TeamSheetsAreBuiltFromTheScoreSheet()
+    Public Sub TeamSheetsAreBuiltFromTheScoreSheet()
         NewGame()
         Foul(1, 0)
         Ui(Sub() App.RunEventCell(App.ActiveDocument.Pages(1).Shapes("Score Sheet"), "Actions.Row_2.Action"))
@@ -190,7 +190,7 @@ Public Class JBookTests
     End Sub
 
     <Fact>
-    Public Sub B7_TeamSheetsTakeARosterOfNine()
+    Public Sub TeamSheetsTakeARosterOfNine()
         NewGame(9)
         Ui(Sub() App.RunEventCell(App.ActiveDocument.Pages(1).Shapes("Score Sheet"), "Actions.Row_2.Action"))
         Assert.Empty(Messages)
@@ -198,7 +198,7 @@ Public Class JBookTests
     End Sub
 
     <Fact>
-    Public Sub D1_FieldGoalsGoToScoreQuarterAndPlayer()
+    Public Sub FieldGoalsGoToScoreQuarterAndPlayer()
         NewGame()
         Points(W().btn2Points, 0, 0)
         Points(W().btn3Points, 0, 0)
@@ -212,7 +212,7 @@ Public Class JBookTests
     End Sub
 
     <Fact>
-    Public Sub D2_FreeThrowsByButtonAndByDrop()
+    Public Sub FreeThrowsByButtonAndByDrop()
         NewGame()
         Pick(0, 0)
         AnswerFreeThrows(True, True)
@@ -228,7 +228,7 @@ Public Class JBookTests
     End Sub
 
     <Fact>
-    Public Sub D3_FoulWithAFreeThrowAndAFoulDrop()
+    Public Sub FoulWithAFreeThrowAndAFoulDrop()
         NewGame()
         Pick(0, 0)
         Expect(Of frmFoulJ)(Sub(f)
@@ -252,7 +252,7 @@ Public Class JBookTests
     End Sub
 
     <Fact>
-    Public Sub D4_TechnicalFoulWithFreeThrows()
+    Public Sub TechnicalFoulWithFreeThrows()
         NewGame()
         Expect(Of frmTechnicalsJ)(Sub(f)
                                       f.rbCoach.Checked = True : f.CheckBox1.Checked = True : f.rb2.Checked = True
@@ -269,7 +269,7 @@ Public Class JBookTests
     End Sub
 
     <Fact>
-    Public Sub D5_TimeoutsByButtonAndByDrop()
+    Public Sub TimeoutsByButtonAndByDrop()
         NewGame()
         Pick(0, 0)
         Expect(Of frmTimeoutJ)(Sub(f) f.cmdOk.PerformClick())
@@ -290,7 +290,7 @@ Public Class JBookTests
     End Sub
 
     <Fact>
-    Public Sub D6_SubstitutionMarksThePlayerComingIn()
+    Public Sub SubstitutionMarksThePlayerComingIn()
         NewGame()
         Pick(0, 0)
         Expect(Of frmStartingLineupJ)(Sub(f)
@@ -306,7 +306,7 @@ Public Class JBookTests
     End Sub
 
     <Fact>
-    Public Sub D7_PeriodsEndAndCopyTheirScores()
+    Public Sub PeriodsEndAndCopyTheirScores()
         NewGame()
         Points(W().btn2Points, 0, 0)
         Ui(Sub() W().opt2ndQtr.Checked = True)
@@ -334,7 +334,7 @@ Public Class JBookTests
     End Sub
 
     <Fact>
-    Public Sub D8_EndOfGameWritesFinalScoresAndStopsRecording()
+    Public Sub EndOfGameWritesFinalScoresAndStopsRecording()
         NewGame()
         Points(W().btn3Points, 0, 0)
         ToFourthQuarter()
@@ -346,7 +346,7 @@ Public Class JBookTests
     End Sub
 
     <Fact>
-    Public Sub D8_EndOfGameAfterARefreshInTheFourthQuarter()
+    Public Sub EndOfGameAfterARefreshInTheFourthQuarter()
         NewGame()
         Points(W().btn3Points, 0, 0)
         ToFourthQuarter()
@@ -356,7 +356,7 @@ Public Class JBookTests
     End Sub
 
     <Fact>
-    Public Sub D9_StartingLineUpFromTheMenu()
+    Public Sub StartingLineUpFromTheMenu()
         NewGame()
         Expect(Of frmStartingLineupJ)(Sub(f)
                                           f.listFloor.SelectedIndex = 4 : f.listBench.SelectedIndex = 1
@@ -369,7 +369,7 @@ Public Class JBookTests
     End Sub
 
     <Fact>
-    Public Sub D10_AboutAndHelp()
+    Public Sub AboutAndHelp()
         NewGame()
         Dim about = False
         Expect(Of frmAbout)(Sub(f)
@@ -385,7 +385,7 @@ Public Class JBookTests
     End Sub
 
     <Fact>
-    Public Sub E1_EditedHeaderAndScoresAreKeptInStep()
+    Public Sub EditedHeaderAndScoresAreKeptInStep()
         NewGame()
         Ui(Sub() App.ActiveDocument.Pages(1).Shapes("Score Sheet").Cells("Prop.Place").Formula = """Arena""")
         Assert.Equal({"""Arena""", """Arena"""}, {C(1, "Sheet.35", "User.TextValue"), C(2, "Sheet.10", "User.VisText")})
@@ -394,7 +394,7 @@ Public Class JBookTests
     End Sub
 
     <Fact>
-    Public Sub E2_MarksAreMirroredOnTheTeamAndOfficialPages()
+    Public Sub MarksAreMirroredOnTheTeamAndOfficialPages()
         NewGame()
         Points(W().btn2Points, 0, 0)
         Foul(0, 0)
@@ -412,7 +412,7 @@ Public Class JBookTests
     End Sub
 
     <Fact>
-    Public Sub E4_E5_SaveUnlocksTheSheetAndClosingClosesTheWindow()
+    Public Sub SaveUnlocksTheSheetAndClosingClosesTheWindow()
         NewGame()
         Dim win = W()
         Ui(Sub() App.Save(App.ActiveDocument, "jsaved.vsd"))
@@ -422,7 +422,7 @@ Public Class JBookTests
     End Sub
 
     <Fact>
-    Public Sub E5_ClosingABookWhoseSetUpWasCancelled()
+    Public Sub ClosingABookWhoseSetUpWasCancelled()
         StartAddIn()
         ForgetTrial()
         Expect(Of frmSerial)(Sub(f) f.Button1.PerformClick())
