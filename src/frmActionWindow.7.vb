@@ -37,13 +37,13 @@ Partial Public Class frmActionWindow
         Dim shpFTshtTitleNew As Visio.Shape
         Dim intCnT As Integer
         Dim intFT As Integer
-        Dim shpFTAttempts As Visio.Shape
+        Dim shpScoreSum As Visio.Shape
         Dim intcnPTotal As Integer
         Dim shpCntrlTotals As Visio.Shape
         Dim shpScoreSheetTitle As Visio.Shape
         Dim shpFTattText As Visio.Shape
         Dim shpScoreText As Visio.Shape
-        Dim shpScoreSum As Visio.Shape
+        Dim shpFTAttempts As Visio.Shape
         Dim intScoreSheetTotal As Integer
         Dim intTotFtAtt As Integer
 
@@ -63,8 +63,8 @@ Partial Public Class frmActionWindow
         shpCnP = Nothing
         shpCntrlTotals = Nothing
         shpScoreText = visioApplication.ActiveDocument.Pages.Item(1).Shapes.Item("Sheet." & 551)'Player Score Text
-        shpScoreSum = visioApplication.ActiveDocument.Pages.Item(1).Shapes.Item("Sheet." & 552)'Score Sum text
-        shpFTAttempts = visioApplication.ActiveDocument.Pages.Item(1).Shapes.Item("Sheet." & 554)'FT Attempts Text Line
+        shpFTAttempts = visioApplication.ActiveDocument.Pages.Item(1).Shapes.Item("Sheet." & 552)'FT Attempts Text Line
+        shpScoreSum = visioApplication.ActiveDocument.Pages.Item(1).Shapes.Item("Sheet." & 554)'Score Sum text
         intAttempt = 0
         intScoreSheetTotal = 0
 
@@ -402,11 +402,11 @@ Partial Public Class frmActionWindow
             End If
         End If
 
-        ' The score sum gains the number of attempts, while the player score, FT attempts line and
+        ' The FT attempts line gains the number of attempts, while the player score, score sum and
         ' period header gain only the made shots.
-        shpScoreSum.Cells("User.VisText").Formula = CStr(shpScoreSum.Cells("User.VisText").ResultIU + Attempts)
+        shpFTAttempts.Cells("User.VisText").Formula = CStr(shpFTAttempts.Cells("User.VisText").ResultIU + Attempts)
         shpScoreText.Cells("User.VisText").Formula = CStr(shpScoreText.Cells("User.VisText").ResultIU + intScoreSheetTotal)
-        shpFTAttempts.Cells("User.VisText").Formula = CStr(shpFTAttempts.Cells("User.VisText").ResultIU + intScoreSheetTotal)
+        shpScoreSum.Cells("User.VisText").Formula = CStr(shpScoreSum.Cells("User.VisText").ResultIU + intScoreSheetTotal)
         shpCntrlTotals.Cells("User.Total").Formula = CStr(shpCntrlTotals.Cells("User.Total").ResultIU + intScoreSheetTotal)
         ' This must stay the last write to TotalScore, because every running-score call above adds
         ' its own count to the old value.
