@@ -45,7 +45,7 @@ Partial Public NotInheritable Class BasketballAddIn
         Dim shp_RnRndBBD As Visio.Shape
         shp_RnRndBBD = CType(visioPage.Shapes.Item("Sheet." & (17 + Common.GetMainShapeID(shp_Coord))), Visio.Shape)
 
-        Dim shp_RRCny As Visio.Shape = Nothing
+        Dim shp_PlayerRow As Visio.Shape = Nothing
         Dim shp_NewPnts As Visio.Shape = Nothing
         Dim PntsDropped As Boolean = False
         Dim PointsShapeName As String = ""
@@ -99,7 +99,7 @@ Partial Public NotInheritable Class BasketballAddIn
         Dim I As Integer
         ' Player rows are the 17 consecutive shape IDs starting at m.
         For I = 0 To 16    ' 17 Players 
-            shp_RRCny = CType(visioPage.Shapes.Item("Sheet." & (m + I)), Visio.Shape)
+            shp_PlayerRow = CType(visioPage.Shapes.Item("Sheet." & (m + I)), Visio.Shape)
             ' This is the centre of row I. With a row height of 0.2, row 3 is 0.6 + 0.1 = 0.7
             ' below the top of the table.
             PinY = yCoordSource - (shp_RnRndBBD.Cells("Height").ResultIU * (I)) - (shp_RnRndBBD.Cells("Height").ResultIU / 2)
@@ -107,43 +107,43 @@ Partial Public NotInheritable Class BasketballAddIn
             ' CInt rounds the cell result to the nearest integer. Rows are scanned in order and
             ' Exit For stops at the first match, so a duplicate player number in a later row is
             ' never used.
-            If CInt(shp_RRCny.Cells("User.PlayerNo").ResultIU) = PlayerNo Then
+            If CInt(shp_PlayerRow.Cells("User.PlayerNo").ResultIU) = PlayerNo Then
                 If cndShot = 1 Then             ' 2P ShapeName
                     If Period = 1 Then
                         ' An empty name means no marker has been dropped yet for this player, shot
                         ' and half.
-                        If FormulaToString(shp_RRCny.Cells("User.1st2PShapeName").Formula) <> "" Then
+                        If FormulaToString(shp_PlayerRow.Cells("User.1st2PShapeName").Formula) <> "" Then
                             PntsDropped = True
-                            PointsShapeName = FormulaToString(shp_RRCny.Cells("User.1st2PShapeName").Formula)   ' Gets ShapeName of Points Table
+                            PointsShapeName = FormulaToString(shp_PlayerRow.Cells("User.1st2PShapeName").Formula)   ' Gets ShapeName of Points Table
                         End If
                     Else
-                        If FormulaToString(shp_RRCny.Cells("User.2nd2PShapeName").Formula) <> "" Then
+                        If FormulaToString(shp_PlayerRow.Cells("User.2nd2PShapeName").Formula) <> "" Then
                             PntsDropped = True
-                            PointsShapeName = FormulaToString(shp_RRCny.Cells("User.2nd2PShapeName").Formula)   ' Gets ShapeName of Points Table
+                            PointsShapeName = FormulaToString(shp_PlayerRow.Cells("User.2nd2PShapeName").Formula)   ' Gets ShapeName of Points Table
                         End If
                     End If
                 ElseIf cndShot = 2 Then         ' 3P ShapeName
                     If Period = 1 Then
-                        If FormulaToString(shp_RRCny.Cells("User.1st3PShapeName").Formula) <> "" Then
+                        If FormulaToString(shp_PlayerRow.Cells("User.1st3PShapeName").Formula) <> "" Then
                             PntsDropped = True
-                            PointsShapeName = FormulaToString(shp_RRCny.Cells("User.1st3PShapeName").Formula)  ' Gets ShapeName of Points Table
+                            PointsShapeName = FormulaToString(shp_PlayerRow.Cells("User.1st3PShapeName").Formula)  ' Gets ShapeName of Points Table
                         End If
                     Else
-                        If FormulaToString(shp_RRCny.Cells("User.2nd3PShapeName").Formula) <> "" Then
+                        If FormulaToString(shp_PlayerRow.Cells("User.2nd3PShapeName").Formula) <> "" Then
                             PntsDropped = True
-                            PointsShapeName = FormulaToString(shp_RRCny.Cells("User.2nd3PShapeName").Formula)   ' Gets ShapeName of Points Table
+                            PointsShapeName = FormulaToString(shp_PlayerRow.Cells("User.2nd3PShapeName").Formula)   ' Gets ShapeName of Points Table
                         End If
                     End If
                 ElseIf cndShot = 3 Then         ' FT ShapeName
                     If Period = 1 Then
-                        If FormulaToString(shp_RRCny.Cells("User.1stFTShapeName").Formula) <> "" Then
+                        If FormulaToString(shp_PlayerRow.Cells("User.1stFTShapeName").Formula) <> "" Then
                             PntsDropped = True
-                            PointsShapeName = FormulaToString(shp_RRCny.Cells("User.1stFTShapeName").Formula)   ' Gets ShapeName of Points Table
+                            PointsShapeName = FormulaToString(shp_PlayerRow.Cells("User.1stFTShapeName").Formula)   ' Gets ShapeName of Points Table
                         End If
                     Else
-                        If FormulaToString(shp_RRCny.Cells("User.2ndFTShapeName").Formula) <> "" Then
+                        If FormulaToString(shp_PlayerRow.Cells("User.2ndFTShapeName").Formula) <> "" Then
                             PntsDropped = True
-                            PointsShapeName = FormulaToString(shp_RRCny.Cells("User.2ndFTShapeName").Formula)   ' Gets ShapeName of Points Table
+                            PointsShapeName = FormulaToString(shp_PlayerRow.Cells("User.2ndFTShapeName").Formula)   ' Gets ShapeName of Points Table
                         End If
                     End If
                 End If
@@ -159,21 +159,21 @@ Partial Public NotInheritable Class BasketballAddIn
                             ' Storing the new marker's NameID in the row lets later calls for the
                             ' same player, shot and half find and overwrite this marker instead of
                             ' dropping another.
-                            shp_RRCny.Cells("User.1st2PShapeName").Formula = StringToFormula(shp_NewPnts.NameID)    ' Point Shape Registration for Coach Notes
+                            shp_PlayerRow.Cells("User.1st2PShapeName").Formula = StringToFormula(shp_NewPnts.NameID)    ' Point Shape Registration for Coach Notes
                         Else
-                            shp_RRCny.Cells("User.2nd2PShapeName").Formula = StringToFormula(shp_NewPnts.NameID)    ' Point Shape Registration for Coach Notes
+                            shp_PlayerRow.Cells("User.2nd2PShapeName").Formula = StringToFormula(shp_NewPnts.NameID)    ' Point Shape Registration for Coach Notes
                         End If
                     ElseIf cndShot = 2 Then         ' 3P ShapeName
                         If Period = 1 Then
-                            shp_RRCny.Cells("User.1st3PShapeName").Formula = StringToFormula(shp_NewPnts.NameID)    ' Point Shape Registration for Coach Notes
+                            shp_PlayerRow.Cells("User.1st3PShapeName").Formula = StringToFormula(shp_NewPnts.NameID)    ' Point Shape Registration for Coach Notes
                         Else
-                            shp_RRCny.Cells("User.2nd3PShapeName").Formula = StringToFormula(shp_NewPnts.NameID)    ' Point Shape Registration for Coach Notes
+                            shp_PlayerRow.Cells("User.2nd3PShapeName").Formula = StringToFormula(shp_NewPnts.NameID)    ' Point Shape Registration for Coach Notes
                         End If
                     ElseIf cndShot = 3 Then         ' FT ShapeName
                         If Period = 1 Then
-                            shp_RRCny.Cells("User.1stFTShapeName").Formula = StringToFormula(shp_NewPnts.NameID)    ' Point Shape Registration for Coach Notes
+                            shp_PlayerRow.Cells("User.1stFTShapeName").Formula = StringToFormula(shp_NewPnts.NameID)    ' Point Shape Registration for Coach Notes
                         Else
-                            shp_RRCny.Cells("User.2ndFTShapeName").Formula = StringToFormula(shp_NewPnts.NameID)    ' Point Shape Registration for Coach Notes
+                            shp_PlayerRow.Cells("User.2ndFTShapeName").Formula = StringToFormula(shp_NewPnts.NameID)    ' Point Shape Registration for Coach Notes
                         End If
                     End If
                 Else    ' Points is not Dropped
@@ -230,7 +230,7 @@ Partial Public NotInheritable Class BasketballAddIn
         Dim shp_RnRndBBD As Visio.Shape
         shp_RnRndBBD = CType(visioPage.Shapes.Item("Sheet." & (212)), Visio.Shape)
 
-        Dim shp_RRCny As Visio.Shape = Nothing
+        Dim shp_PlayerRow As Visio.Shape = Nothing
         Dim shp_NewPnts As Visio.Shape = Nothing
         Dim PntsDropped As Boolean = False
         Dim PointsShapeName As String = ""
@@ -277,44 +277,44 @@ Partial Public NotInheritable Class BasketballAddIn
         Dim I As Integer
         For I = 0 To 16    ' 17 Players 
             ' Row shape IDs are absolute here, so the page's shape IDs must stay fixed.
-            shp_RRCny = CType(visioPage.Shapes.Item("Sheet." & (104 + I)), Visio.Shape)
+            shp_PlayerRow = CType(visioPage.Shapes.Item("Sheet." & (104 + I)), Visio.Shape)
             PinY = yCoordSource - (shp_RnRndBBD.Cells("Height").ResultIU * (I)) - (shp_RnRndBBD.Cells("Height").ResultIU / 2)
             PntsDropped = False
-            If CInt(shp_RRCny.Cells("User.PlayerNo").ResultIU) = PlayerNo Then
+            If CInt(shp_PlayerRow.Cells("User.PlayerNo").ResultIU) = PlayerNo Then
                 If cndShot = 1 Then             ' 2P ShapeName
                     If Period = 1 Then
-                        If FormulaToString(shp_RRCny.Cells("User.1st2PShapeName").Formula) <> "" Then
+                        If FormulaToString(shp_PlayerRow.Cells("User.1st2PShapeName").Formula) <> "" Then
                             PntsDropped = True
-                            PointsShapeName = FormulaToString(shp_RRCny.Cells("User.1st2PShapeName").Formula)   ' Gets ShapeName of Points Table
+                            PointsShapeName = FormulaToString(shp_PlayerRow.Cells("User.1st2PShapeName").Formula)   ' Gets ShapeName of Points Table
                         End If
                     Else
-                        If FormulaToString(shp_RRCny.Cells("User.2nd2PShapeName").Formula) <> "" Then
+                        If FormulaToString(shp_PlayerRow.Cells("User.2nd2PShapeName").Formula) <> "" Then
                             PntsDropped = True
-                            PointsShapeName = FormulaToString(shp_RRCny.Cells("User.2nd2PShapeName").Formula)   ' Gets ShapeName of Points Table
+                            PointsShapeName = FormulaToString(shp_PlayerRow.Cells("User.2nd2PShapeName").Formula)   ' Gets ShapeName of Points Table
                         End If
                     End If
                 ElseIf cndShot = 2 Then         ' 3P ShapeName
                     If Period = 1 Then
-                        If FormulaToString(shp_RRCny.Cells("User.1st3PShapeName").Formula) <> "" Then
+                        If FormulaToString(shp_PlayerRow.Cells("User.1st3PShapeName").Formula) <> "" Then
                             PntsDropped = True
-                            PointsShapeName = FormulaToString(shp_RRCny.Cells("User.1st3PShapeName").Formula)  ' Gets ShapeName of Points Table
+                            PointsShapeName = FormulaToString(shp_PlayerRow.Cells("User.1st3PShapeName").Formula)  ' Gets ShapeName of Points Table
                         End If
                     Else
-                        If FormulaToString(shp_RRCny.Cells("User.2nd3PShapeName").Formula) <> "" Then
+                        If FormulaToString(shp_PlayerRow.Cells("User.2nd3PShapeName").Formula) <> "" Then
                             PntsDropped = True
-                            PointsShapeName = FormulaToString(shp_RRCny.Cells("User.2nd3PShapeName").Formula)   ' Gets ShapeName of Points Table
+                            PointsShapeName = FormulaToString(shp_PlayerRow.Cells("User.2nd3PShapeName").Formula)   ' Gets ShapeName of Points Table
                         End If
                     End If
                 ElseIf cndShot = 3 Then         ' FT ShapeName
                     If Period = 1 Then
-                        If FormulaToString(shp_RRCny.Cells("User.1stFTShapeName").Formula) <> "" Then
+                        If FormulaToString(shp_PlayerRow.Cells("User.1stFTShapeName").Formula) <> "" Then
                             PntsDropped = True
-                            PointsShapeName = FormulaToString(shp_RRCny.Cells("User.1stFTShapeName").Formula)   ' Gets ShapeName of Points Table
+                            PointsShapeName = FormulaToString(shp_PlayerRow.Cells("User.1stFTShapeName").Formula)   ' Gets ShapeName of Points Table
                         End If
                     Else
-                        If FormulaToString(shp_RRCny.Cells("User.2ndFTShapeName").Formula) <> "" Then
+                        If FormulaToString(shp_PlayerRow.Cells("User.2ndFTShapeName").Formula) <> "" Then
                             PntsDropped = True
-                            PointsShapeName = FormulaToString(shp_RRCny.Cells("User.2ndFTShapeName").Formula)   ' Gets ShapeName of Points Table
+                            PointsShapeName = FormulaToString(shp_PlayerRow.Cells("User.2ndFTShapeName").Formula)   ' Gets ShapeName of Points Table
                         End If
                     End If
                 End If
@@ -325,21 +325,21 @@ Partial Public NotInheritable Class BasketballAddIn
                     shp_NewPnts = DropPointShape(PinX, PinY - 0.005, "Points", 4)
                     If cndShot = 1 Then             ' 2P ShapeName
                         If Period = 1 Then
-                            shp_RRCny.Cells("User.1st2PShapeName").Formula = StringToFormula(shp_NewPnts.NameID)    ' Point Shape Registration for Coach Notes
+                            shp_PlayerRow.Cells("User.1st2PShapeName").Formula = StringToFormula(shp_NewPnts.NameID)    ' Point Shape Registration for Coach Notes
                         Else
-                            shp_RRCny.Cells("User.2nd2PShapeName").Formula = StringToFormula(shp_NewPnts.NameID)    ' Point Shape Registration for Coach Notes
+                            shp_PlayerRow.Cells("User.2nd2PShapeName").Formula = StringToFormula(shp_NewPnts.NameID)    ' Point Shape Registration for Coach Notes
                         End If
                     ElseIf cndShot = 2 Then         ' 3P ShapeName
                         If Period = 1 Then
-                            shp_RRCny.Cells("User.1st3PShapeName").Formula = StringToFormula(shp_NewPnts.NameID)    ' Point Shape Registration for Coach Notes
+                            shp_PlayerRow.Cells("User.1st3PShapeName").Formula = StringToFormula(shp_NewPnts.NameID)    ' Point Shape Registration for Coach Notes
                         Else
-                            shp_RRCny.Cells("User.2nd3PShapeName").Formula = StringToFormula(shp_NewPnts.NameID)    ' Point Shape Registration for Coach Notes
+                            shp_PlayerRow.Cells("User.2nd3PShapeName").Formula = StringToFormula(shp_NewPnts.NameID)    ' Point Shape Registration for Coach Notes
                         End If
                     ElseIf cndShot = 3 Then         ' FT ShapeName
                         If Period = 1 Then
-                            shp_RRCny.Cells("User.1stFTShapeName").Formula = StringToFormula(shp_NewPnts.NameID)    ' Point Shape Registration for Coach Notes
+                            shp_PlayerRow.Cells("User.1stFTShapeName").Formula = StringToFormula(shp_NewPnts.NameID)    ' Point Shape Registration for Coach Notes
                         Else
-                            shp_RRCny.Cells("User.2ndFTShapeName").Formula = StringToFormula(shp_NewPnts.NameID)    ' Point Shape Registration for Coach Notes
+                            shp_PlayerRow.Cells("User.2ndFTShapeName").Formula = StringToFormula(shp_NewPnts.NameID)    ' Point Shape Registration for Coach Notes
                         End If
                     End If
                 Else    ' Points is not Dropped

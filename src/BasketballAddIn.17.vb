@@ -68,15 +68,15 @@ Partial Public NotInheritable Class BasketballAddIn
         ' CInt rounds to the nearest integer, sending halves to the even value.
         PassedDataJ.ConferenceNameID = CInt(ScoreSheet.Cells("User.ConferenceID").ResultIU)
         PassedDataJ.PlaceID = CInt(ScoreSheet.Cells("User.PlaceID").ResultIU)
-        PassedDataJ.UmpireID = CInt(CStr(ScoreSheet.Cells("User.UmpireID").ResultIU))
-        PassedDataJ.SecondaryID = CInt(CStr(ScoreSheet.Cells("User.SecondaryID").ResultIU))
+        PassedDataJ.UmpireID = CInt(ScoreSheet.Cells("User.UmpireID").ResultIU)
+        PassedDataJ.SecondaryID = CInt(ScoreSheet.Cells("User.SecondaryID").ResultIU)
 
-        PassedDataJ.ScoreKeeperID = CInt(CStr(ScoreSheet.Cells("User.ScoreKeeperID").ResultIU))
-        PassedDataJ.ScorerID = CInt(CStr(ScoreSheet.Cells("User.ScorerID").ResultIU))
-        PassedDataJ.TimekeeperID = CInt(CStr(ScoreSheet.Cells("User.TimeKeeperID").ResultIU))
-        PassedDataJ.Optr24SecID = CInt(CStr(ScoreSheet.Cells("User.24SecOptrID").ResultIU))
-        PassedDataJ.TeamAID = CInt(CStr(ScoreSheet.Cells("User.TeamAID").ResultIU))
-        PassedDataJ.TeamBID = CInt(CStr(ScoreSheet.Cells("User.TeamBID").ResultIU))
+        PassedDataJ.ScoreKeeperID = CInt(ScoreSheet.Cells("User.ScoreKeeperID").ResultIU)
+        PassedDataJ.ScorerID = CInt(ScoreSheet.Cells("User.ScorerID").ResultIU)
+        PassedDataJ.TimekeeperID = CInt(ScoreSheet.Cells("User.TimeKeeperID").ResultIU)
+        PassedDataJ.Optr24SecID = CInt(ScoreSheet.Cells("User.24SecOptrID").ResultIU)
+        PassedDataJ.TeamAID = CInt(ScoreSheet.Cells("User.TeamAID").ResultIU)
+        PassedDataJ.TeamBID = CInt(ScoreSheet.Cells("User.TeamBID").ResultIU)
 
         GameType.Type = CInt(ScoreSheet.Cells("User.GameType").ResultIU)
     End Sub

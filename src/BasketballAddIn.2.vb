@@ -14,7 +14,7 @@ Partial Public NotInheritable Class BasketballAddIn
         'Update any data that needs updating
         Dim AddnlShp As Visio.Shape
         Dim timeValDbl, timeComparisonDbl As Double
-        Dim GameDate, timeFinal As Date
+        Dim Noon, timeFinal As Date
         Dim hrs As Integer
         ' This lookup runs before On Error is set, so a failure here is not routed to L0. Every
         ' later offset lookup in the Choice = 1 branch is relative to this shape.
@@ -29,7 +29,7 @@ Partial Public NotInheritable Class BasketballAddIn
         comp = Nothing
         ' A time-only Date literal, used as the noon cut-off. Its ToOADate is 0.5, because .NET
         ' treats a value under one day as a time of day.
-        GameDate = #12:00:00 PM#
+        Noon = #12:00:00 PM#
         ' Any runtime error after this point jumps to L0 and ends the handler quietly. Targets
         ' written before the error keep their new values and the rest are skipped, so a missing
         ' "Sheet.N" lookup leaves the copies only partly updated.
@@ -95,7 +95,7 @@ Partial Public NotInheritable Class BasketballAddIn
                         timeFinal = CDate(hrs & ":" & min)
 
                         timeValDbl = timeFinal.ToOADate
-                        timeComparisonDbl = GameDate.ToOADate
+                        timeComparisonDbl = Noon.ToOADate
 
                         ' Before noon, Sheet.14 gets LinePattern 1 and Sheet.15 gets 0. From noon
                         ' on it is the reverse, and exactly 12:00 counts as afternoon. Page 4 is
@@ -134,7 +134,7 @@ Partial Public NotInheritable Class BasketballAddIn
                         timeFinal = CDate(hrs & ":" & min)
 
                         timeValDbl = timeFinal.ToOADate
-                        timeComparisonDbl = GameDate.ToOADate
+                        timeComparisonDbl = Noon.ToOADate
 
                         If timeValDbl < timeComparisonDbl Then
                             AddnlShp = visioApplication.ActiveDocument.Pages.Item(3).Shapes.Item("Sheet." & 14)

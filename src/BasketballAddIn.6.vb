@@ -11,22 +11,22 @@ Partial Public NotInheritable Class BasketballAddIn
         Dim TimeoutOrigin As Double
         Dim TimeoutOriginY As Double
 
-        Dim TimeOutShape As Visio.Shape = visioApplication.ActiveDocument.Pages(3).Shapes("Team Sheet")
+        Dim TeamSheet As Visio.Shape = visioApplication.ActiveDocument.Pages(3).Shapes("Team Sheet")
         ' VB evaluates + before &, so the name is "Sheet." plus 458 added to the main shape's ID.
         ' If that ID is 10, the name is "Sheet.468". This depends on the stencil keeping that ID
         ' spacing.
-        Dim TeamSheet As Visio.Shape = visioApplication.ActiveDocument.Pages(3).Shapes("Sheet." & 458 + GetMainShapeID(TimeOutShape))
+        Dim TimeOutsRow As Visio.Shape = visioApplication.ActiveDocument.Pages(3).Shapes("Sheet." & 458 + GetMainShapeID(TeamSheet))
         Dim MyTimeoutShape As Visio.Shape = Nothing
 
         TimeoutDropped = True
 
-        TimeoutOrigin = TimeOutShape.Cells("PinX").ResultIU - (TimeOutShape.Cells("Width").ResultIU / 2)
-        TimeoutOriginY = TimeOutShape.Cells("PinY").ResultIU - (TimeOutShape.Cells("Height").ResultIU / 2)
+        TimeoutOrigin = TeamSheet.Cells("PinX").ResultIU - (TeamSheet.Cells("Width").ResultIU / 2)
+        TimeoutOriginY = TeamSheet.Cells("PinY").ResultIU - (TeamSheet.Cells("Height").ResultIU / 2)
 
         ' TimeOutTotal is 1-based. With a box width of 0.25 and TimeOutTotal 3, X is the sheet's
         ' left edge + 0.125 + 0.5, the centre of the third box.
-        CornerX = TimeoutOrigin + (TeamSheet.Cells("Width").ResultIU / 2) + (TeamSheet.Cells("Width").ResultIU * (TimeOutTotal - 1))
-        CornerY = TimeoutOriginY + (TeamSheet.Cells("Width").ResultIU / 2)
+        CornerX = TimeoutOrigin + (TimeOutsRow.Cells("Width").ResultIU / 2) + (TimeOutsRow.Cells("Width").ResultIU * (TimeOutTotal - 1))
+        CornerY = TimeoutOriginY + (TimeOutsRow.Cells("Width").ResultIU / 2)
 
         MyTimeoutShape = DropTimeoutJShape(CornerX, CornerY, "Full Timeout", 3)
 

@@ -120,7 +120,7 @@ Partial Public Class frmActionWindow
         ' j now holds the new team score, which selects the running score cell.
         j = vShape.Cells("User.TotalScore").ResultIU + Points
         vShape.Cells("User.TotalScore").Formula = j
-        PutRunningScoreA(Pno, CInt(j), MinuteVal, SecondVal)
+        PutRunningScoreA(Pno, j, MinuteVal, SecondVal)
 
     End Sub
     ''' <summary>
