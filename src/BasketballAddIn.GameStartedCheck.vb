@@ -59,24 +59,24 @@ Partial Public Class BasketballAddIn
 
     Public Function IsGameStarted() As Boolean
 
-        Dim PeriodShape As Visio.Shape = Common.visioApplication.ActivePage.Shapes.Item("Sheet.549")
-        Dim GameTimeShape As Visio.Shape = Common.visioApplication.ActivePage.Shapes.Item("Sheet.550")
-        Dim ShotClockShape As Visio.Shape = Common.visioApplication.ActivePage.Shapes.Item("Sheet.551")
-        Dim CoachShape As Visio.Shape = Common.visioApplication.ActivePage.Shapes.Item("Sheet.552")
-        Dim PeriodTimeShape As Visio.Shape = Common.visioApplication.ActivePage.Shapes.Item("Sheet.553")
+        Dim FieldGoalsText As Visio.Shape = Common.visioApplication.ActivePage.Shapes.Item("Sheet.549")
+        Dim ThreePointsText As Visio.Shape = Common.visioApplication.ActivePage.Shapes.Item("Sheet.550")
+        Dim FreeThrowsMadeText As Visio.Shape = Common.visioApplication.ActivePage.Shapes.Item("Sheet.551")
+        Dim FreeThrowAttemptsText As Visio.Shape = Common.visioApplication.ActivePage.Shapes.Item("Sheet.552")
+        Dim TeamFoulsText As Visio.Shape = Common.visioApplication.ActivePage.Shapes.Item("Sheet.553")
 
-        Dim CoachVisioShape As Visio.Shape = Common.visioApplication.ActivePage.Shapes.Item("Sheet.554")
+        Dim ScoreSumText As Visio.Shape = Common.visioApplication.ActivePage.Shapes.Item("Sheet.554")
 
         ' Any one numeric text cell marks the game as started.
         IsGameStarted = False
 
-        If IsNumeric(PeriodShape.Cells("User.VisText").Formula) Then IsGameStarted = True
-        If IsNumeric(GameTimeShape.Cells("User.VisText").Formula) Then IsGameStarted = True
-        If IsNumeric(ShotClockShape.Cells("User.VisText").Formula) Then IsGameStarted = True
-        If IsNumeric(CoachShape.Cells("User.VisText").Formula) Then IsGameStarted = True
-        If IsNumeric(PeriodTimeShape.Cells("User.VisText").Formula) Then IsGameStarted = True
+        If IsNumeric(FieldGoalsText.Cells("User.VisText").Formula) Then IsGameStarted = True
+        If IsNumeric(ThreePointsText.Cells("User.VisText").Formula) Then IsGameStarted = True
+        If IsNumeric(FreeThrowsMadeText.Cells("User.VisText").Formula) Then IsGameStarted = True
+        If IsNumeric(FreeThrowAttemptsText.Cells("User.VisText").Formula) Then IsGameStarted = True
+        If IsNumeric(TeamFoulsText.Cells("User.VisText").Formula) Then IsGameStarted = True
 
-        If IsNumeric(CoachVisioShape.Cells("User.VisText").Formula) Then
+        If IsNumeric(ScoreSumText.Cells("User.VisText").Formula) Then
             IsGameStarted = True
         End If
 

@@ -20,7 +20,7 @@ Partial Public NotInheritable Class BasketballAddIn
         Dim pns As String
         Dim ul As Visio.Shape
         Dim pnScoreB As Visio.Shape
-        Dim llColumn As Integer
+        Dim TeamBScore As Integer
         Dim p As Integer
         Dim pFirstScoreField As Integer
         Dim PositionY As Double
@@ -102,8 +102,8 @@ Partial Public NotInheritable Class BasketballAddIn
 
                         If isCanceled = False Then
                             CndFreeThrowDrop = True
-                            llColumn = vsoScoreSheetShape.Cells("User.TeamBScore").ResultIU
-                            ActionWindowJ.CreateFreeThrowB(pn, llColumn, FreeThrowInfo.TotalAttempts, vsoScoreSheetShape)
+                            TeamBScore = vsoScoreSheetShape.Cells("User.TeamBScore").ResultIU
+                            ActionWindowJ.CreateFreeThrowB(pn, TeamBScore, FreeThrowInfo.TotalAttempts, vsoScoreSheetShape)
                         End If
                         ' This is set even when the dialog was cancelled, so the caller treats the
                         ' drop as handled.

@@ -140,7 +140,7 @@ Partial Public NotInheritable Class BasketballAddIn
         Dim PlayerNo As Integer
         Dim CntID As Integer
         Dim PlayerPanel As Shape
-        Dim PlayerA As Shape = Nothing
+        Dim PlayerNameShape As Shape = Nothing
         Dim Player As Shape = Nothing
 
         Dim PlayerName As String = ""
@@ -148,18 +148,18 @@ Partial Public NotInheritable Class BasketballAddIn
         ' throws if no shape carries the resulting "Sheet.n" name.
         Dim FoulSymbol As Shape = visioApplication.ActiveDocument.Pages(1).Shapes("Sheet." & CStr(28 + GetMainShapeID(ScoreSheet)))
         Dim CurrentScore As Shape = visioApplication.ActiveDocument.Pages(1).Shapes("Sheet." & CStr(1141 + GetMainShapeID(ScoreSheet)))
-        Dim PlayerNameStart As Integer = 742 + GetMainShapeID(ScoreSheet)
+        Dim PlayerNoStart As Integer = 742 + GetMainShapeID(ScoreSheet)
         Dim PlayerNameEnd As Integer = 934 + GetMainShapeID(ScoreSheet)
 
         Dim x1, x2, y1, y2 As Double
         Dim CntX As Integer
         Dim CntY As Double
-        Dim CntFT As Integer
+        Dim TeamAScore As Integer
 
         x1 = ScoreSheet.Cells("PinX").ResultIU - ScoreSheet.Cells("Width").ResultIU / 2
         x2 = x1 + FoulSymbol.Cells("Width").ResultIU
         y1 = ScoreSheet.Cells("PinY").ResultIU + ScoreSheet.Cells("Height").ResultIU / 2
-        Player = visioApplication.ActiveDocument.Pages(1).Shapes("Sheet." & CStr(PlayerNameStart))
+        Player = visioApplication.ActiveDocument.Pages(1).Shapes("Sheet." & CStr(PlayerNoStart))
         ' Scanning starts below the foul symbol and current score header heights, measured down
         ' from the sheet's top edge.
         CntY = y1 - FoulSymbol.Cells("Height").ResultIU - CurrentScore.Cells("Height").ResultIU
@@ -174,14 +174,14 @@ Partial Public NotInheritable Class BasketballAddIn
                 ' height. Row bounds therefore match the sheet only while all 18 rows share one
                 ' height.
                 y1 = CntY - Player.Cells("Height").ResultIU
-                Player = visioApplication.ActiveDocument.Pages(1).Shapes("Sheet." & CStr(PlayerNameStart + CntX))
+                Player = visioApplication.ActiveDocument.Pages(1).Shapes("Sheet." & CStr(PlayerNoStart + CntX))
                 ' The name is read from the shape 18 IDs below the number shape for the same row.
                 ' For row 0 that is main ID + 724.
-                PlayerA = visioApplication.ActiveDocument.Pages(1).Shapes("Sheet." & CStr(PlayerNameStart + CntX - 18))
+                PlayerNameShape = visioApplication.ActiveDocument.Pages(1).Shapes("Sheet." & CStr(PlayerNoStart + CntX - 18))
                 If Shape.Cells("Piny").ResultIU < CntY And Shape.Cells("Piny").ResultIU > y1 Then
                     If FormulaToString(Player.Cells("User.PlayerNo").Formula) <> "" Then
                         PlayerNo = CInt(Player.Cells("User.PlayerNo").ResultIU)
-                        PlayerName = FormulaToString(PlayerA.Cells("User.PlayerName").Formula)
+                        PlayerName = FormulaToString(PlayerNameShape.Cells("User.PlayerName").Formula)
                         ' This stays True unless the dialog clears it. The attempt is recorded
                         ' only when it was cleared, and the flag is then reset for the next drop.
                         isCanceled = True
@@ -210,8 +210,8 @@ Partial Public NotInheritable Class BasketballAddIn
                         If Not isCanceled Then
                             CndFreeThrowDrop = True
                             ' The current Team A score is passed along with the attempt.
-                            CntFT = CInt(ScoreSheet.Cells("User.TeamAScore").ResultIU)
-                            ActionWindowJ.CreateFreeThrowA(PlayerNo, CntFT, FreeThrowInfo.TotalAttempts, ScoreSheet)
+                            TeamAScore = CInt(ScoreSheet.Cells("User.TeamAScore").ResultIU)
+                            ActionWindowJ.CreateFreeThrowA(PlayerNo, TeamAScore, FreeThrowInfo.TotalAttempts, ScoreSheet)
                             isCanceled = False
                         End If
                         ' True means a numbered row was hit, even when the dialog was cancelled

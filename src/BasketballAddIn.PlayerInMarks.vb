@@ -132,8 +132,8 @@ Partial Public NotInheritable Class BasketballAddIn
         'X,Y A per la posizione iniziale della ricerca di ShapeX,ShapeY sul Visio per PlayerNo
         'Y sale con incremento di 1 per 16 Giocatori
 
-        Dim xa As Integer = 68
-        Dim ya As Integer = 86
+        Dim Period1FirstId As Integer = 68
+        Dim Period2FirstId As Integer = 86
         If Formula = 0 Then
             VStr = ""
         Else
@@ -143,9 +143,9 @@ Partial Public NotInheritable Class BasketballAddIn
             shape2 = visioApplication.ActiveDocument.Pages(4).Shapes("Sheet." & CStr(104 + i))
             If CInt(shape2.Cells("User.PlayerNo").ResultIU) = PlayerNo Then
                 If Period = 1 Then
-                    shape1 = visioApplication.ActiveDocument.Pages(4).Shapes("Sheet." & CStr(xa + i))
+                    shape1 = visioApplication.ActiveDocument.Pages(4).Shapes("Sheet." & CStr(Period1FirstId + i))
                 ElseIf Period = 2 Then
-                    shape1 = visioApplication.ActiveDocument.Pages(4).Shapes("Sheet." & CStr(ya + i))
+                    shape1 = visioApplication.ActiveDocument.Pages(4).Shapes("Sheet." & CStr(Period2FirstId + i))
 
                 End If
                 ' A Period other than 1 or 2 leaves shape1 Nothing, so this line throws.
@@ -201,8 +201,8 @@ Partial Public NotInheritable Class BasketballAddIn
 
         ' Period 1 cells start at Sheet.617 and period 2 cells at Sheet.635, and both are read
         ' with the same row index as the player numbers from Sheet.653.
-        Dim xb As Integer = 617
-        Dim yb As Integer = 635
+        Dim Period1FirstId As Integer = 617
+        Dim Period2FirstId As Integer = 635
 
 
         If Formula = 0 Then
@@ -214,9 +214,9 @@ Partial Public NotInheritable Class BasketballAddIn
             shape1 = visioApplication.ActiveDocument.Pages(4).Shapes("Sheet." & CStr(653 + i))
             If CInt(shape1.Cells("User.PlayerNo").ResultIU) = PlayerNo Then
                 If Period = 1 Then
-                    shape2 = visioApplication.ActiveDocument.Pages(4).Shapes("Sheet." & CStr(xb + i))
+                    shape2 = visioApplication.ActiveDocument.Pages(4).Shapes("Sheet." & CStr(Period1FirstId + i))
                 ElseIf Period = 2 Then
-                    shape2 = visioApplication.ActiveDocument.Pages(4).Shapes("Sheet." & CStr(yb + i))
+                    shape2 = visioApplication.ActiveDocument.Pages(4).Shapes("Sheet." & CStr(Period2FirstId + i))
                 End If
                 ' A Period other than 1 or 2 leaves shape2 Nothing, so this line throws.
                 shape2.Cells("User.VisIN").Formula = StringToFormula(VStr)

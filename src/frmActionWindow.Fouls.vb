@@ -132,7 +132,7 @@ NoPlayerSelected:
         Dim shtA As Visio.Shape = visioApplication.ActiveDocument.Pages.Item(1).Shapes.Item("Score Sheet")
         ' On page 1, Sheet.553 holds the team's running foul total, and it is raised by one per
         ' accepted foul.
-        Dim shtB As Visio.Shape = visioApplication.ActiveDocument.Pages.Item(1).Shapes.Item("Sheet." & 553)
+        Dim shtTeamFoul As Visio.Shape = visioApplication.ActiveDocument.Pages.Item(1).Shapes.Item("Sheet." & 553)
 
         ''initial values for shapes
         TFShape = Nothing
@@ -185,7 +185,7 @@ NoPlayerSelected:
 
                     'adds increments to TeamFouls
 
-                    shtB.Cells("User.VisText").Formula = shtB.Cells("User.VisText").ResultIU + 1
+                    shtTeamFoul.Cells("User.VisText").Formula = shtTeamFoul.Cells("User.VisText").ResultIU + 1
 
                 End If
 
@@ -219,13 +219,10 @@ NoPlayerSelected:
         ' 1-2 and Sheet.532+n otherwise. Here n is the team fouls already recorded in that half.
         StartingRowTeamFoul = 509
 
-        Dim RtnVal As Integer
         Dim TempVar As Integer
 
         'Gets the Current playing Period
-        RtnVal = PPlayingPeriod()
-        ' The period is also kept in PPeriod.
-        PPeriod = RtnVal
+        PPeriod = PPlayingPeriod()
 
         ' Periods 1 and 2 count in User.TeamFoul1, and any other period counts in User.TeamFoul2.
         ' Example: with 3 second-half fouls, Sheet.512 is outlined, Sheet.535 gets the player
@@ -234,7 +231,7 @@ NoPlayerSelected:
             TempVar = shtA.Cells("User.TeamFoul1").ResultIU
 
             FoulNumberText = visioApplication.ActiveDocument.Pages.Item(1).Shapes.Item("Sheet." & StartingRowTeamFoul + TempVar)
-            TotalFoulShape = visioApplication.ActiveDocument.Pages.Item(1).Shapes.Item("Sheet." & 509 + 13 + TempVar)
+            TotalFoulShape = visioApplication.ActiveDocument.Pages.Item(1).Shapes.Item("Sheet." & StartingRowTeamFoul + 13 + TempVar)
 
             ' The shown count is the value after this foul, written before the stored counter is
             ' raised.
@@ -246,7 +243,7 @@ NoPlayerSelected:
             TempVar = shtA.Cells("User.TeamFoul2").ResultIU
 
             FoulNumberText = visioApplication.ActiveDocument.Pages.Item(1).Shapes.Item("Sheet." & StartingRowTeamFoul + TempVar)
-            TotalFoulShape = visioApplication.ActiveDocument.Pages.Item(1).Shapes.Item("Sheet." & 509 + 13 + 10 + TempVar)
+            TotalFoulShape = visioApplication.ActiveDocument.Pages.Item(1).Shapes.Item("Sheet." & StartingRowTeamFoul + 13 + 10 + TempVar)
 
             FoulNumberTextPlayer.Cells("User.VisText").Formula = StringToFormula(TempVar + 1)
             FoulNumberText.Cells("Geometry1.NoLine").Formula = 0
@@ -360,18 +357,16 @@ NoPlayerSelected:
 
         StartingRowTeamFoul = 509
 
-        Dim RtnVal As Integer
         Dim TempVar As Integer
 
         'Gets the Current playing Period
-        RtnVal = PPlayingPeriod()
-        PPeriod = RtnVal
+        PPeriod = PPlayingPeriod()
 
         If PPeriod = 1 Or PPeriod = 2 Then
             TempVar = shtB.Cells("User.TeamFoul1").ResultIU
 
             FoulNumberText = visioApplication.ActiveDocument.Pages.Item(2).Shapes.Item("Sheet." & StartingRowTeamFoul + TempVar)
-            TotalFoulShape = visioApplication.ActiveDocument.Pages.Item(2).Shapes.Item("Sheet." & 509 + 13 + TempVar)
+            TotalFoulShape = visioApplication.ActiveDocument.Pages.Item(2).Shapes.Item("Sheet." & StartingRowTeamFoul + 13 + TempVar)
 
             FoulNumberBox.Cells("User.VisText").Formula = StringToFormula(TempVar + 1)
             FoulNumberText.Cells("Geometry1.NoLine").Formula = 0
@@ -380,7 +375,7 @@ NoPlayerSelected:
             TempVar = shtB.Cells("User.TeamFoul2").ResultIU
 
             FoulNumberText = visioApplication.ActiveDocument.Pages.Item(2).Shapes.Item("Sheet." & StartingRowTeamFoul + TempVar)
-            TotalFoulShape = visioApplication.ActiveDocument.Pages.Item(2).Shapes.Item("Sheet." & 509 + 13 + 10 + TempVar)
+            TotalFoulShape = visioApplication.ActiveDocument.Pages.Item(2).Shapes.Item("Sheet." & StartingRowTeamFoul + 13 + 10 + TempVar)
 
             FoulNumberTextPlayer.Cells("User.VisText").Formula = StringToFormula(TempVar + 1)
             FoulNumberText.Cells("Geometry1.NoLine").Formula = 0

@@ -45,7 +45,7 @@ Partial Public Class frmActionWindow
         Dim shpScoreText As Visio.Shape
         Dim shpFTAttempts As Visio.Shape
         Dim intScoreSheetTotal As Integer
-        Dim intTotFtAtt As Integer
+        Dim intRunningScore As Integer
 
         Dim intPP As Integer
 
@@ -152,8 +152,8 @@ Partial Public Class frmActionWindow
                     ' entry is the stored total plus the shots made so far in this call. For
                     ' example, a stored total of 40 with two makes posts 41 and then 42. Updating
                     ' TotalScore earlier would count these shots twice.
-                    intTotFtAtt = shpScoreSheetTitle.Cells("User.TotalScore").ResultIU + intScoreSheetTotal
-                    PutRunningScoreA(PNo, intTotFtAtt, MinuteVal, SecondVal)
+                    intRunningScore = shpScoreSheetTitle.Cells("User.TotalScore").ResultIU + intScoreSheetTotal
+                    PutRunningScoreA(PNo, intRunningScore, MinuteVal, SecondVal)
                 Else
                     intA1 = 0
                 End If
@@ -230,8 +230,8 @@ Partial Public Class frmActionWindow
                     intA1 = 1
                     shpTPPP.Cells("User.Total").Formula = CStr(shpTPPP.Cells("User.Total").ResultIU + 1)
                     intScoreSheetTotal = intScoreSheetTotal + 1
-                    intTotFtAtt = shpScoreSheetTitle.Cells("User.TotalScore").ResultIU + intScoreSheetTotal
-                    PutRunningScoreA(PNo, intTotFtAtt, MinuteVal, SecondVal)
+                    intRunningScore = shpScoreSheetTitle.Cells("User.TotalScore").ResultIU + intScoreSheetTotal
+                    PutRunningScoreA(PNo, intRunningScore, MinuteVal, SecondVal)
                 Else
                     intA1 = 0
                 End If
@@ -239,8 +239,8 @@ Partial Public Class frmActionWindow
                     intA2 = 1
                     shpTPPP.Cells("User.Total").Formula = CStr(shpTPPP.Cells("User.Total").ResultIU + 1)
                     intScoreSheetTotal = intScoreSheetTotal + 1
-                    intTotFtAtt = shpScoreSheetTitle.Cells("User.TotalScore").ResultIU + intScoreSheetTotal
-                    PutRunningScoreA(PNo, intTotFtAtt, MinuteVal, SecondVal)
+                    intRunningScore = shpScoreSheetTitle.Cells("User.TotalScore").ResultIU + intScoreSheetTotal
+                    PutRunningScoreA(PNo, intRunningScore, MinuteVal, SecondVal)
                 Else
                     intA2 = 0
                 End If
@@ -299,8 +299,8 @@ Partial Public Class frmActionWindow
                     intA1 = 1
                     shpTPPP.Cells("User.Total").Formula = CStr(shpTPPP.Cells("User.Total").ResultIU + 1)
                     intScoreSheetTotal = intScoreSheetTotal + 1
-                    intTotFtAtt = shpScoreSheetTitle.Cells("User.TotalScore").ResultIU + intScoreSheetTotal
-                    PutRunningScoreA(PNo, intTotFtAtt, MinuteVal, SecondVal)
+                    intRunningScore = shpScoreSheetTitle.Cells("User.TotalScore").ResultIU + intScoreSheetTotal
+                    PutRunningScoreA(PNo, intRunningScore, MinuteVal, SecondVal)
                 Else
                     intA1 = 0
                 End If
@@ -308,8 +308,8 @@ Partial Public Class frmActionWindow
                     intA2 = 1
                     shpTPPP.Cells("User.Total").Formula = CStr(shpTPPP.Cells("User.Total").ResultIU + 1)
                     intScoreSheetTotal = intScoreSheetTotal + 1
-                    intTotFtAtt = shpScoreSheetTitle.Cells("User.TotalScore").ResultIU + intScoreSheetTotal
-                    PutRunningScoreA(PNo, intTotFtAtt, MinuteVal, SecondVal)
+                    intRunningScore = shpScoreSheetTitle.Cells("User.TotalScore").ResultIU + intScoreSheetTotal
+                    PutRunningScoreA(PNo, intRunningScore, MinuteVal, SecondVal)
                 Else
                     intA2 = 0
                 End If
@@ -317,8 +317,8 @@ Partial Public Class frmActionWindow
                     intA3 = 1
                     shpTPPP.Cells("User.Total").Formula = CStr(shpTPPP.Cells("User.Total").ResultIU + 1)
                     intScoreSheetTotal = intScoreSheetTotal + 1
-                    intTotFtAtt = shpScoreSheetTitle.Cells("User.TotalScore").ResultIU + intScoreSheetTotal
-                    PutRunningScoreA(PNo, intTotFtAtt, MinuteVal, SecondVal)
+                    intRunningScore = shpScoreSheetTitle.Cells("User.TotalScore").ResultIU + intScoreSheetTotal
+                    PutRunningScoreA(PNo, intRunningScore, MinuteVal, SecondVal)
                 Else
                     intA3 = 0
                 End If

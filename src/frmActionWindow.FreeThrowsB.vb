@@ -37,7 +37,7 @@ Partial Public Class frmActionWindow
         Dim Shape4 As Visio.Shape = VisioApplication.ActiveDocument.Pages.Item(2).Shapes.Item("Sheet." & 552)
         Dim Shape8 As Visio.Shape = VisioApplication.ActiveDocument.Pages.Item(2).Shapes.Item("Sheet." & 554)
         Dim ShotCount As Integer = 0
-        Dim Score1 As Integer = 0
+        Dim MadeCount As Integer = 0
         Dim NewScore As Integer
         Dim X1 As Double
         Dim Y1 As Double
@@ -107,10 +107,10 @@ Partial Public Class frmActionWindow
                 If FreeThrowInfo.Attempt1 Then
                     S1 = 1
                     Shape6.Cells("User.Total").Formula = CStr(Shape6.Cells("User.Total").ResultIU + 1)
-                    Score1 = 1
-                    ' Score1 counts the makes so far in this call, and User.TotalScore is not yet
+                    MadeCount = 1
+                    ' MadeCount counts the makes so far in this call, and User.TotalScore is not yet
                     ' updated, so this sum is the score right after this shot.
-                    NewScore = CInt(MasterSheet.Cells("User.TotalScore").ResultIU + Score1)
+                    NewScore = CInt(MasterSheet.Cells("User.TotalScore").ResultIU + MadeCount)
                     PutRunningScoreB(PNo, NewScore, MinuteVal, SecondVal)
                 Else
                     S1 = 0
@@ -188,8 +188,8 @@ Partial Public Class frmActionWindow
                 If FreeThrowInfo.Attempt1 Then
                     S1 = 1
                     Shape6.Cells("User.Total").Formula = CStr(Shape6.Cells("User.Total").ResultIU + 1)
-                    Score1 += 1
-                    NewScore = CInt(MasterSheet.Cells("User.TotalScore").ResultIU + Score1)
+                    MadeCount += 1
+                    NewScore = CInt(MasterSheet.Cells("User.TotalScore").ResultIU + MadeCount)
                     PutRunningScoreB(PNo, NewScore, MinuteVal, SecondVal)
                 Else
                     S1 = 0
@@ -197,8 +197,8 @@ Partial Public Class frmActionWindow
                 If FreeThrowInfo.Attempt2 Then
                     S2 = 1
                     Shape6.Cells("User.Total").Formula = CStr(Shape6.Cells("User.Total").ResultIU + 1)
-                    Score1 += 1
-                    NewScore = CInt(MasterSheet.Cells("User.TotalScore").ResultIU + Score1)
+                    MadeCount += 1
+                    NewScore = CInt(MasterSheet.Cells("User.TotalScore").ResultIU + MadeCount)
                     PutRunningScoreB(PNo, NewScore, MinuteVal, SecondVal)
                 Else
                     S2 = 0
@@ -256,8 +256,8 @@ Partial Public Class frmActionWindow
                 If FreeThrowInfo.Attempt1 Then
                     S1 = 1
                     Shape6.Cells("User.Total").Formula = CStr(Shape6.Cells("User.Total").ResultIU + 1)
-                    Score1 += 1
-                    NewScore = CInt(MasterSheet.Cells("User.TotalScore").ResultIU + Score1)
+                    MadeCount += 1
+                    NewScore = CInt(MasterSheet.Cells("User.TotalScore").ResultIU + MadeCount)
                     PutRunningScoreB(PNo, NewScore, MinuteVal, SecondVal)
                 Else
                     S1 = 0
@@ -265,8 +265,8 @@ Partial Public Class frmActionWindow
                 If FreeThrowInfo.Attempt2 Then
                     S2 = 1
                     Shape6.Cells("User.Total").Formula = CStr(Shape6.Cells("User.Total").ResultIU + 1)
-                    Score1 += 1
-                    NewScore = CInt(MasterSheet.Cells("User.TotalScore").ResultIU + Score1)
+                    MadeCount += 1
+                    NewScore = CInt(MasterSheet.Cells("User.TotalScore").ResultIU + MadeCount)
                     PutRunningScoreB(PNo, NewScore, MinuteVal, SecondVal)
                 Else
                     S2 = 0
@@ -274,8 +274,8 @@ Partial Public Class frmActionWindow
                 If FreeThrowInfo.Attempt3 Then
                     S3 = 1
                     Shape6.Cells("User.Total").Formula = CStr(Shape6.Cells("User.Total").ResultIU + 1)
-                    Score1 += 1
-                    NewScore = CInt(MasterSheet.Cells("User.TotalScore").ResultIU + Score1)
+                    MadeCount += 1
+                    NewScore = CInt(MasterSheet.Cells("User.TotalScore").ResultIU + MadeCount)
                     PutRunningScoreB(PNo, NewScore, MinuteVal, SecondVal)
                 Else
                     S3 = 0
@@ -333,20 +333,20 @@ Partial Public Class frmActionWindow
         If PPeriod = 1 Or PPeriod = 2 Then
             FTShape.Cells("User.FTAttempts1").Formula = CStr(FTShape.Cells("User.FTAttempts1").ResultIU + Attempts)
             MasterSheet.Cells("User.FTA1").Formula = CStr(MasterSheet.Cells("User.FTA1").ResultIU + ShotCount)
-            MasterSheet.Cells("User.FTM1").Formula = CStr(MasterSheet.Cells("User.FTM1").ResultIU + Score1)
-            MasterSheet.Cells("User.Score1").Formula = CStr(MasterSheet.Cells("User.Score1").ResultIU + Score1)
+            MasterSheet.Cells("User.FTM1").Formula = CStr(MasterSheet.Cells("User.FTM1").ResultIU + MadeCount)
+            MasterSheet.Cells("User.Score1").Formula = CStr(MasterSheet.Cells("User.Score1").ResultIU + MadeCount)
             Shape7 = VisioApplication.ActiveDocument.Pages.Item(2).Shapes.Item("Sheet." & 570)
         ElseIf PPeriod = 3 Or PPeriod = 4 Then
             FTShape.Cells("User.FTAttempts2").Formula = CStr(FTShape.Cells("User.FTAttempts2").ResultIU + Attempts)
             MasterSheet.Cells("User.FTA2").Formula = CStr(MasterSheet.Cells("User.FTA2").ResultIU + ShotCount)
-            MasterSheet.Cells("User.FTM2").Formula = CStr(MasterSheet.Cells("User.FTM2").ResultIU + Score1)
-            MasterSheet.Cells("User.Score2").Formula = CStr(MasterSheet.Cells("User.Score2").ResultIU + Score1)
+            MasterSheet.Cells("User.FTM2").Formula = CStr(MasterSheet.Cells("User.FTM2").ResultIU + MadeCount)
+            MasterSheet.Cells("User.Score2").Formula = CStr(MasterSheet.Cells("User.Score2").ResultIU + MadeCount)
             Shape7 = VisioApplication.ActiveDocument.Pages.Item(2).Shapes.Item("Sheet." & 571)
         Else
             FTShape.Cells("User.FTAttemptsOT").Formula = CStr(FTShape.Cells("User.FTAttemptsOT").ResultIU + Attempts)
             MasterSheet.Cells("User.FTAOT").Formula = CStr(MasterSheet.Cells("User.FTAOT").ResultIU + ShotCount)
-            MasterSheet.Cells("User.FTMOT").Formula = CStr(MasterSheet.Cells("User.FTMOT").ResultIU + Score1)
-            MasterSheet.Cells("User.ScoreOT").Formula = CStr(MasterSheet.Cells("User.ScoreOT").ResultIU + Score1)
+            MasterSheet.Cells("User.FTMOT").Formula = CStr(MasterSheet.Cells("User.FTMOT").ResultIU + MadeCount)
+            MasterSheet.Cells("User.ScoreOT").Formula = CStr(MasterSheet.Cells("User.ScoreOT").ResultIU + MadeCount)
             ' When neither the first nor the second overtime option is checked, the points go to
             ' the third overtime shape.
             If opt1stOT.Checked Then
@@ -358,14 +358,14 @@ Partial Public Class frmActionWindow
             End If
         End If
         Shape4.Cells("User.VisText").Formula = CStr(Shape4.Cells("User.VisText").ResultIU + Attempts)
-        Shape5.Cells("User.VisText").Formula = CStr(Shape5.Cells("User.VisText").ResultIU + Score1)
-        Shape8.Cells("User.VisText").Formula = CStr(Shape8.Cells("User.VisText").ResultIU + Score1)
-        Shape7.Cells("User.Total").Formula = CStr(Shape7.Cells("User.Total").ResultIU + Score1)
+        Shape5.Cells("User.VisText").Formula = CStr(Shape5.Cells("User.VisText").ResultIU + MadeCount)
+        Shape8.Cells("User.VisText").Formula = CStr(Shape8.Cells("User.VisText").ResultIU + MadeCount)
+        Shape7.Cells("User.Total").Formula = CStr(Shape7.Cells("User.Total").ResultIU + MadeCount)
         ' The grand total is written last on purpose. Every running score above was computed as
-        ' this old total plus Score1, so moving this update earlier would count the makes twice.
+        ' this old total plus MadeCount, so moving this update earlier would count the makes twice.
         ' With a total of 40 and two makes, the running scores are 41 and 42, and the total then
         ' becomes 42.
-        MasterSheet.Cells("User.TotalScore").Formula = CStr(MasterSheet.Cells("User.TotalScore").ResultIU + Score1)
+        MasterSheet.Cells("User.TotalScore").Formula = CStr(MasterSheet.Cells("User.TotalScore").ResultIU + MadeCount)
 
     End Sub
 End Class

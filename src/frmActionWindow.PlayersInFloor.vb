@@ -151,13 +151,13 @@ Partial Public Class frmActionWindow
 
     Public Sub MarkPlayersInFloorA(ByVal Starting As Integer)
 
-        Dim playerN As Integer
+        Dim MarkerID As Integer
         Dim indexStart As Integer
-        Dim PNo As Integer
+        Dim PlayerID As Integer
         Dim FNotFound As Boolean
 
         Dim PNoInShtEx As Integer
-        Dim PlayerInFloor As Integer
+        Dim PlayerNo As Integer
 
         ' Team A's sheet is on page 1. This lookup runs before the error handler is set, so a
         ' missing "Score Sheet" shape raises the error to the caller.
@@ -177,44 +177,44 @@ Partial Public Class frmActionWindow
         For i As Integer = 0 To LViewPlayersA.Items.Count - 1
             ' The item text and the fourth subitem are converted to Integer; a non-numeric value
             ' raises an error that ends the whole pass at the handler.
-            PlayerInFloor = LViewPlayersA.Items(i).Text
-            PNo = LViewPlayersA.Items(i).SubItems(3).Text
+            PlayerNo = LViewPlayersA.Items(i).Text
+            PlayerID = LViewPlayersA.Items(i).SubItems(3).Text
             ' Only 1 selects the series starting at Sheet.272; every other value, including the 0
             ' and 2 passed from LoadPlayersInFloorA, selects the series starting at Sheet.273.
             If Starting = 1 Then
-                playerN = 272
+                MarkerID = 272
             Else
-                playerN = 273
+                MarkerID = 273
             End If
             ' Marker shapes advance by two per slot, so slot x pairs Sheet.(182+x) with
             ' Sheet.(272+2x) or Sheet.(273+2x); for example x = 3 pairs Sheet.185 with Sheet.278
             ' or Sheet.279.
             For x = 0 To 14
-                vShapePyr = visioApplication.ActiveDocument.Pages(1).Shapes("Sheet." & playerN)
+                vShapePyr = visioApplication.ActiveDocument.Pages(1).Shapes("Sheet." & MarkerID)
                 vShapeNo = visioApplication.ActiveDocument.Pages(1).Shapes("Sheet." & indexStart + x)
                 PNoInShtEx = vShapeNo.Cells("Prop.Number").ResultIU
                 ' If no slot matches, no marker changes, but the player is still written to a User
                 ' cell below.
-                If PNoInShtEx = PlayerInFloor Then
+                If PNoInShtEx = PlayerNo Then
                     ' Clearing NoLine makes the marker's outline visible; this method never sets
                     ' it back, so markers from earlier calls stay shown.
                     vShapePyr.Cells("Geometry1.NoLine").Formula = 0
                     Exit For
                 End If
-                playerN = playerN + 2
+                MarkerID = MarkerID + 2
             Next
 
             Select Case i
                 Case 0
-                    vshape_scrBk.Cells("User.Player1").Formula = PNo
+                    vshape_scrBk.Cells("User.Player1").Formula = PlayerID
                 Case 1
-                    vshape_scrBk.Cells("User.Player2").Formula = PNo
+                    vshape_scrBk.Cells("User.Player2").Formula = PlayerID
                 Case 2
-                    vshape_scrBk.Cells("User.Player3").Formula = PNo
+                    vshape_scrBk.Cells("User.Player3").Formula = PlayerID
                 Case 3
-                    vshape_scrBk.Cells("User.Player4").Formula = PNo
+                    vshape_scrBk.Cells("User.Player4").Formula = PlayerID
                 Case 4
-                    vshape_scrBk.Cells("User.Player5").Formula = PNo
+                    vshape_scrBk.Cells("User.Player5").Formula = PlayerID
             End Select
 
         Next
@@ -230,13 +230,13 @@ Er:
     ''' </summary>
     Public Sub MarkPlayersInFloorB(ByVal Starting As Integer)
 
-        Dim playerN As Integer
+        Dim MarkerID As Integer
         Dim indexStart As Integer
-        Dim PNo As Integer
+        Dim PlayerID As Integer
         Dim FNotFound As Boolean
 
         Dim PNoInShtEx As Integer
-        Dim PlayerInFloor As Integer
+        Dim PlayerNo As Integer
 
         Dim vshape_scrBk As Visio.Shape = visioApplication.ActiveDocument.Pages(2).Shapes.Item("Score Sheet")
 
@@ -246,35 +246,35 @@ Er:
         indexStart = 182
         On Error GoTo Er
         For i As Integer = 0 To LViewPlayersB.Items.Count - 1
-            PlayerInFloor = LViewPlayersB.Items(i).Text
-            PNo = LViewPlayersB.Items(i).SubItems(3).Text
+            PlayerNo = LViewPlayersB.Items(i).Text
+            PlayerID = LViewPlayersB.Items(i).SubItems(3).Text
             If Starting = 1 Then
-                playerN = 272
+                MarkerID = 272
             Else
-                playerN = 273
+                MarkerID = 273
             End If
             For x = 0 To 14
-                vShapePyr = visioApplication.ActiveDocument.Pages(2).Shapes("Sheet." & playerN)
+                vShapePyr = visioApplication.ActiveDocument.Pages(2).Shapes("Sheet." & MarkerID)
                 vShapeNo = visioApplication.ActiveDocument.Pages(2).Shapes("Sheet." & indexStart + x)
                 PNoInShtEx = vShapeNo.Cells("Prop.Number").ResultIU
-                If PNoInShtEx = PlayerInFloor Then
+                If PNoInShtEx = PlayerNo Then
                     vShapePyr.Cells("Geometry1.NoLine").Formula = 0
                     Exit For
                 End If
-                playerN = playerN + 2
+                MarkerID = MarkerID + 2
             Next
 
             Select Case i
                 Case 0
-                    vshape_scrBk.Cells("User.Player1").Formula = PNo
+                    vshape_scrBk.Cells("User.Player1").Formula = PlayerID
                 Case 1
-                    vshape_scrBk.Cells("User.Player2").Formula = PNo
+                    vshape_scrBk.Cells("User.Player2").Formula = PlayerID
                 Case 2
-                    vshape_scrBk.Cells("User.Player3").Formula = PNo
+                    vshape_scrBk.Cells("User.Player3").Formula = PlayerID
                 Case 3
-                    vshape_scrBk.Cells("User.Player4").Formula = PNo
+                    vshape_scrBk.Cells("User.Player4").Formula = PlayerID
                 Case 4
-                    vshape_scrBk.Cells("User.Player5").Formula = PNo
+                    vshape_scrBk.Cells("User.Player5").Formula = PlayerID
             End Select
 
         Next

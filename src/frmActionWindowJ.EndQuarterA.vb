@@ -54,16 +54,16 @@ Partial Public Class frmActionWindowJ
         ' Sub-shapes are found by name as "Sheet." plus the main shape's ID and a fixed offset, so
         ' these IDs must keep fixed distances from the Score Sheet ID.
         shape = visioApplication.ActiveDocument.Pages(1).Shapes("Score Sheet")
-        shapeb = visioApplication.ActiveDocument.Pages(1).Shapes("Sheet." & CDbl(1 + 1 + CDbl((Common.GetMainShapeID(shape)))))
+        shapeb = visioApplication.ActiveDocument.Pages(1).Shapes("Sheet." & (1 + 1 + Common.GetMainShapeID(shape)))
 
-        shapec = visioApplication.ActiveDocument.Pages(1).Shapes("Sheet." & CDbl(1138 + 1 + CDbl((Common.GetMainShapeID(shape)))))
+        shapec = visioApplication.ActiveDocument.Pages(1).Shapes("Sheet." & (1138 + 1 + Common.GetMainShapeID(shape)))
         Count = 0
 
 
-        shaped = visioApplication.ActiveDocument.Pages(1).Shapes("Sheet." & CDbl(38 + 1 + CDbl((Common.GetMainShapeID(shape)))))
-        shapee = visioApplication.ActiveDocument.Pages(1).Shapes("Sheet." & CDbl(40 + 1 + CDbl((Common.GetMainShapeID(shape)))))
+        shaped = visioApplication.ActiveDocument.Pages(1).Shapes("Sheet." & (38 + 1 + Common.GetMainShapeID(shape)))
+        shapee = visioApplication.ActiveDocument.Pages(1).Shapes("Sheet." & (40 + 1 + Common.GetMainShapeID(shape)))
 
-        y = 358 + 1 + CDbl((Common.GetMainShapeID(shape)))
+        y = 358 + 1 + Common.GetMainShapeID(shape)
 
         x = CInt(shape.Cells("User.TeamAScore").ResultIU)
         xPosition = shape.Cells("PinX").ResultIU + ((shape.Cells("Width").ResultIU) / 2)
@@ -183,10 +183,10 @@ Partial Public Class frmActionWindowJ
 
         shape = visioApplication.ActiveDocument.Pages(5).Shapes("Running Score")
         ' On page 5 the sub-shapes use fixed IDs, not offsets.
-        shapeb = visioApplication.ActiveDocument.Pages(5).Shapes("Sheet." & CDbl(6))
-        shaped = visioApplication.ActiveDocument.Pages(5).Shapes("Sheet." & CDbl(31))
-        shapee = visioApplication.ActiveDocument.Pages(5).Shapes("Sheet." & CDbl(32))
-        shapef = visioApplication.ActiveDocument.Pages(5).Shapes("Sheet." & CDbl(823))
+        shapeb = visioApplication.ActiveDocument.Pages(5).Shapes("Sheet." & 6)
+        shaped = visioApplication.ActiveDocument.Pages(5).Shapes("Sheet." & 31)
+        shapee = visioApplication.ActiveDocument.Pages(5).Shapes("Sheet." & 32)
+        shapef = visioApplication.ActiveDocument.Pages(5).Shapes("Sheet." & 823)
 
         Count = 0
         Centerlinescale2 = 0

@@ -22,7 +22,7 @@ Partial Public Class frmActionWindowJ
         Dim Orange1 As Integer
         Dim Orange2 As Visio.Shape
         Dim EndGame1 As Visio.Shape
-        Dim Foul As Visio.Shape
+        Dim QuarterUnderline As Visio.Shape
         Dim A1 As Double
         Dim B1 As Double
         Dim A2 As Double
@@ -34,7 +34,7 @@ Partial Public Class frmActionWindowJ
         Dim height As Double
 
 
-        Foul = CreateLine()
+        QuarterUnderline = CreateLine()
 
         EndGame1 = Nothing
         Orange2 = Nothing
@@ -95,19 +95,19 @@ Partial Public Class frmActionWindowJ
         Y2 = B1 - TimeUp.Cells("Height").ResultIU
         B2 = Y2
 
-        Foul.Cells("BeginX").Formula = CStr(A2)
-        Foul.Cells("EndX").Formula = CStr(x2)
-        Foul.Cells("BeginY").Formula = CStr(Y2)
+        QuarterUnderline.Cells("BeginX").Formula = CStr(A2)
+        QuarterUnderline.Cells("EndX").Formula = CStr(x2)
+        QuarterUnderline.Cells("BeginY").Formula = CStr(Y2)
         ' EndY equals BeginY, so the underline is horizontal and one Time+TimeUp width long.
-        Foul.Cells("EndY").Formula = CStr(B2)
-        Foul.Cells("LineWeight").Formula = StringToFormula("=2.16 pt")
+        QuarterUnderline.Cells("EndY").Formula = CStr(B2)
+        QuarterUnderline.Cells("LineWeight").Formula = StringToFormula("=2.16 pt")
         ' Quarters 1 and 3 are marked in red, and quarters 2 and 4 in black.
         If Quarter = 1 Or Quarter = 3 Then
             linecolour = StringToFormula("=THEMEGUARD(RGB(255,0,0))")
         Else
             linecolour = StringToFormula("=THEMEGUARD(RGB(0,0,0))")
         End If
-        Foul.Cells("LineColor").Formula = linecolour
+        QuarterUnderline.Cells("LineColor").Formula = linecolour
         Orange2 = CreateCircle(0, "4.0 mm", "4.0 mm", linecolour)
         Orange2.Cells("PinX").Formula = CStr(X1 + TimeUp.Cells("Width").ResultIU / 2 + A1)
         ' The circle is centred on the last tick's cell, half a cell right of A2 and half a row

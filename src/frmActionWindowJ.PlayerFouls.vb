@@ -98,7 +98,7 @@ Partial Public Class frmActionWindowJ
         Dim top2 As Double
         Dim tm As Visio.Shape = Nothing
         Dim FC As Double
-        Dim tl As Double
+        Dim SheetRight As Double
         Dim third1Copy As Visio.Shape = visioApplication.ActiveDocument.Pages.Item(1).Shapes.Item("Sheet." & 17 + GetMainShapeID(fs))
         Dim team1FoulCopy As Visio.Shape = visioApplication.ActiveDocument.Pages.Item(1).Shapes.Item("Sheet." & 1141 + GetMainShapeID(fs))
         Dim fouls4Copy As Visio.Shape = visioApplication.ActiveDocument.Pages.Item(1).Shapes.Item("Sheet." & 1133 + GetMainShapeID(fs))
@@ -112,11 +112,11 @@ Partial Public Class frmActionWindowJ
         ' on, a failing cell access is skipped.
         On Error Resume Next
         tm = visioApplication.ActiveDocument.Pages.Item(2).Shapes.Item("Team Sheet")
-        ' left and top give the score sheet's top-left corner, and tl gives its right edge, all in
+        ' left and top give the score sheet's top-left corner, and SheetRight gives its right edge, all in
         ' internal units.
         left = fs.Cells("PinX").ResultIU - fs.Cells("Width").ResultIU / 2
         top = fs.Cells("PinY").ResultIU + fs.Cells("Height").ResultIU / 2
-        tl = fs.Cells("PinX").ResultIU + fs.Cells("Width").ResultIU / 2
+        SheetRight = fs.Cells("PinX").ResultIU + fs.Cells("Width").ResultIU / 2
         FC = fs.Cells("PinY").ResultIU - fs.Cells("Height").ResultIU / 2
         ' Only periods 1 to 4 keep a period count. Any other period value changes only the totals
         ' at the end.
@@ -140,7 +140,7 @@ Partial Public Class frmActionWindowJ
             Case Is = 2
                 FoulScoreCopy = fs.Cells("User.2FoulA").ResultIU
                 If FoulScoreCopy < 4 Then
-                    left2 = tl - fouls4Copy.Cells("Width").ResultIU
+                    left2 = SheetRight - fouls4Copy.Cells("Width").ResultIU
                     top2 = top - third1Copy.Cells("Height").ResultIU - team2FoulCopy.Cells("Height").ResultIU - fouls1Copy.Cells("Height").ResultIU
                     top2 -= fouls2Copy.Cells("Height").ResultIU * FoulScoreCopy
                     CreateTeamFoulLine(fouls2Copy, left2, top2, "=THEMEGUARD(RGB(0,0,0))")
@@ -162,7 +162,7 @@ Partial Public Class frmActionWindowJ
             Case Is = 4
                 FoulScoreCopy = fs.Cells("User.4FoulA").ResultIU
                 If FoulScoreCopy < 4 Then
-                    left2 = tl - fouls4Copy.Cells("Width").ResultIU
+                    left2 = SheetRight - fouls4Copy.Cells("Width").ResultIU
                     top2 = top - third1Copy.Cells("Height").ResultIU - fouls3Copy.Cells("Height").ResultIU - fouls1Copy.Cells("Height").ResultIU
                     top2 -= fouls2Copy.Cells("Height").ResultIU * FoulScoreCopy
                     CreateTeamFoulLine(fouls2Copy, left2, top2, "=THEMEGUARD(RGB(0,0,0))")

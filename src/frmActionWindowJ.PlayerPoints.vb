@@ -272,8 +272,8 @@ Partial Public Class frmActionWindowJ
         ' statement runs.
         On Error Resume Next
 
-        Dim PageIDSheetA As Integer
-        Dim PageIDTeamSheetA As Integer
+        Dim RowIdSheetA As Integer
+        Dim RowIdTeamSheetA As Integer
         Dim TeamAPlayerFoul As Integer
         Dim SheetAPlayerFoul As Integer
         Dim e As Integer
@@ -286,8 +286,8 @@ Partial Public Class frmActionWindowJ
         Dim TeamSheetA As Visio.Shape
         Dim FoulsA As Visio.Shape
 
-        PageIDSheetA = 742 + Common.GetMainShapeID(ScoreSheet)
-        PageIDTeamSheetA = 385 + Common.GetMainShapeID(TeamSheet)
+        RowIdSheetA = 742 + Common.GetMainShapeID(ScoreSheet)
+        RowIdTeamSheetA = 385 + Common.GetMainShapeID(TeamSheet)
 
         TeamAPlayerFoul = 0
         SheetAPlayerFoul = 0
@@ -295,9 +295,9 @@ Partial Public Class frmActionWindowJ
         SheetA = Nothing
         TeamSheetA = Nothing
 
-        Dim TeamFoul As Integer
+        Dim NewPlayerFouls As Integer
         Dim FoulCount As Integer = 0
-        Dim i4 As Integer = 0
+        Dim FoulBoxOffset As Integer = 0
         Dim qtr As Integer
 
         qtr = PlayingPeriod()
@@ -306,14 +306,14 @@ Partial Public Class frmActionWindowJ
 
         For ptr = 0 To 17
 
-            SheetA = VisioApplication.ActiveDocument.Pages(1).Shapes.Item("Sheet." & PageIDSheetA)
-            ' The & operator binds looser than +, so PageIDTeamSheetA + e is added first and then
+            SheetA = VisioApplication.ActiveDocument.Pages(1).Shapes.Item("Sheet." & RowIdSheetA)
+            ' The & operator binds looser than +, so RowIdTeamSheetA + e is added first and then
             ' joined to "Sheet.".
-            TeamSheetA = VisioApplication.ActiveDocument.Pages(2).Shapes.Item("Sheet." & PageIDTeamSheetA + e)
+            TeamSheetA = VisioApplication.ActiveDocument.Pages(2).Shapes.Item("Sheet." & RowIdTeamSheetA + e)
             ' Foul boxes follow the 18 player rows, five per player, so this start is main ID +
             ' 778 + 5 × row. Example: main ID 0, third row (ptr 2) gives 742 + 2 + 36 + 8 = 788,
             ' and its fouls go in Sheet.788 to Sheet.792.
-            SheetAPlayerFoul = PageIDSheetA + 36 + i4
+            SheetAPlayerFoul = RowIdSheetA + 36 + FoulBoxOffset
 
             Dim IsMatch As Boolean = False
             IsMatch = (SheetA.Cells("User.PlayerNo").ResultIU = Pno)
@@ -324,12 +324,12 @@ Partial Public Class frmActionWindowJ
                     ' the box at that offset (0 to 4) from the player's first box.
                     FoulsA = VisioApplication.ActiveDocument.Pages(1).Shapes.Item("Sheet." & SheetAPlayerFoul + FoulCount)
                     FoulsA.Cells("User.FoulLabel").Formula = StringToFormula(FoulLabel)
-                    TeamFoul = FoulCount + 1
-                    SheetA.Cells("User.Fouls").Formula = TeamFoul
+                    NewPlayerFouls = FoulCount + 1
+                    SheetA.Cells("User.Fouls").Formula = NewPlayerFouls
                     ' This is the player's own count, written to that player's row on the team
                     ' sheet.
-                    TeamSheetA.Cells("User.TotalFoul").Formula = TeamFoul
-                    Select Case TeamFoul
+                    TeamSheetA.Cells("User.TotalFoul").Formula = NewPlayerFouls
+                    Select Case NewPlayerFouls
                         Case 1
                             SheetA.Cells("User.Foul1").Formula = StringToFormula(FoulLabel)
                             TeamSheetA.Cells("User.Foul1").Formula = StringToFormula(FoulLabel)
@@ -358,8 +358,8 @@ Partial Public Class frmActionWindowJ
                 Exit Sub
             End If
 
-            PageIDSheetA = PageIDSheetA + 1
-            i4 = i4 + 4
+            RowIdSheetA = RowIdSheetA + 1
+            FoulBoxOffset = FoulBoxOffset + 4
             e = e + 1
         Next ptr
 
