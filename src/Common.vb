@@ -974,30 +974,30 @@ Err_Description:
 
     Private Sub PositionStartingShapeCircleA(ByVal TeamAShape As Visio.Shape, ByVal CircleShape As Visio.Shape, ByVal Index As Integer, ByVal HalfPeriod As Integer)
         Dim Y, X2, Y2, X1, Y1, HiddenY As Double
-        Dim ShapeFromGet As Visio.Shape = visioApplication.ActiveDocument.Pages.Item(2).Shapes.Item("Sheet." & CStr(493 + GetMainShapeID(TeamAShape)))
-        Dim ShapeVisibleImageOIn As Visio.Shape = visioApplication.ActiveDocument.Pages.Item(2).Shapes.Item("Sheet." & CStr(2 + GetMainShapeID(TeamAShape)))
-        Dim ShapeFSTuple As Visio.Shape = visioApplication.ActiveDocument.Pages.Item(2).Shapes.Item("Sheet." & CStr(484 + GetMainShapeID(TeamAShape)))
-        Dim ShapeFS As Visio.Shape = visioApplication.ActiveDocument.Pages.Item(2).Shapes.Item("Sheet." & CStr(485 + GetMainShapeID(TeamAShape)))
-        Dim ShapeTuple As Visio.Shape = visioApplication.ActiveDocument.Pages.Item(2).Shapes.Item("Sheet." & CStr(351 + GetMainShapeID(TeamAShape)))
+        Dim TitleShape As Visio.Shape = visioApplication.ActiveDocument.Pages.Item(2).Shapes.Item("Sheet." & CStr(493 + GetMainShapeID(TeamAShape)))
+        Dim TimeoutShape As Visio.Shape = visioApplication.ActiveDocument.Pages.Item(2).Shapes.Item("Sheet." & CStr(2 + GetMainShapeID(TeamAShape)))
+        Dim BrokenCronoShape As Visio.Shape = visioApplication.ActiveDocument.Pages.Item(2).Shapes.Item("Sheet." & CStr(484 + GetMainShapeID(TeamAShape)))
+        Dim StartingRequirementShape As Visio.Shape = visioApplication.ActiveDocument.Pages.Item(2).Shapes.Item("Sheet." & CStr(485 + GetMainShapeID(TeamAShape)))
+        Dim TitleRow As Visio.Shape = visioApplication.ActiveDocument.Pages.Item(2).Shapes.Item("Sheet." & CStr(351 + GetMainShapeID(TeamAShape)))
 
         ' Top-left corner of the team sheet, taking the pin as the shape's centre. All values are
         ' internal units.
-        X1 = (CType(TeamAShape.Cells("PinX").ResultIU, Double) - (CType(TeamAShape.Cells("Width").ResultIU, Double) / 2))
-        Y1 = (CType(TeamAShape.Cells("PinY").ResultIU, Double) + (CType(TeamAShape.Cells("Height").ResultIU, Double) / 2))
+        X1 = (TeamAShape.Cells("PinX").ResultIU - (TeamAShape.Cells("Width").ResultIU / 2))
+        Y1 = (TeamAShape.Cells("PinY").ResultIU + (TeamAShape.Cells("Height").ResultIU / 2))
         ' Centres the circle in the first-half column, or one column width further right for the
         ' second half.
         If HalfPeriod = 1 Then
-            X2 = X1 + CType(ShapeFSTuple.Cells("Width").ResultIU, Double) + CType(ShapeFS.Cells("Width").ResultIU, Double) / 2
+            X2 = X1 + BrokenCronoShape.Cells("Width").ResultIU + StartingRequirementShape.Cells("Width").ResultIU / 2
         Else
-            X2 = X1 + CType(ShapeFSTuple.Cells("Width").ResultIU, Double) + CType(ShapeFS.Cells("Width").ResultIU, Double) + CType(ShapeFS.Cells("Width").ResultIU, Double) / 2
+            X2 = X1 + BrokenCronoShape.Cells("Width").ResultIU + StartingRequirementShape.Cells("Width").ResultIU + StartingRequirementShape.Cells("Width").ResultIU / 2
         End If
 
         ' Worked example: heights 0.5, 0.3 and 0.2 with a row of 0.25 give Y2 = 1.0 + 0.125 =
         ' 1.125. With Y1 = 10 and Index 2, Y = 10 - 1.125 - 0.5 = 8.375.
-        Y2 = (CType(ShapeFromGet.Cells("Height").ResultIU, Double) + CType(ShapeVisibleImageOIn.Cells("Height").ResultIU, Double) + _
-                        CType(ShapeFSTuple.Cells("Height").ResultIU, Double) + CType(ShapeTuple.Cells("Height").ResultIU, Double) / 2)
+        Y2 = (TitleShape.Cells("Height").ResultIU + TimeoutShape.Cells("Height").ResultIU + _
+                        BrokenCronoShape.Cells("Height").ResultIU + TitleRow.Cells("Height").ResultIU / 2)
 
-        HiddenY = CType(ShapeTuple.Cells("Height").ResultIU, Double) * Index
+        HiddenY = TitleRow.Cells("Height").ResultIU * Index
         Y = Y1 - Y2 - HiddenY
 
         CircleShape.Cells("Pinx").Formula = CStr(X2)
@@ -1012,19 +1012,19 @@ Err_Description:
         Dim ShapeFSTuple As Visio.Shape = visioApplication.ActiveDocument.Pages.Item(4).Shapes.Item("Sheet." & CStr(48))
         Dim ShapeFS As Visio.Shape = visioApplication.ActiveDocument.Pages.Item(4).Shapes.Item("Sheet." & CStr(68))
 
-        X1 = (CType(TeamShape.Cells("PinX").ResultIU, Double) - (CType(TeamShape.Cells("Width").ResultIU, Double) / 2))
-        Y1 = (CType(TeamShape.Cells("PinY").ResultIU, Double) + (CType(TeamShape.Cells("Height").ResultIU, Double) / 2))
+        X1 = (TeamShape.Cells("PinX").ResultIU - (TeamShape.Cells("Width").ResultIU / 2))
+        Y1 = (TeamShape.Cells("PinY").ResultIU + (TeamShape.Cells("Height").ResultIU / 2))
 
         If HalfPeriod = 1 Then
-            X2 = X1 + CType(ShapeFSTuple.Cells("Width").ResultIU, Double) + (CType(ShapeFS.Cells("Width").ResultIU, Double)) / 2
+            X2 = X1 + ShapeFSTuple.Cells("Width").ResultIU + (ShapeFS.Cells("Width").ResultIU) / 2
         Else
-            X2 = X1 + CType(ShapeFSTuple.Cells("Width").ResultIU, Double) + CType(ShapeFS.Cells("Width").ResultIU, Double) + CType(ShapeFS.Cells("Width").ResultIU, Double) / 2
+            X2 = X1 + ShapeFSTuple.Cells("Width").ResultIU + ShapeFS.Cells("Width").ResultIU + ShapeFS.Cells("Width").ResultIU / 2
         End If
 
-        Y2 = (CType(ShapeFromGet.Cells("Height").ResultIU, Double) + CType(ShapeVisibleImageOIn.Cells("Height").ResultIU, Double) + _
-                        CType(ShapeFS.Cells("Height").ResultIU, Double) / 2)
+        Y2 = (ShapeFromGet.Cells("Height").ResultIU + ShapeVisibleImageOIn.Cells("Height").ResultIU + _
+                        ShapeFS.Cells("Height").ResultIU / 2)
 
-        HiddenY = CType(ShapeFS.Cells("Height").ResultIU, Double) * Index
+        HiddenY = ShapeFS.Cells("Height").ResultIU * Index
 
         ' Shifts the mark 0.005 down here and 0.005 left in X, away from the cell centre.
         Y = Y1 - Y2 - (HiddenY + 0.005)
@@ -1036,25 +1036,25 @@ Err_Description:
     Private Sub PositionStartingShapeCircleB(ByVal TeamBShape As Visio.Shape, ByVal CircleShape As Visio.Shape, ByVal Index As Integer, ByVal HalfPeriod As Integer)
 
         Dim Y, X2, Y2, X1, Y1, HiddenY As Double
-        Dim ShapeFromGet As Visio.Shape = visioApplication.ActiveDocument.Pages.Item(3).Shapes.Item("Sheet." & CStr(493 + GetMainShapeID(TeamBShape)))
-        Dim ShapeVisibleImageOIn As Visio.Shape = visioApplication.ActiveDocument.Pages.Item(3).Shapes.Item("Sheet." & CStr(2 + GetMainShapeID(TeamBShape)))
-        Dim ShapeFSTuple As Visio.Shape = visioApplication.ActiveDocument.Pages.Item(3).Shapes.Item("Sheet." & CStr(484 + GetMainShapeID(TeamBShape)))
-        Dim ShapeFS As Visio.Shape = visioApplication.ActiveDocument.Pages.Item(3).Shapes.Item("Sheet." & CStr(485 + GetMainShapeID(TeamBShape)))
-        Dim ShapeTuple As Visio.Shape = visioApplication.ActiveDocument.Pages.Item(3).Shapes.Item("Sheet." & CStr(351 + GetMainShapeID(TeamBShape)))
+        Dim TitleShape As Visio.Shape = visioApplication.ActiveDocument.Pages.Item(3).Shapes.Item("Sheet." & CStr(493 + GetMainShapeID(TeamBShape)))
+        Dim TimeoutShape As Visio.Shape = visioApplication.ActiveDocument.Pages.Item(3).Shapes.Item("Sheet." & CStr(2 + GetMainShapeID(TeamBShape)))
+        Dim BrokenCronoShape As Visio.Shape = visioApplication.ActiveDocument.Pages.Item(3).Shapes.Item("Sheet." & CStr(484 + GetMainShapeID(TeamBShape)))
+        Dim StartingRequirementShape As Visio.Shape = visioApplication.ActiveDocument.Pages.Item(3).Shapes.Item("Sheet." & CStr(485 + GetMainShapeID(TeamBShape)))
+        Dim TitleRow As Visio.Shape = visioApplication.ActiveDocument.Pages.Item(3).Shapes.Item("Sheet." & CStr(351 + GetMainShapeID(TeamBShape)))
 
-        X1 = (CType(TeamBShape.Cells("PinX").ResultIU, Double) - (CType(TeamBShape.Cells("Width").ResultIU, Double) / 2))
-        Y1 = (CType(TeamBShape.Cells("PinY").ResultIU, Double) + (CType(TeamBShape.Cells("Height").ResultIU, Double) / 2))
+        X1 = (TeamBShape.Cells("PinX").ResultIU - (TeamBShape.Cells("Width").ResultIU / 2))
+        Y1 = (TeamBShape.Cells("PinY").ResultIU + (TeamBShape.Cells("Height").ResultIU / 2))
         If HalfPeriod = 1 Then
-            X2 = X1 + CType(ShapeFSTuple.Cells("Width").ResultIU, Double) + CType(ShapeFS.Cells("Width").ResultIU, Double) / 2
+            X2 = X1 + BrokenCronoShape.Cells("Width").ResultIU + StartingRequirementShape.Cells("Width").ResultIU / 2
         Else
-            X2 = X1 + CType(ShapeFSTuple.Cells("Width").ResultIU, Double) + CType(ShapeFS.Cells("Width").ResultIU, Double) + CType(ShapeFS.Cells("Width").ResultIU, Double) / 2
+            X2 = X1 + BrokenCronoShape.Cells("Width").ResultIU + StartingRequirementShape.Cells("Width").ResultIU + StartingRequirementShape.Cells("Width").ResultIU / 2
         End If
 
-        Y2 = (CType(ShapeFromGet.Cells("Height").ResultIU, Double) + CType(ShapeVisibleImageOIn.Cells("Height").ResultIU, Double) + _
-                        CType(ShapeFSTuple.Cells("Height").ResultIU, Double) + CType(ShapeTuple.Cells("Height").ResultIU, Double) / 2)
+        Y2 = (TitleShape.Cells("Height").ResultIU + TimeoutShape.Cells("Height").ResultIU + _
+                        BrokenCronoShape.Cells("Height").ResultIU + TitleRow.Cells("Height").ResultIU / 2)
 
 
-        HiddenY = CType(ShapeTuple.Cells("Height").ResultIU, Double) * Index
+        HiddenY = TitleRow.Cells("Height").ResultIU * Index
         Y = Y1 - Y2 - HiddenY
 
         CircleShape.Cells("Pinx").Formula = CStr(X2)
@@ -1069,20 +1069,20 @@ Err_Description:
         Dim ShapeFS As Visio.Shape = visioApplication.ActiveDocument.Pages.Item(4).Shapes.Item("Sheet." & CStr(68))
         Dim ShapeTuple As Visio.Shape = visioApplication.ActiveDocument.Pages.Item(4).Shapes.Item("Sheet." & CStr(486))
 
-        X1 = (CType(TeamShape.Cells("PinX").ResultIU, Double) - (CType(TeamShape.Cells("Width").ResultIU, Double) / 2))
-        Y1 = (CType(TeamShape.Cells("PinY").ResultIU, Double) + (CType(TeamShape.Cells("Height").ResultIU, Double) / 2))
+        X1 = (TeamShape.Cells("PinX").ResultIU - (TeamShape.Cells("Width").ResultIU / 2))
+        Y1 = (TeamShape.Cells("PinY").ResultIU + (TeamShape.Cells("Height").ResultIU / 2))
         If HalfPeriod = 1 Then
-            X2 = X1 + CType(ShapeFSTuple.Cells("Width").ResultIU, Double) + CType(ShapeFS.Cells("Width").ResultIU, Double) / 2
+            X2 = X1 + ShapeFSTuple.Cells("Width").ResultIU + ShapeFS.Cells("Width").ResultIU / 2
         Else
-            X2 = X1 + CType(ShapeFSTuple.Cells("Width").ResultIU, Double) + CType(ShapeFS.Cells("Width").ResultIU, Double) + CType(ShapeFS.Cells("Width").ResultIU, Double) / 2
+            X2 = X1 + ShapeFSTuple.Cells("Width").ResultIU + ShapeFS.Cells("Width").ResultIU + ShapeFS.Cells("Width").ResultIU / 2
         End If
 
-        Y2 = (CType(ShapeFromGet.Cells("Height").ResultIU, Double) + (CType(ShapeVisibleImageOIn.Cells("Height").ResultIU, Double) * 2) + CType(ShapeFS.Cells("Height").ResultIU, Double) / 2)
+        Y2 = (ShapeFromGet.Cells("Height").ResultIU + (ShapeVisibleImageOIn.Cells("Height").ResultIU * 2) + ShapeFS.Cells("Height").ResultIU / 2)
         ' Team B's rows sit below 20 rows of ShapeFSTuple height plus one ShapeTuple height, and
         ' that whole block is passed before Index rows are added. With heights 0.1 and 0.3,
         ' HiddenYT1 = 2.0 + 0.3 = 2.3.
-        HiddenYT1 = CType(ShapeFSTuple.Cells("Height").ResultIU, Double) * 20 + CType(ShapeTuple.Cells("Height").ResultIU, Double)
-        HiddenY = CType(ShapeFS.Cells("Height").ResultIU, Double) * Index + HiddenYT1
+        HiddenYT1 = ShapeFSTuple.Cells("Height").ResultIU * 20 + ShapeTuple.Cells("Height").ResultIU
+        HiddenY = ShapeFS.Cells("Height").ResultIU * Index + HiddenYT1
         ' The offset here is 0.015, where team A uses 0.005.
         Y = Y1 - Y2 - (HiddenY + 0.015)
 

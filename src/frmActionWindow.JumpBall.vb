@@ -186,71 +186,71 @@ errHandle:
     Public Sub CreateJumpBallA(ByVal Minute As Integer, ByVal Seconds As Integer, ByVal Tip As String, ByVal Direction As Integer)
         Dim A As Double 'The Top Left X
         Dim B As Double 'The Top Left Y
-        Dim C As Visio.Shape
+        Dim ArrowLine As Visio.Shape
         Dim A1 As Double
         Dim B1 As Double 'The Top Left Y
         Dim A2 As Double 'The Bottom Right X
         Dim B2 As Double 'The Bottom Left Y
 
-        Dim CRects As Visio.Shape = visioApplication.ActiveDocument.Pages.Item(1).Shapes.Item("Score Sheet")
-        Dim Rect1 As Visio.Shape = Nothing
-        Dim Rect2 As Visio.Shape = Nothing
-        C = Nothing
+        Dim ScoreSheet As Visio.Shape = visioApplication.ActiveDocument.Pages.Item(1).Shapes.Item("Score Sheet")
+        Dim TipText As Visio.Shape = Nothing
+        Dim TimeText As Visio.Shape = Nothing
+        ArrowLine = Nothing
         Dim txt1 As Visio.Shape = Nothing
 
         Dim JumpBallNo As Integer
-        JumpBallNo = CRects.Cells("User.JumpBall").ResultIU
+        JumpBallNo = ScoreSheet.Cells("User.JumpBall").ResultIU
         ' Slot n is held by the shapes Sheet.(1416+n) for the tip text and Sheet.(1426+n) for the
         ' time. For example, n=0 uses Sheet.1416 and Sheet.1426. The counter must still hold the
         ' old value here.
-        Rect1 = visioApplication.ActiveDocument.Pages.Item(1).Shapes.Item("Sheet." & 1416 + JumpBallNo)
-        Rect2 = visioApplication.ActiveDocument.Pages.Item(1).Shapes.Item("Sheet." & 1426 + JumpBallNo)
+        TipText = visioApplication.ActiveDocument.Pages.Item(1).Shapes.Item("Sheet." & 1416 + JumpBallNo)
+        TimeText = visioApplication.ActiveDocument.Pages.Item(1).Shapes.Item("Sheet." & 1426 + JumpBallNo)
 
-        Rect1.Cells("User.VisText").Formula = StringToFormula(Tip)
+        TipText.Cells("User.VisText").Formula = StringToFormula(Tip)
         ' "##00" pads to at least two digits, so minute 5 and second 7 become "05:07".
-        Rect2.Cells("User.VisText").Formula = StringToFormula(Format(Minute, "##00") & ":" & Format(Seconds, "##00"))
+        TimeText.Cells("User.VisText").Formula = StringToFormula(Format(Minute, "##00") & ":" & Format(Seconds, "##00"))
 
-        A1 = CRects.Cells("PinX").ResultIU - (CRects.Cells("Width").ResultIU / 2)
-        B1 = CRects.Cells("PinY").ResultIU + (CRects.Cells("Height").ResultIU / 2)
-        A2 = CRects.Cells("PinX").ResultIU + (CRects.Cells("Width").ResultIU / 2)
-        B2 = CRects.Cells("PinY").ResultIU - (CRects.Cells("Height").ResultIU / 2)
+        A1 = ScoreSheet.Cells("PinX").ResultIU - (ScoreSheet.Cells("Width").ResultIU / 2)
+        B1 = ScoreSheet.Cells("PinY").ResultIU + (ScoreSheet.Cells("Height").ResultIU / 2)
+        A2 = ScoreSheet.Cells("PinX").ResultIU + (ScoreSheet.Cells("Width").ResultIU / 2)
+        B2 = ScoreSheet.Cells("PinY").ResultIU - (ScoreSheet.Cells("Height").ResultIU / 2)
 
-        ' Slot n starts 10 Rect1 widths left of the sheet's right edge. For example, with the edge
+        ' Slot n starts 10 TipText widths left of the sheet's right edge. For example, with the edge
         ' at 8, a width of 0.3 and n=2, A = 8 - 3 + 0.6 = 5.6 and A1 = 5.9.
-        A = A2 - (Rect1.Cells("Width").ResultIU * 10) + (Rect1.Cells("Width").ResultIU * JumpBallNo)
-        A1 = A + Rect1.Cells("Width").ResultIU
-        B1 = B2 + (Rect2.Cells("Height").ResultIU / 2)
-        ' B1 and B2 end up equal, so the arrow is horizontal, half a Rect2 height above the
+        A = A2 - (TipText.Cells("Width").ResultIU * 10) + (TipText.Cells("Width").ResultIU * JumpBallNo)
+        A1 = A + TipText.Cells("Width").ResultIU
+        B1 = B2 + (TimeText.Cells("Height").ResultIU / 2)
+        ' B1 and B2 end up equal, so the arrow is horizontal, half a TimeText height above the
         ' sheet's bottom edge.
-        B2 = B2 + (Rect2.Cells("Height").ResultIU / 2)
-        C = drawLineShape(visioApplication.ActiveDocument.Pages.Item(1))
+        B2 = B2 + (TimeText.Cells("Height").ResultIU / 2)
+        ArrowLine = drawLineShape(visioApplication.ActiveDocument.Pages.Item(1))
         ' Direction 1 runs the line from left to right, and any other value runs it from right to
         ' left. The 0.05 inset keeps both ends inside the slot, so the example becomes 5.65 to
         ' 5.85.
         If Direction = 1 Then
-            C.Cells("BeginX").Formula = A + 0.05
-            C.Cells("EndX").Formula = A1 - 0.05
+            ArrowLine.Cells("BeginX").Formula = A + 0.05
+            ArrowLine.Cells("EndX").Formula = A1 - 0.05
         Else
-            C.Cells("BeginX").Formula = A1 - 0.05
-            C.Cells("EndX").Formula = A + 0.05
+            ArrowLine.Cells("BeginX").Formula = A1 - 0.05
+            ArrowLine.Cells("EndX").Formula = A + 0.05
         End If
-        C.Cells("BeginY").Formula = B1
-        C.Cells("EndY").Formula = B2
-        C.Cells("BeginArrow").Formula = 13    'Make Two Sided
+        ArrowLine.Cells("BeginY").Formula = B1
+        ArrowLine.Cells("EndY").Formula = B2
+        ArrowLine.Cells("BeginArrow").Formula = 13    'Make Two Sided
         ' Locking the arrow stops it from being moved, resized, edited or deleted by hand.
-        C.Cells("LockWidth").Formula = 1
-        C.Cells("LockHeight").Formula = 1
-        C.Cells("LockMovex").Formula = 1
-        C.Cells("LockMovey").Formula = 1
-        C.Cells("LockRotate").Formula = 1
-        C.Cells("LockBegin").Formula = 1
-        C.Cells("LockEnd").Formula = 1
-        C.Cells("LockDelete").Formula = 1
-        C.Cells("LockTextEdit").Formula = 1
+        ArrowLine.Cells("LockWidth").Formula = 1
+        ArrowLine.Cells("LockHeight").Formula = 1
+        ArrowLine.Cells("LockMovex").Formula = 1
+        ArrowLine.Cells("LockMovey").Formula = 1
+        ArrowLine.Cells("LockRotate").Formula = 1
+        ArrowLine.Cells("LockBegin").Formula = 1
+        ArrowLine.Cells("LockEnd").Formula = 1
+        ArrowLine.Cells("LockDelete").Formula = 1
+        ArrowLine.Cells("LockTextEdit").Formula = 1
 
         ' The counter is incremented only after the slot shapes have been looked up, so the next
         ' jump ball goes into slot n+1.
-        CRects.Cells("User.JumpBall").Formula = CRects.Cells("User.JumpBall").ResultIU + 1
+        ScoreSheet.Cells("User.JumpBall").Formula = ScoreSheet.Cells("User.JumpBall").ResultIU + 1
 
         Exit Sub
 
@@ -263,57 +263,57 @@ errHandle:
     Public Sub CreateJumpBallB(ByVal Minute As Integer, ByVal Seconds As Integer, ByVal Tip As String, ByVal Direction As Integer)
         Dim A As Double 'The Top Left X
         Dim B As Double 'The Top Left Y
-        Dim C As Visio.Shape
+        Dim ArrowLine As Visio.Shape
         Dim A1 As Double
         Dim B1 As Double 'The Top Left Y
         Dim A2 As Double 'The Bottom Right X
         Dim B2 As Double 'The Bottom Left Y
 
-        Dim CRects As Visio.Shape = visioApplication.ActiveDocument.Pages.Item(2).Shapes.Item("Score Sheet")
-        Dim Rect1 As Visio.Shape = Nothing
-        Dim Rect2 As Visio.Shape = Nothing
-        C = Nothing
+        Dim ScoreSheet As Visio.Shape = visioApplication.ActiveDocument.Pages.Item(2).Shapes.Item("Score Sheet")
+        Dim TipText As Visio.Shape = Nothing
+        Dim TimeText As Visio.Shape = Nothing
+        ArrowLine = Nothing
         Dim txt1 As Visio.Shape = Nothing
 
         Dim JumpBallNo As Integer
-        JumpBallNo = CRects.Cells("User.JumpBall").ResultIU
-        Rect1 = visioApplication.ActiveDocument.Pages.Item(2).Shapes.Item("Sheet." & 1416 + JumpBallNo)
-        Rect2 = visioApplication.ActiveDocument.Pages.Item(2).Shapes.Item("Sheet." & 1426 + JumpBallNo)
+        JumpBallNo = ScoreSheet.Cells("User.JumpBall").ResultIU
+        TipText = visioApplication.ActiveDocument.Pages.Item(2).Shapes.Item("Sheet." & 1416 + JumpBallNo)
+        TimeText = visioApplication.ActiveDocument.Pages.Item(2).Shapes.Item("Sheet." & 1426 + JumpBallNo)
 
-        Rect1.Cells("User.VisText").Formula = StringToFormula(Tip)
-        Rect2.Cells("User.VisText").Formula = StringToFormula(Format(Minute, "##00") & ":" & Format(Seconds, "##00"))
+        TipText.Cells("User.VisText").Formula = StringToFormula(Tip)
+        TimeText.Cells("User.VisText").Formula = StringToFormula(Format(Minute, "##00") & ":" & Format(Seconds, "##00"))
 
-        A1 = CRects.Cells("PinX").ResultIU - (CRects.Cells("Width").ResultIU / 2)
-        B1 = CRects.Cells("PinY").ResultIU + (CRects.Cells("Height").ResultIU / 2)
-        A2 = CRects.Cells("PinX").ResultIU + (CRects.Cells("Width").ResultIU / 2)
-        B2 = CRects.Cells("PinY").ResultIU - (CRects.Cells("Height").ResultIU / 2)
+        A1 = ScoreSheet.Cells("PinX").ResultIU - (ScoreSheet.Cells("Width").ResultIU / 2)
+        B1 = ScoreSheet.Cells("PinY").ResultIU + (ScoreSheet.Cells("Height").ResultIU / 2)
+        A2 = ScoreSheet.Cells("PinX").ResultIU + (ScoreSheet.Cells("Width").ResultIU / 2)
+        B2 = ScoreSheet.Cells("PinY").ResultIU - (ScoreSheet.Cells("Height").ResultIU / 2)
 
-        A = A2 - (Rect1.Cells("Width").ResultIU * 10) + (Rect1.Cells("Width").ResultIU * JumpBallNo)
-        A1 = A + Rect1.Cells("Width").ResultIU
-        B1 = B2 + (Rect2.Cells("Height").ResultIU / 2)
-        B2 = B2 + (Rect2.Cells("Height").ResultIU / 2)
-        C = drawLineShape(visioApplication.ActiveDocument.Pages.Item(2))
+        A = A2 - (TipText.Cells("Width").ResultIU * 10) + (TipText.Cells("Width").ResultIU * JumpBallNo)
+        A1 = A + TipText.Cells("Width").ResultIU
+        B1 = B2 + (TimeText.Cells("Height").ResultIU / 2)
+        B2 = B2 + (TimeText.Cells("Height").ResultIU / 2)
+        ArrowLine = drawLineShape(visioApplication.ActiveDocument.Pages.Item(2))
         If Direction = 1 Then
-            C.Cells("BeginX").Formula = A + 0.05
-            C.Cells("EndX").Formula = A1 - 0.05
+            ArrowLine.Cells("BeginX").Formula = A + 0.05
+            ArrowLine.Cells("EndX").Formula = A1 - 0.05
         Else
-            C.Cells("BeginX").Formula = A1 - 0.05
-            C.Cells("EndX").Formula = A + 0.05
+            ArrowLine.Cells("BeginX").Formula = A1 - 0.05
+            ArrowLine.Cells("EndX").Formula = A + 0.05
         End If
-        C.Cells("BeginY").Formula = B1
-        C.Cells("EndY").Formula = B2
-        C.Cells("BeginArrow").Formula = 13    'Make Two Sided
-        C.Cells("LockWidth").Formula = 1
-        C.Cells("LockHeight").Formula = 1
-        C.Cells("LockMovex").Formula = 1
-        C.Cells("LockMovey").Formula = 1
-        C.Cells("LockRotate").Formula = 1
-        C.Cells("LockBegin").Formula = 1
-        C.Cells("LockEnd").Formula = 1
-        C.Cells("LockDelete").Formula = 1
-        C.Cells("LockTextEdit").Formula = 1
+        ArrowLine.Cells("BeginY").Formula = B1
+        ArrowLine.Cells("EndY").Formula = B2
+        ArrowLine.Cells("BeginArrow").Formula = 13    'Make Two Sided
+        ArrowLine.Cells("LockWidth").Formula = 1
+        ArrowLine.Cells("LockHeight").Formula = 1
+        ArrowLine.Cells("LockMovex").Formula = 1
+        ArrowLine.Cells("LockMovey").Formula = 1
+        ArrowLine.Cells("LockRotate").Formula = 1
+        ArrowLine.Cells("LockBegin").Formula = 1
+        ArrowLine.Cells("LockEnd").Formula = 1
+        ArrowLine.Cells("LockDelete").Formula = 1
+        ArrowLine.Cells("LockTextEdit").Formula = 1
 
-        CRects.Cells("User.JumpBall").Formula = CRects.Cells("User.JumpBall").ResultIU + 1
+        ScoreSheet.Cells("User.JumpBall").Formula = ScoreSheet.Cells("User.JumpBall").ResultIU + 1
         Exit Sub
 
     End Sub
