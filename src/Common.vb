@@ -555,6 +555,13 @@ Err_Description:
     End Function
 
     ''' <summary>
+    ''' Typed search text as a LIKE filter takes it literally: the wildcards * and % and the brackets
+    ''' are each wrapped in brackets, so "A*" becomes "A[*]".
+    ''' </summary>
+    Public Function LikeLiteral(ByVal text As String) As String
+        Return System.Text.RegularExpressions.Regex.Replace(text, "[\[\]*%]", "[$0]")
+    End Function
+    ''' <summary>
     ''' Every "Sheet.N" lookup here adds a fixed offset to this base, so the templates' shape
     ''' numbering must not change. Adding, deleting or reordering shapes moves every target. With a
     ''' Score Sheet of ID 5 the base is 4, and MasterBegin in LoadPlayersTeamA becomes 728.

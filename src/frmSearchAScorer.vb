@@ -29,8 +29,7 @@ Public Class frmSearchAScorer
     Private Sub ToolStripTextBox1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripTextBox1.TextChanged
         Dim strWhere As String
         strWhere = DirectCast(sender, ToolStripTextBox).Text.TrimStart
-        ' Wildcard and bracket characters are wrapped in brackets so the filter matches them literally.
-        strWhere = System.Text.RegularExpressions.Regex.Replace(strWhere, "[\[\]*%]", "[$0]")
+        strWhere = LikeLiteral(strWhere)
         ' Doubled quotes keep typed quotes inside the filter's string literal.
         strWhere = Replace(strWhere, "'", "''")
         If strWhere Is String.Empty Then

@@ -22,8 +22,7 @@ Public Class frmSearchConference
 
     Private Sub ToolStripTextBox1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripTextBox1.TextChanged
         Dim filter = CType(sender, ToolStripTextBox).Text.TrimStart
-        ' Wildcard and bracket characters are wrapped in brackets so the filter matches them literally.
-        filter = System.Text.RegularExpressions.Regex.Replace(filter, "[\[\]*%]", "[$0]")
+        filter = LikeLiteral(filter)
         ' Doubles single quotes so the text stays one filter literal, e.g. O'K becomes O''K.
         filter = Replace(filter, "'", "''")
         If filter Is String.Empty Then Exit Sub

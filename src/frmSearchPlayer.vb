@@ -18,8 +18,7 @@ Public Class frmSearchPlayer
     Private Sub ToolStripTextBox1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripTextBox1.TextChanged
         Dim sStr As String
         sStr = CType(sender, ToolStripTextBox).Text.TrimStart
-        ' Wildcard and bracket characters are wrapped in brackets so the filter matches them literally.
-        sStr = System.Text.RegularExpressions.Regex.Replace(sStr, "[\[\]*%]", "[$0]")
+        sStr = LikeLiteral(sStr)
         sStr = Replace(sStr, "'", "''")
         If sStr IsNot String.Empty Then
             ' Non-numeric text makes Val return 0, so players numbered 0 also match. An emptied

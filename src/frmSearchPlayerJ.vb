@@ -25,8 +25,7 @@ Public Class frmSearchPlayerJ
 
     Private Sub ToolStripTextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripTextBox1.TextChanged
         Dim WherePhrase As String = CType(sender, ToolStripTextBox).Text.TrimStart
-        ' Wildcard and bracket characters are wrapped in brackets so the filter matches them literally.
-        WherePhrase = System.Text.RegularExpressions.Regex.Replace(WherePhrase, "[\[\]*%]", "[$0]")
+        WherePhrase = LikeLiteral(WherePhrase)
         ' Doubling quotes keeps a name such as O'Neil inside the filter's string literal.
         WherePhrase = Replace(WherePhrase, "'", "''")
         If WherePhrase IsNot String.Empty Then

@@ -38,8 +38,7 @@ Public Class frmSearchScorer
 
     Private Sub ToolStripTextBox1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripTextBox1.TextChanged
         Dim txt As String = CType(sender, System.Windows.Forms.ToolStripTextBox).Text.TrimStart()
-        ' Wildcard and bracket characters are wrapped in brackets so the filter matches them literally.
-        txt = System.Text.RegularExpressions.Regex.Replace(txt, "[\[\]*%]", "[$0]")
+        txt = LikeLiteral(txt)
         ' Doubling quotes keeps a name like O'Neil inside the filter's string literal.
         txt = Replace(txt, "'", "''")
 

@@ -39,8 +39,7 @@ Public Class frmSearchScorerJ
     End Sub
     Private Sub ToolStripTextBox1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripTextBox1.TextChanged
         Dim strSearch As String = DirectCast(sender, ToolStripTextBox).Text.TrimStart(New Char() {})
-        ' Wildcard and bracket characters are wrapped in brackets so the filter matches them literally.
-        strSearch = System.Text.RegularExpressions.Regex.Replace(strSearch, "[\[\]*%]", "[$0]")
+        strSearch = LikeLiteral(strSearch)
         ' Doubled quotes keep an apostrophe in a name from ending the filter string.
         strSearch = Replace(strSearch, "'", "''")
         If strSearch Is String.Empty Then Exit Sub

@@ -30,8 +30,7 @@ Public Class frmSearchSecondary
         Dim txt As String
 
         txt = CType(sender, ToolStripTextBox).Text.TrimStart
-        ' Wildcard and bracket characters are wrapped in brackets so the filter matches them literally.
-        txt = System.Text.RegularExpressions.Regex.Replace(txt, "[\[\]*%]", "[$0]")
+        txt = LikeLiteral(txt)
         ' Doubling single quotes keeps a name such as O'Neil inside the quoted literal of the
         ' filter expression, as O''Neil.
         txt = Replace(txt, "'", "''")

@@ -75,8 +75,7 @@ Public Class frmSearchShotClock
 
     Private Sub ToolStripTextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripTextBox1.TextChanged
         Dim strSearchText As String = CType(sender, ToolStripTextBox).Text.TrimStart
-        ' Wildcard and bracket characters are wrapped in brackets so the filter matches them literally.
-        strSearchText = System.Text.RegularExpressions.Regex.Replace(strSearchText, "[\[\]*%]", "[$0]")
+        strSearchText = LikeLiteral(strSearchText)
         ' Doubling single quotes keeps a name with an apostrophe inside the filter's quoted
         ' literal, so O'Neil becomes O''Neil.
         strSearchText = Replace(strSearchText, "'", "''")

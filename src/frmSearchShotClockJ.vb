@@ -57,8 +57,7 @@ Public Class frmSearchShotClockJ
         Dim searchstr As String
 
         searchstr = CType(sender, ToolStripTextBox).Text.TrimStart()
-        ' Wildcard and bracket characters are wrapped in brackets so the filter matches them literally.
-        searchstr = System.Text.RegularExpressions.Regex.Replace(searchstr, "[\[\]*%]", "[$0]")
+        searchstr = LikeLiteral(searchstr)
         ' Doubles quotes so a name like O'Neil stays inside the filter's quoted literal.
         searchstr = Replace(searchstr, "'", "''")
         If searchstr IsNot String.Empty Then

@@ -19,8 +19,7 @@ Public Class frmSearchSite
         ''Without the trap below a single quote in the search text
         ''would break the filter expression.
         Dim search As String = CType(sender, ToolStripTextBox).Text.TrimStart
-        ' Wildcard and bracket characters are wrapped in brackets so the filter matches them literally.
-        search = System.Text.RegularExpressions.Regex.Replace(search, "[\[\]*%]", "[$0]")
+        search = LikeLiteral(search)
         search = Replace(search, "'", "''")
         If search Is String.Empty Then Exit Sub
 

@@ -28,8 +28,7 @@ Public Class frmSearchSiteJ
 
         Dim txt_filter As String = CType(sender, ToolStripTextBox).Text.TrimStart()
 
-        ' Wildcard and bracket characters are wrapped in brackets so the filter matches them literally.
-        txt_filter = System.Text.RegularExpressions.Regex.Replace(txt_filter, "[\[\]*%]", "[$0]")
+        txt_filter = LikeLiteral(txt_filter)
         ' Doubling single quotes stops a name with an apostrophe from ending the filter string
         ' early.
         txt_filter = Replace(txt_filter, "'", "''")

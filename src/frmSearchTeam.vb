@@ -24,8 +24,7 @@ Public Class frmSearchTeam
     Private Sub ToolStripTextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripTextBox1.TextChanged
 
         Dim s As String = (DirectCast(sender, ToolStripTextBox)).Text.TrimStart()
-        ' Wildcard and bracket characters are wrapped in brackets so the filter matches them literally.
-        s = System.Text.RegularExpressions.Regex.Replace(s, "[\[\]*%]", "[$0]")
+        s = LikeLiteral(s)
         ' Doubling single quotes keeps the typed text inside the quoted literal of the filter
         ' expression.
         s = Replace(s, "'", "''")

@@ -21,8 +21,7 @@ Public Class frmSearchTeamJ
     Private Sub ToolStripTextBox1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripTextBox1.TextChanged
         Dim strInput As String
         strInput = CType(sender, ToolStripTextBox).Text.TrimStart()
-        ' Wildcard and bracket characters are wrapped in brackets so the filter matches them literally.
-        strInput = System.Text.RegularExpressions.Regex.Replace(strInput, "[\[\]*%]", "[$0]")
+        strInput = LikeLiteral(strInput)
         ' Doubling quotes keeps a name such as O'Neil from breaking the filter string.
         strInput = Replace(strInput, "'", "''")
         If strInput IsNot String.Empty Then

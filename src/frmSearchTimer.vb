@@ -22,8 +22,7 @@ Public Class frmSearchTimer
 
     Private Sub ToolStripTextBox1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripTextBox1.TextChanged
         Dim strSearch As String = DirectCast(sender, ToolStripTextBox).Text.TrimStart()
-        ' Wildcard and bracket characters are wrapped in brackets so the filter matches them literally.
-        strSearch = System.Text.RegularExpressions.Regex.Replace(strSearch, "[\[\]*%]", "[$0]")
+        strSearch = LikeLiteral(strSearch)
         ' Apostrophes are doubled so a name like O'Neil stays inside the filter's quoted string.
         strSearch = Replace(strSearch, "'", "''")
         If strSearch Is String.Empty Then

@@ -23,8 +23,7 @@ Public Class frmSearchTimerJ
 
         Dim sKey As String = CType(sender, ToolStripTextBox).Text.TrimStart
 
-        ' LIKE のワイルドカード文字 (* % [ ]) は [ ] で囲んで通常の文字として扱う
-        sKey = System.Text.RegularExpressions.Regex.Replace(sKey, "[\[\]*%]", "[$0]")
+        sKey = LikeLiteral(sKey)
         sKey = Replace(sKey, "'", "''") 'シングルクォートが入っていると、エラーになるので２個の ' に置き換え
 
         If sKey Is String.Empty Then Exit Sub

@@ -35,8 +35,7 @@ Public Class frmSearchUmpire
     Private Sub ToolStripTextBox1_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripTextBox1.TextChanged
         Dim strValue As String
         strValue = CType(sender, ToolStripTextBox).Text.TrimStart()
-        ' Wildcard and bracket characters are wrapped in brackets so the filter matches them literally.
-        strValue = System.Text.RegularExpressions.Regex.Replace(strValue, "[\[\]*%]", "[$0]")
+        strValue = LikeLiteral(strValue)
         ' Doubling apostrophes stops a name like O'Neil from ending the filter's quoted text.
         strValue = Replace(strValue, "'", "''")
 
