@@ -79,6 +79,8 @@ Partial Public NotInheritable Class BasketballAddIn
         PassedDataJ.TeamBID = CInt(ScoreSheet.Cells("User.TeamBID").ResultIU)
 
         GameType.Type = CInt(ScoreSheet.Cells("User.GameType").ResultIU)
+        ' The round is read back from the label that StoreShapeDataJ writes for a type 3 game.
+        GameType.RoundTimes = Val(FormulaToString(visioApplication.ActiveDocument.Pages.Item(2).Shapes.Item("Sheet." & 13).Cells("User.VisText").Formula))
     End Sub
 
     Public Sub GetDataE(ByVal ScoreSheet As Shape, ByVal ScoreDataForm As frmScoreSheetData)

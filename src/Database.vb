@@ -56,7 +56,7 @@ ErrEvent:
     End Sub
 
     ''' <summary>
-    ''' Writes each of the team's players into a consecutive pair of shapes on the active page.
+    ''' Writes each of the team's players into a consecutive pair of shapes on the first page.
     ''' </summary>
     Public Sub LoadPlayersAJ(ByVal TeamID As Integer, ByVal Shape As Microsoft.Office.Interop.Visio.Shape)
         Dim VisioShapeEditBox As Microsoft.Office.Interop.Visio.Shape
@@ -77,12 +77,12 @@ ErrEvent:
                 .MoveLast()
                 .MoveFirst()
                 Do Until .EOF
-                    ' Shapes are looked up by their "Sheet.N" name on the active page, one pair
+                    ' Shapes are looked up by their "Sheet.N" name on the first page, one pair
                     ' per player row, in query order. If the team has more players than the sheet
                     ' has shapes, the lookup fails and jumps to ErrEvent. Players written before
                     ' that stay on the page.
-                    ShapeText = visioApplication.ActivePage.Shapes("Sheet." & (ShapeID + 18))
-                    VisioShapeEditBox = visioApplication.ActivePage.Shapes("Sheet." & ShapeID)
+                    ShapeText = visioApplication.ActiveDocument.Pages.Item(1).Shapes("Sheet." & (ShapeID + 18))
+                    VisioShapeEditBox = visioApplication.ActiveDocument.Pages.Item(1).Shapes("Sheet." & ShapeID)
                     ' Player_No is written as the bare formula, so Visio reads it as a number. The
                     ' name goes through StringToFormula so that its characters are taken as
                     ' literal text.
@@ -114,8 +114,8 @@ ErrEvent:
                 .MoveLast()
                 .MoveFirst()
                 Do Until .EOF
-                    ShapeText = visioApplication.ActivePage.Shapes("Sheet." & (ShapeID + 18))
-                    VisioShapeEditBox = visioApplication.ActivePage.Shapes("Sheet." & ShapeID)
+                    ShapeText = visioApplication.ActiveDocument.Pages.Item(1).Shapes("Sheet." & (ShapeID + 18))
+                    VisioShapeEditBox = visioApplication.ActiveDocument.Pages.Item(1).Shapes("Sheet." & ShapeID)
                     ShapeText.Cells("User.PlayerNo").Formula = .Fields("Player_No").Value
                     VisioShapeEditBox.Cells("User.PlayerName").Formula = StringToFormula(.Fields("Player_Name").Value)
                     ShapeID = ShapeID + 1
@@ -202,9 +202,9 @@ ErrEvent:
     End Sub
 
     Public Sub SavePlayersInFloor(ByVal TeamID As Integer, ByVal PlayerID As Integer)
-        ' Any error jumps to ErrEvent and the sub returns normally, so the caller gets no sign
-        ' that the row was not written. Every write sub here behaves this way except
-        ' ActivateProduct.
+        ' Any error jumps to ErrEvent, which closes the connection and raises the error again, so
+        ' the caller learns that the row was not written. Every write sub here behaves this way
+        ' except ActivateProduct, which shows the error itself.
         On Error GoTo ErrEvent
         cn = New OleDbConnection(cConnString)
         ' TeamID and PlayerID are Integers, so they go into the SQL without quotes. Nothing here
@@ -216,6 +216,7 @@ ErrEvent:
         cn.Close()
 ErrEvent:
         If cn IsNot Nothing Then cn.Close()
+        If Err.Number <> 0 Then Err.Raise(Err.Number, Err.Source, Err.Description)
     End Sub
     Public Sub SaveStartingPlayers(ByVal TeamID As Integer, ByVal PlayerID As Integer)
         On Error GoTo ErrEvent
@@ -227,6 +228,7 @@ ErrEvent:
         cn.Close()
 ErrEvent:
         If cn IsNot Nothing Then cn.Close()
+        If Err.Number <> 0 Then Err.Raise(Err.Number, Err.Source, Err.Description)
     End Sub
 
     Public Sub DeletePlayersInFloor(ByVal TeamID As Integer)
@@ -240,6 +242,7 @@ ErrEvent:
         cn.Close()
 ErrEvent:
         If cn IsNot Nothing Then cn.Close()
+        If Err.Number <> 0 Then Err.Raise(Err.Number, Err.Source, Err.Description)
     End Sub
     Public Sub DeleteStartingPlayers(ByVal TeamID As Integer)
         On Error GoTo ErrEvent
@@ -252,6 +255,7 @@ ErrEvent:
         cn.Close()
 ErrEvent:
         If cn IsNot Nothing Then cn.Close()
+        If Err.Number <> 0 Then Err.Raise(Err.Number, Err.Source, Err.Description)
     End Sub
 
     Public Sub AddTeamPlayer(ByVal TeamID As Integer, ByVal PlayerID As Integer)
@@ -264,6 +268,7 @@ ErrEvent:
         cn.Close()
 ErrEvent:
         If cn IsNot Nothing Then cn.Close()
+        If Err.Number <> 0 Then Err.Raise(Err.Number, Err.Source, Err.Description)
     End Sub
 
     Public Sub EditTeamPlayer(ByVal Team_ID As Integer, ByVal Player_ID As Integer)
@@ -278,6 +283,7 @@ ErrEvent:
         cn.Close()
 ErrEvent:
         If cn IsNot Nothing Then cn.Close()
+        If Err.Number <> 0 Then Err.Raise(Err.Number, Err.Source, Err.Description)
     End Sub
 
     'This function saves new team to database
@@ -297,6 +303,7 @@ ErrEvent:
         cn.Close()
 ErrEvent:
         If cn IsNot Nothing Then cn.Close()
+        If Err.Number <> 0 Then Err.Raise(Err.Number, Err.Source, Err.Description)
     End Sub
 
     'This function save edited team to database
@@ -313,6 +320,7 @@ ErrEvent:
         cn.Close()
 ErrEvent:
         If cn IsNot Nothing Then cn.Close()
+        If Err.Number <> 0 Then Err.Raise(Err.Number, Err.Source, Err.Description)
     End Sub
 
     'This function deletes team from database
@@ -327,6 +335,7 @@ ErrEvent:
         cn.Close()
 ErrEvent:
         If cn IsNot Nothing Then cn.Close()
+        If Err.Number <> 0 Then Err.Raise(Err.Number, Err.Source, Err.Description)
     End Sub
 
     'This function saves new player to database
@@ -344,6 +353,7 @@ ErrEvent:
         cn.Close()
 ErrEvent:
         If cn IsNot Nothing Then cn.Close()
+        If Err.Number <> 0 Then Err.Raise(Err.Number, Err.Source, Err.Description)
     End Sub
 
     'This function save edited player to database
@@ -359,6 +369,7 @@ ErrEvent:
         cn.Close()
 ErrEvent:
         If cn IsNot Nothing Then cn.Close()
+        If Err.Number <> 0 Then Err.Raise(Err.Number, Err.Source, Err.Description)
     End Sub
 
     'This function deletes player from database
@@ -372,6 +383,7 @@ ErrEvent:
         cn.Close()
 ErrEvent:
         If cn IsNot Nothing Then cn.Close()
+        If Err.Number <> 0 Then Err.Raise(Err.Number, Err.Source, Err.Description)
     End Sub
 
     'This function saves new Timer to database
@@ -386,6 +398,7 @@ ErrEvent:
         cn.Close()
 ErrEvent:
         If cn IsNot Nothing Then cn.Close()
+        If Err.Number <> 0 Then Err.Raise(Err.Number, Err.Source, Err.Description)
     End Sub
 
     'This function saves edited Timer to database
@@ -400,6 +413,7 @@ ErrEvent:
         cn.Close()
 ErrEvent:
         If cn IsNot Nothing Then cn.Close()
+        If Err.Number <> 0 Then Err.Raise(Err.Number, Err.Source, Err.Description)
     End Sub
 
     'This function deletes Timer from database
@@ -413,6 +427,7 @@ ErrEvent:
         cn.Close()
 ErrEvent:
         If cn IsNot Nothing Then cn.Close()
+        If Err.Number <> 0 Then Err.Raise(Err.Number, Err.Source, Err.Description)
     End Sub
 
     'This function saves new Scorer to database
@@ -427,6 +442,7 @@ ErrEvent:
         cn.Close()
 ErrEvent:
         If cn IsNot Nothing Then cn.Close()
+        If Err.Number <> 0 Then Err.Raise(Err.Number, Err.Source, Err.Description)
     End Sub
 
     'This function saves edited Scorer to database
@@ -441,6 +457,7 @@ ErrEvent:
         cn.Close()
 ErrEvent:
         If cn IsNot Nothing Then cn.Close()
+        If Err.Number <> 0 Then Err.Raise(Err.Number, Err.Source, Err.Description)
     End Sub
 
     'This function deletes Scorer from database
@@ -454,6 +471,7 @@ ErrEvent:
         cn.Close()
 ErrEvent:
         If cn IsNot Nothing Then cn.Close()
+        If Err.Number <> 0 Then Err.Raise(Err.Number, Err.Source, Err.Description)
     End Sub
     'This function saves new ShotClock to database
     Public Sub AddShotClock(ByVal ShotClock_Name As String)
@@ -467,6 +485,7 @@ ErrEvent:
         cn.Close()
 ErrEvent:
         If cn IsNot Nothing Then cn.Close()
+        If Err.Number <> 0 Then Err.Raise(Err.Number, Err.Source, Err.Description)
     End Sub
 
     'This function saves edited ShotClock to database
@@ -481,6 +500,7 @@ ErrEvent:
         cn.Close()
 ErrEvent:
         If cn IsNot Nothing Then cn.Close()
+        If Err.Number <> 0 Then Err.Raise(Err.Number, Err.Source, Err.Description)
     End Sub
 
     'This function deletes ShotClock from database
@@ -494,6 +514,7 @@ ErrEvent:
         cn.Close()
 ErrEvent:
         If cn IsNot Nothing Then cn.Close()
+        If Err.Number <> 0 Then Err.Raise(Err.Number, Err.Source, Err.Description)
     End Sub
 
     'This function saves new Site to database
@@ -508,6 +529,7 @@ ErrEvent:
         cn.Close()
 ErrEvent:
         If cn IsNot Nothing Then cn.Close()
+        If Err.Number <> 0 Then Err.Raise(Err.Number, Err.Source, Err.Description)
     End Sub
 
     'This function saves edited Site to database
@@ -522,6 +544,7 @@ ErrEvent:
         cn.Close()
 ErrEvent:
         If cn IsNot Nothing Then cn.Close()
+        If Err.Number <> 0 Then Err.Raise(Err.Number, Err.Source, Err.Description)
     End Sub
 
     'This function deletes Site from database
@@ -535,6 +558,7 @@ ErrEvent:
         cn.Close()
 ErrEvent:
         If cn IsNot Nothing Then cn.Close()
+        If Err.Number <> 0 Then Err.Raise(Err.Number, Err.Source, Err.Description)
     End Sub
 
     'This function checks if Team exists
@@ -740,6 +764,7 @@ ErrEvent:
         cn.Close()
 ErrEvent:
         If cn IsNot Nothing Then cn.Close()
+        If Err.Number <> 0 Then Err.Raise(Err.Number, Err.Source, Err.Description)
     End Sub
 
     'This function saves edited Conference to database
@@ -754,6 +779,7 @@ ErrEvent:
         cn.Close()
 ErrEvent:
         If cn IsNot Nothing Then cn.Close()
+        If Err.Number <> 0 Then Err.Raise(Err.Number, Err.Source, Err.Description)
     End Sub
 
     'This function deletes Conference from database
@@ -767,6 +793,7 @@ ErrEvent:
         cn.Close()
 ErrEvent:
         If cn IsNot Nothing Then cn.Close()
+        If Err.Number <> 0 Then Err.Raise(Err.Number, Err.Source, Err.Description)
     End Sub
 #End Region
 
@@ -782,6 +809,7 @@ ErrEvent:
         cn.Close()
 ErrEvent:
         If cn IsNot Nothing Then cn.Close()
+        If Err.Number <> 0 Then Err.Raise(Err.Number, Err.Source, Err.Description)
     End Sub
 
     'This function saves edited Umpire to database
@@ -796,6 +824,7 @@ ErrEvent:
         cn.Close()
 ErrEvent:
         If cn IsNot Nothing Then cn.Close()
+        If Err.Number <> 0 Then Err.Raise(Err.Number, Err.Source, Err.Description)
     End Sub
 
     'This function deletes Umpire from database
@@ -809,6 +838,7 @@ ErrEvent:
         cn.Close()
 ErrEvent:
         If cn IsNot Nothing Then cn.Close()
+        If Err.Number <> 0 Then Err.Raise(Err.Number, Err.Source, Err.Description)
     End Sub
 
 #Region "2nd Umpire Option"
@@ -824,6 +854,7 @@ ErrEvent:
         cn.Close()
 ErrEvent:
         If cn IsNot Nothing Then cn.Close()
+        If Err.Number <> 0 Then Err.Raise(Err.Number, Err.Source, Err.Description)
     End Sub
 
     'This function saves edited Secondary to database
@@ -838,6 +869,7 @@ ErrEvent:
         cn.Close()
 ErrEvent:
         If cn IsNot Nothing Then cn.Close()
+        If Err.Number <> 0 Then Err.Raise(Err.Number, Err.Source, Err.Description)
     End Sub
 
     'This function deletes Secondary from database
@@ -851,6 +883,7 @@ ErrEvent:
         cn.Close()
 ErrEvent:
         If cn IsNot Nothing Then cn.Close()
+        If Err.Number <> 0 Then Err.Raise(Err.Number, Err.Source, Err.Description)
     End Sub
 
     'This section contain subs and functions, which are very
@@ -877,6 +910,7 @@ ErrEvent:
         cn.Close()
 ErrEvent:
         If cn IsNot Nothing Then cn.Close()
+        If Err.Number <> 0 Then Err.Raise(Err.Number, Err.Source, Err.Description)
     End Sub
 
     'This function saves edited Secondary Umpire to database
@@ -891,6 +925,7 @@ ErrEvent:
         cn.Close()
 ErrEvent:
         If cn IsNot Nothing Then cn.Close()
+        If Err.Number <> 0 Then Err.Raise(Err.Number, Err.Source, Err.Description)
     End Sub
 
     'This function deletes Secondary Umpire from database
@@ -904,6 +939,7 @@ ErrEvent:
         cn.Close()
 ErrEvent:
         If cn IsNot Nothing Then cn.Close()
+        If Err.Number <> 0 Then Err.Raise(Err.Number, Err.Source, Err.Description)
     End Sub
 
     'This function saves new AScorer to database
@@ -918,6 +954,7 @@ ErrEvent:
         cn.Close()
 ErrEvent:
         If cn IsNot Nothing Then cn.Close()
+        If Err.Number <> 0 Then Err.Raise(Err.Number, Err.Source, Err.Description)
     End Sub
 
     'This function saves edited AScorer to database
@@ -932,6 +969,7 @@ ErrEvent:
         cn.Close()
 ErrEvent:
         If cn IsNot Nothing Then cn.Close()
+        If Err.Number <> 0 Then Err.Raise(Err.Number, Err.Source, Err.Description)
     End Sub
 
     'This function deletes AScorer from database
@@ -945,6 +983,7 @@ ErrEvent:
         cn.Close()
 ErrEvent:
         If cn IsNot Nothing Then cn.Close()
+        If Err.Number <> 0 Then Err.Raise(Err.Number, Err.Source, Err.Description)
     End Sub
 #End Region
 

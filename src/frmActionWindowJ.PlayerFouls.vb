@@ -118,8 +118,8 @@ Partial Public Class frmActionWindowJ
         top = fs.Cells("PinY").ResultIU + fs.Cells("Height").ResultIU / 2
         SheetRight = fs.Cells("PinX").ResultIU + fs.Cells("Width").ResultIU / 2
         FC = fs.Cells("PinY").ResultIU - fs.Cells("Height").ResultIU / 2
-        ' Only periods 1 to 4 keep a period count. Any other period value changes only the totals
-        ' at the end.
+        ' Only periods 1 to 4 keep a period count, and overtime (5) adds to the fourth period's, which
+        ' isInPenalty reads for it. Any other period value changes only the totals at the end.
         Select Case PlayingPeriod()
             Case Is = 1
                 FoulScoreCopy = fs.Cells("User.1FoulA").ResultIU
@@ -159,7 +159,7 @@ Partial Public Class frmActionWindowJ
                 End If
                 fs.Cells("User.3FoulA").Formula = FoulScoreCopy + 1
                 tm.Cells("User.3Foul").Formula = FoulScoreCopy + 1
-            Case Is = 4
+            Case 4, 5
                 FoulScoreCopy = fs.Cells("User.4FoulA").ResultIU
                 If FoulScoreCopy < 4 Then
                     left2 = SheetRight - fouls4Copy.Cells("Width").ResultIU

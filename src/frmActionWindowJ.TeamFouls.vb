@@ -54,7 +54,7 @@ Partial Public Class frmActionWindowJ
 
         ' Periods 1 and 3 draw red marks in the left column, while 2 and 4 draw black marks in the
         ' right column. Periods 3 and 4 sit one PlayTime height lower.
-        Select Case PPeriodJ
+        Select Case PlayingPeriod()
             Case 1
                 FoulNo = ParentShapeSheet.Cells("User.1FoulB").ResultIU
                 ' Only fouls 0 to 3 of a period get a cross. Later fouls are still counted below
@@ -94,7 +94,7 @@ Partial Public Class frmActionWindowJ
                 ParentShapeSheet.Cells("User.3FoulB").Formula = FoulNo + 1
                 ShapeFoulNo = ParentShapeTeam
                 ShapeFoulNo.Cells("User.3Foul").Formula = FoulNo + 1
-            Case 4
+            Case 4, 5
                 FoulNo = ParentShapeSheet.Cells("User.4FoulB").ResultIU
                 If FoulNo < 4 Then
                     Px = Width - MountVTextBox.Cells("Width").ResultIU

@@ -58,8 +58,8 @@ Partial Public Class frmActionWindowJ
                 iFoulCount = shpThisData.Cells("User.Fouls").ResultIU
                 ' Each row has five foul boxes, indexed 0 to 4. The loop starts at the recorded
                 ' count, so boxes already used are left untouched. Example: row 2 (offset 10) with
-                ' 3 fouls shows boxes 3 and 4, which are shapes 1048 and 1049 on page 4, 507 and
-                ' 508 on page 2, and 1161 and 1162 on page 1. A count of 5 or more makes the range
+                ' 3 fouls shows boxes 3 and 4, which are shapes 1048 and 1049 on page 4, 502 and
+                ' 503 on page 2, and 1161 and 1162 on page 1. A count of 5 or more makes the range
                 ' empty.
                 For iGoalTable = iFoulCount To 4
                     shpThisGoalTable = visioApplication.ActiveDocument.Pages(4).Shapes("Sheet." & (1035 + iAstShapeID + iGoalTable))
@@ -67,7 +67,7 @@ Partial Public Class frmActionWindowJ
                     ' writes 1, so nothing already visible is hidden here, and boxes below the
                     ' count keep whatever state they had.
                     shpThisGoalTable.Cells("Geometry1.NoShow").Formula = 0  'Show This Table
-                    shpThisGoalTable = visioApplication.ActiveDocument.Pages(2).Shapes("Sheet." & (494 + iAstShapeID + iGoalTable))
+                    shpThisGoalTable = visioApplication.ActiveDocument.Pages(2).Shapes("Sheet." & (489 + iAstShapeID + iGoalTable))
                     shpThisGoalTable.Cells("Geometry1.NoShow").Formula = 0 'Show This Table
                     shpThisGoalTable = visioApplication.ActiveDocument.Pages(1).Shapes("Sheet." & (1148 + iAstShapeID + iGoalTable))
                     shpThisGoalTable.Cells("Geometry1.NoShow").Formula = 0 'Show This Table
@@ -216,7 +216,7 @@ Partial Public Class frmActionWindowJ
 
         ' This follows the same scheme as the first row loop, with player rows at shapes 934 to
         ' 951 and boxes on page 3 instead of page 2. The offset is reset just above, so row 0
-        ' starts at shapes 1155, 494 and 1244.
+        ' starts at shapes 1155, 489 and 1244.
         For iGoalData = 0 To 17
             shpThisTable = visioApplication.ActiveDocument.Pages(1).Shapes("Sheet." & (934 + iGoalData))
             If Database.FormulaToString(shpThisTable.Cells("User.PlayerNo").Formula) <> "" Then
@@ -224,10 +224,10 @@ Partial Public Class frmActionWindowJ
                 For iGoalTable = iFoulCount To 4
                     shpThis = visioApplication.ActiveDocument.Pages(4).Shapes("Sheet." & (1155 + iAstShapeID + iGoalTable))
                     shpThis.Cells("Geometry1.NoShow").Formula = 0 '0=show; 1=blank
-                    ' Page 3 reuses the same shape numbers (494 onward) as page 2 in the first
+                    ' Page 3 reuses the same shape numbers (489 onward) as page 2 in the first
                     ' loop. Shape names are only unique within a page, so the page index is what
                     ' keeps the two sets apart.
-                    shpThis = visioApplication.ActiveDocument.Pages(3).Shapes("Sheet." & (494 + iAstShapeID + iGoalTable))
+                    shpThis = visioApplication.ActiveDocument.Pages(3).Shapes("Sheet." & (489 + iAstShapeID + iGoalTable))
                     shpThis.Cells("Geometry1.NoShow").Formula = 0 ' 0=Show; 1 = Blank
                     shpThisGoalTable = visioApplication.ActiveDocument.Pages(1).Shapes("Sheet." & (1244 + iAstShapeID + iGoalTable))
                     shpThisGoalTable.Cells("Geometry1.NoShow").Formula = 0 'Show This Table

@@ -596,7 +596,7 @@ Partial Class frmScoreSheetData
         '
         'dtTime
         '
-        Me.dtTime.CustomFormat = "hh:mm"
+        Me.dtTime.CustomFormat = "HH:mm"
         Me.dtTime.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.dtTime.ImeMode = System.Windows.Forms.ImeMode.NoControl
         Me.dtTime.Location = New System.Drawing.Point(230, 202)

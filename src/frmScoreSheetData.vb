@@ -109,7 +109,7 @@ Public Class frmScoreSheetData
                 .ShotClock = cboShotClock.Text
                 ' Date and time go into ScoreDataJ as two full DateTime values. dtTime still
                 ' carries a date and dtDate a time of day, so readers must take only the relevant
-                ' part. The "hh:mm" format shows 14:30 as 02:30, but Value keeps 14:30.
+                ' part.
                 ScoreDataJ.GameTime = dtTime.Value
                 ScoreDataJ.GameDate = dtDate.Value
                 .Referee = cboReferee.Text
@@ -211,6 +211,8 @@ Public Class frmScoreSheetData
     End Sub
 
     Private Sub frmScoreSheetData_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+        ' The splash screen was never shown when the book was opened rather than made here.
+        On Error Resume Next
         Common.SplashScreen.Close()
     End Sub
 
@@ -280,7 +282,8 @@ Public Class frmScoreSheetData
         Dim frm As New frmTeams
         Dim TeamA, TeamB As String
         ' Set True before the child dialog opens. If it is still True afterwards, nothing here is
-        ' reloaded or changed. The same pattern is used by every add button.
+        ' reloaded or changed. It is set back to True afterwards, so that closing this form other
+        ' than by its buttons still counts as cancelled. The same pattern is used by every add button.
         isCanceled = True
         frm.LoadCND = 1
         frm.ClickNew()
@@ -305,6 +308,7 @@ Public Class frmScoreSheetData
                 cboTeamA.Text = TeamA
             End If
         End If
+        isCanceled = True
     End Sub
 
     Private Sub cmdAddTimer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAddTimer.Click
@@ -318,6 +322,7 @@ Public Class frmScoreSheetData
             cboTimer.Refresh()
             cboTimer.Text = GetTimer
         End If
+        isCanceled = True
     End Sub
 
     Private Sub cmdAddScorer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAddScorer.Click
@@ -331,6 +336,7 @@ Public Class frmScoreSheetData
             cboScorer.Refresh()
             cboScorer.Text = GetScorer
         End If
+        isCanceled = True
     End Sub
 
     Private Sub cmdAddShotClocker_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAddShotClocker.Click
@@ -344,6 +350,7 @@ Public Class frmScoreSheetData
             cboShotClock.Refresh()
             cboShotClock.Text = GetShotClock
         End If
+        isCanceled = True
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
@@ -357,6 +364,7 @@ Public Class frmScoreSheetData
             cboSite.Refresh()
             cboSite.Text = GetSite
         End If
+        isCanceled = True
     End Sub
 
     ''' <summary>
@@ -386,6 +394,7 @@ Public Class frmScoreSheetData
             cboReferee.Refresh()
             cboReferee.Text = GetUmpire
         End If
+        isCanceled = True
     End Sub
 
     Private Sub cmdAddUmpire1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAddUmpire1.Click
@@ -399,6 +408,7 @@ Public Class frmScoreSheetData
             cboUmpire1.Refresh()
             cboUmpire1.Text = GetSecondary
         End If
+        isCanceled = True
     End Sub
 
     Private Sub cmdAddUmpire2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAddUmpire2.Click
@@ -412,6 +422,7 @@ Public Class frmScoreSheetData
             cboUmpire2.Refresh()
             cboUmpire2.Text = GetTertiary
         End If
+        isCanceled = True
     End Sub
 
     Private Sub cboReferee_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles cboReferee.KeyPress

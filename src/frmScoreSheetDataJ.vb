@@ -250,7 +250,8 @@ Public Class frmScoreSheetDataJ
     Private Sub cmdAddConference_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAddConference.Click
         Dim frmMyForm As New frmConferenceJ
         ' The child dialog must clear isCanceled for the list to be reloaded; if it stays True,
-        ' the add counts as cancelled.
+        ' the add counts as cancelled. It is set back to True afterwards, so that closing this form
+        ' by its close box still counts as cancelled.
         isCanceled = True
         'This is new item
         frmMyForm.LoadCND = 1
@@ -263,6 +264,7 @@ Public Class frmScoreSheetDataJ
             Me.cboConference.Refresh()
             Me.cboConference.Text = GetConference
         End If
+        isCanceled = True
 
     End Sub
 
@@ -279,6 +281,7 @@ Public Class frmScoreSheetDataJ
             Me.cboPlace.Refresh()
             Me.cboPlace.Text = GetSite
         End If
+        isCanceled = True
 
     End Sub
 
@@ -295,6 +298,7 @@ Public Class frmScoreSheetDataJ
             Me.cboUmpire.Refresh()
             Me.cboUmpire.Text = GetUmpire
         End If
+        isCanceled = True
 
     End Sub
 
@@ -311,6 +315,7 @@ Public Class frmScoreSheetDataJ
             Me.cboSecondary.Refresh()
             Me.cboSecondary.Text = GetSecondary
         End If
+        isCanceled = True
 
     End Sub
 
@@ -327,6 +332,7 @@ Public Class frmScoreSheetDataJ
             Me.cboScoreKeeper.Refresh()
             Me.cboScoreKeeper.Text = GetScorer
         End If
+        isCanceled = True
 
     End Sub
 
@@ -343,6 +349,7 @@ Public Class frmScoreSheetDataJ
             Me.cboScorer.Refresh()
             Me.cboScorer.Text = GetAScorer
         End If
+        isCanceled = True
 
     End Sub
 
@@ -359,6 +366,7 @@ Public Class frmScoreSheetDataJ
             Me.cboTimeKeeper.Refresh()
             Me.cboTimeKeeper.Text = GetTimer
         End If
+        isCanceled = True
 
     End Sub
 
@@ -375,6 +383,7 @@ Public Class frmScoreSheetDataJ
             Me.cbo24SecOptr.Refresh()
             Me.cbo24SecOptr.Text = GetShotClock
         End If
+        isCanceled = True
 
     End Sub
 
@@ -412,6 +421,7 @@ Public Class frmScoreSheetDataJ
 
             End If
         End If
+        isCanceled = True
 
 
     End Sub

@@ -20,11 +20,7 @@ Public Class EBookTests
                 AddPlayer(t + 1, 4 + 6 * t + i)
             Next
         Next
-        Expect(Of frmSerial)(Sub(f) f.Button1.PerformClick())
-        Expect(Of frmChoice)(Sub(f)
-                                 f.Choices(2)
-                                 f.cmdOk.PerformClick()
-                             End Sub)
+        ExpectTrialAndChoice()
         Expect(Of frmScoreSheetData)(Sub(f)
                                          f.cboSite.SelectedIndex = 0
                                          f.cboTeamA.SelectedIndex = 0
@@ -37,6 +33,15 @@ Public Class EBookTests
         ClickMenu("Basketball score book")
         Ui(Sub() App.Documents.OpenEx("BasketBall.vss", 0))
         FindWindow()
+    End Sub
+
+    ' Answers the trial dialog (continue) and the choice of the E book.
+    Private Shared Sub ExpectTrialAndChoice()
+        Expect(Of frmSerial)(Sub(f) f.Button1.PerformClick())
+        Expect(Of frmChoice)(Sub(f)
+                                 f.Choices(2)
+                                 f.cmdOk.PerformClick()
+                             End Sub)
     End Sub
 
     Private Shared Sub AddPlayer(team As Integer, no As Integer)
@@ -142,22 +147,44 @@ Public Class EBookTests
         Assert.Equal("Cannot configure Shape data ones the game started!", Messages(Messages.Count - 1))
     End Sub
 
+    ' A name added through a "+" button, then the game-data dialog closed other than by its buttons: no game is set up.
+    <Fact>
+    Public Sub GameDataClosedAfterAnAdd()
+        ForgetTrial()
+        StartAddIn()
+        ExpectTrialAndChoice()
+        Expect(Of frmScoreSheetData)(Sub(f)
+                                         f.cmdAddTimer.PerformClick()
+                                         f.Close()
+                                     End Sub)
+        Expect(Of frmTimer)(Sub(f)
+                                f.txtTimer.Text = "Tim"
+                                f.cmdSave.PerformClick()
+                            End Sub)
+        ClickMenu("Basketball score book")
+        Assert.Empty(App.ActiveWindow.Windows.List)
+    End Sub
+
+    ' The reopened dialog shows the date and the afternoon start time as they were set.
     <Fact>
     Public Sub ReconfigureKeepsTheGameDate()
         NewGame()
-        Dim day = Today.AddDays(3), shown As Date
+        Dim day = Today.AddDays(3), shown As Date, time = ""
         Expect(Of frmScoreSheetData)(Sub(f)
                                          f.dtDate.Value = day
+                                         f.dtTime.Value = day.AddHours(14.5)
                                          f.cmdOk.PerformClick()
                                      End Sub)
         Marker("Score Sheet", "EventDblClick")
         Expect(Of frmScoreSheetData)(Sub(f)
                                          shown = f.dtDate.Value
+                                         time = f.dtTime.Text
                                          f.cboReferee.SelectedIndex = 0
                                          f.cmdOk.PerformClick()
                                      End Sub)
         Marker("Score Sheet", "EventDblClick")
         Assert.Equal(day, shown.Date)
+        Assert.Equal("14:30", time)
         Assert.Equal(day, Date.FromOADate(Val(Cell(2, "Score Sheet", "Prop.GameDate"))).Date)
     End Sub
 

@@ -21,8 +21,7 @@ Public Class JBookTests
             Next
         Next
         ForgetTrial()
-        Expect(Of frmSerial)(Sub(f) f.Button1.PerformClick())
-        Expect(Of frmChoice)(Sub(f) f.cmdOk.PerformClick())
+        ExpectTrialAndChoice()
         Expect(Of frmScoreSheetDataJ)(Sub(f)
                                           f.cboTeamA.SelectedIndex = 0 : f.cboTeamB.SelectedIndex = 1
                                           f.cmdOk.PerformClick()
@@ -37,6 +36,12 @@ Public Class JBookTests
         Next
         ClickMenu("Basketball score book")
         Messages.Clear()
+    End Sub
+
+    ''' <summary>Answers the trial dialog (continue) and the choice of the J book.</summary>
+    Private Shared Sub ExpectTrialAndChoice()
+        Expect(Of frmSerial)(Sub(f) f.Button1.PerformClick())
+        Expect(Of frmChoice)(Sub(f) f.cmdOk.PerformClick())
     End Sub
 
     Private Shared Function W() As frmActionWindowJ
@@ -149,6 +154,27 @@ Public Class JBookTests
         Assert.Equal("0", C(3, "Sheet.11", "Geometry1.NoLine"))
     End Sub
 
+    ' A reopened book's round is shown again when it is reconfigured, in a new session too.
+    <Fact>
+    Public Sub ReconfigureOfAReopenedBookKeepsTheRound()
+        NewGame()
+        Dim round = 0D
+        Expect(Of frmScoreSheetDataJ)(Sub(f)
+                                          f.UpDown1.Value = 2
+                                          f.cmdOk.PerformClick()
+                                      End Sub)
+        Ui(Sub() App.RunEventCell(App.ActiveDocument.Pages(1).Shapes("Score Sheet"), "EventDblClick"))
+        Reopen()
+        GameType.RoundTimes = 0 ' as in a new Visio session
+        Expect(Of frmScoreSheetDataJ)(Sub(f)
+                                          round = f.UpDown1.Value
+                                          f.cmdOk.PerformClick()
+                                      End Sub)
+        Ui(Sub() App.RunEventCell(App.ActiveDocument.Pages(1).Shapes("Score Sheet"), "EventDblClick"))
+        Assert.Equal(2D, round)
+        Assert.Equal("""2回戦""", C(2, "Sheet.13", "User.VisText"))
+    End Sub
+
     ''' <summary>Saves, closes and reopens the book, then refreshes it.</summary>
     Private Shared Sub Reopen()
         Ui(Sub() App.Save(App.ActiveDocument, "jgame.vsd"))
@@ -169,11 +195,18 @@ Public Class JBookTests
         Points(W().btn2Points, 1, 0)
         Assert.Equal("4", C(1, "Score Sheet", "User.TeamBScore"))
         Assert.Equal("2", C(1, "Score Sheet", "User.2ScoreB"))
-        ' The line-up menu then works on the reopened game's teams.
+        Foul(1, 0)
+        Assert.Equal("1", C(1, "Score Sheet", "User.2FoulB"))
+        ' The line-up menu then works on the reopened game's teams, with a player added to the
+        ' roster, while another page is shown.
         ScoreDataJ = Nothing ' as in a new Visio session
+        Database.AddPlayer(30, "P1_30", "C")
+        Database.AddTeamPlayer(1, Database.GetPlayerID("P1_30"))
+        Ui(Sub() App.ActiveWindow.Page = App.ActiveDocument.Pages(2))
         Expect(Of frmStartingLineupJ)(Sub(f) f.cmdOk.PerformClick())
         Ui(Sub() W().ToolStripMenuItem11.PerformClick())
         Assert.Equal(5, W().LViewPlayersA.Items.Count)
+        Assert.Equal("""P1_30""", C(1, "Sheet.731", "User.PlayerName"))
     End Sub
 
     <Fact>
@@ -345,6 +378,23 @@ Public Class JBookTests
         Assert.Equal("3", C(1, "Score Sheet", "User.TeamAScore"))
     End Sub
 
+    ' The end of the game shows the unused foul boxes of each filled row; the last row of a full
+    ' roster keeps to its own boxes on the team page, clear of the technical boxes.
+    <Fact>
+    Public Sub EndOfGameLeavesTheUsedTechnicalBoxOfAFullRoster()
+        NewGame(18)
+        Expect(Of frmTechnicalsJ)(Sub(f)
+                                      f.rbCoach.Checked = True
+                                      f.cmdOk.PerformClick()
+                                  End Sub)
+        Pick(0, 0)
+        Press(W().btnTechnical)
+        Points(W().btn3Points, 0, 0)
+        ToFourthQuarter()
+        Press(W().btnEndGame)
+        Assert.Equal({"0", "", "0"}, {C(2, "Sheet.578", "Geometry1.NoShow"), C(2, "Sheet.579", "Geometry1.NoShow"), C(2, "Sheet.580", "Geometry1.NoShow")})
+    End Sub
+
     <Fact>
     Public Sub EndOfGameAfterARefreshInTheFourthQuarter()
         NewGame()
@@ -353,6 +403,25 @@ Public Class JBookTests
         Reopen()
         Press(W().btnEndGame)
         Assert.Equal("1", C(1, "Score Sheet", "User.EndGame"))
+    End Sub
+
+    ' A name added through a "+" button, then the game-data dialog closed by its close box: no game is set up.
+    <Fact>
+    Public Sub GameDataClosedByItsBoxAfterAnAdd()
+        StartAddIn()
+        ForgetTrial()
+        ExpectTrialAndChoice()
+        Expect(Of frmScoreSheetDataJ)(Sub(f)
+                                          f.cmdAddConference.PerformClick()
+                                          f.Close()
+                                      End Sub)
+        Expect(Of frmConferenceJ)(Sub(f)
+                                      f.txtConference.Text = "Cup"
+                                      f.cmdSave.PerformClick()
+                                  End Sub)
+        ClickMenu("Basketball score book")
+        Assert.Empty(App.ActiveWindow.Windows.List)
+        Assert.Equal("1", C(1, "Score Sheet", "User.Disabled"))
     End Sub
 
     <Fact>
@@ -425,8 +494,7 @@ Public Class JBookTests
     Public Sub ClosingABookWhoseSetUpWasCancelled()
         StartAddIn()
         ForgetTrial()
-        Expect(Of frmSerial)(Sub(f) f.Button1.PerformClick())
-        Expect(Of frmChoice)(Sub(f) f.cmdOk.PerformClick())
+        ExpectTrialAndChoice()
         Expect(Of frmScoreSheetDataJ)(Sub(f) f.cmdCancel.PerformClick())
         ClickMenu("Basketball score book")
         Assert.Equal("1", C(1, "Score Sheet", "User.Disabled"))
@@ -504,6 +572,9 @@ Public Class JBookTests
         Press(W().btnEndGame)
         Assert.Equal("5", C(1, "Score Sheet", "User.CurrentQTR"))
         Assert.Equal(4, MinuteVal)
+        ' Team fouls in overtime count as the fourth period's.
+        Foul(0, 0) : Foul(1, 0)
+        Assert.Equal({"1", "1"}, {C(1, "Score Sheet", "User.4FoulA"), C(1, "Score Sheet", "User.4FoulB")})
         Assert.Equal({"同点です。延長戦に入りますか？", "第4ピリオドを終了しますか？"}, Messages.GetRange(1, 2).ToArray())
     End Sub
 End Class
